@@ -243,8 +243,8 @@ Friend Class CCategoria
     Private Sub SubTablaCategoria()
         ' Each call replaces both the adapter and TCategoria; callers read TCategoria right after
         ' calling.
-        BDCategoria = New System.Data.OleDb.OleDbDataAdapter("SELECT * FROM SCategoria ORDER BY Categoria", "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Ruta & Directorio & "director.mdb;Jet OLEDB:Database Password=<password>")
-        Dim Comando As New System.Data.OleDb.OleDbCommandBuilder(BDCategoria)
+        BDCategoria = New OleDb.OleDbDataAdapter("SELECT * FROM SCategoria ORDER BY Categoria", "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Ruta & Directorio & "director.mdb;Jet OLEDB:Database Password=<password>")
+        Dim Comando As New OleDb.OleDbCommandBuilder(BDCategoria)
         ' Brackets quote column names in the generated update, insert and delete commands.
         Comando.QuotePrefix = "["
         Comando.QuoteSuffix = "]"

@@ -630,6 +630,7 @@ Partial Friend Class CConcepto
     Public WithEvents EtiquetaExpresionValorFormula As System.Windows.Forms.Label
     Public WithEvents EtiquetaMultiFormula As System.Windows.Forms.Label
     Public WithEvents EtiquetaFormulaObservacion As System.Windows.Forms.Label
+    Public WithEvents TextoFormulaObservacion As System.Windows.Forms.TextBox
     Public WithEvents OpcionFDeduccion As System.Windows.Forms.RadioButton
     Public WithEvents TextoOrden As System.Windows.Forms.TextBox
     Public WithEvents DiseñoTipo As System.Windows.Forms.GroupBox

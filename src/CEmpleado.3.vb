@@ -2,6 +2,7 @@ Partial Friend Class CEmpleado
 	Inherits System.Windows.Forms.Form
 
     Dim t As Integer 'Cantidad de páginas listadas
+    Dim w As Integer 'Cantidad de caracteres listados
     ''' <summary>
     ''' u and z belong to the family listing, v and aa to the employee listing. They keep their
     ''' values between PrintPage calls and go back to 0 only after the last page, so one print job

@@ -17,10 +17,10 @@ Friend Class Clave
 		
 		On Error Resume Next
 		
-		BDConfiguracion = New System.Data.OleDb.OleDbDataAdapter("SELECT * FROM Configuracion", "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Ruta & "\director.mdb;Jet OLEDB:Database Password=PLACEHOLDER_PASSWORD")
+		BDConfiguracion = New OleDb.OleDbDataAdapter("SELECT * FROM Configuracion", "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Ruta & "\director.mdb;Jet OLEDB:Database Password=PLACEHOLDER_PASSWORD")
 		
-		Dim CompiladorCmd As System.Data.OleDb.OleDbCommandBuilder
-		CompiladorCmd = New System.Data.OleDb.OleDbCommandBuilder(BDConfiguracion)
+		Dim CompiladorCmd As OleDb.OleDbCommandBuilder
+		CompiladorCmd = New OleDb.OleDbCommandBuilder(BDConfiguracion)
 		CompiladorCmd.QuotePrefix = "["
 		CompiladorCmd.QuoteSuffix = "]"
 		BDConfiguracion.UpdateCommand = CompiladorCmd.GetUpdateCommand

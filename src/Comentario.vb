@@ -141,4 +141,12 @@ Module Comentario
 		LanbeRen.DefInstance.BarraEstado.Panels(0).Text = "Realice doble click aquí, para insertar en la ecuación " & TipoVariable & " de la lista"
 		
 	End Sub
+	
+	Public Sub MostrarError(ByVal Numero As Integer, ByVal Descripcion As String)
+		
+		' Muestra el error en el panel 0 de la barra de estado y devuelve el cursor al usuario.
+		LanbeRen.DefInstance.BarraEstado.Panels(0).Text = Numero & LeyendaError & Descripcion
+		LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.Default
+		
+	End Sub
 End Module

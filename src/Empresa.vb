@@ -4,7 +4,7 @@ Option Explicit On
 Imports System.Data
 Imports System.Environment
 Imports VB = Microsoft.VisualBasic
-Imports System.Data.OleDb
+Imports OleDb
 Imports Microsoft.VisualBasic.Compatibility
 
 Friend Class Empresa
@@ -761,5 +761,8 @@ Friend Class Empresa
         Else
             MessageBox.Show("El C.U.I.T no es correcto.", "TelteRix LanbeRen 2010", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
+    End Sub
+    Private Sub TextoFechaDeposito_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Call Operacion.SubCondicionFecha(TextoFechaDeposito, e.KeyCode)
     End Sub
 End Class

@@ -333,4 +333,7 @@ Partial Friend Class GSueldos
         LanbeRen.DefInstance.BarraEstado.Panels(0).Text = "Presione aquí para eliminar la liquidación de sueldos activa"
     End Sub
 
+    Private Sub TextoFecha_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextoFecha.KeyUp
+        Call Operacion.SubCondicionFecha(sender, e.KeyCode)
+    End Sub
 End Class

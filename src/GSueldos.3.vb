@@ -1,6 +1,6 @@
 Option Strict Off
 Option Explicit On
-Imports System.Data.OleDb
+Imports OleDb
 Imports Microsoft.VisualBasic.Compatibility
 Partial Friend Class GSueldos
     Inherits System.Windows.Forms.Form

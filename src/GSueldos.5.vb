@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports System.Math
-Imports System.Data.OleDb
+Imports OleDb
 Imports Microsoft.VisualBasic.Compatibility
 Imports Microsoft.VisualBasic
 

@@ -1,6 +1,6 @@
 Option Strict Off
 Option Explicit On
-Imports System.Data.OleDb
+Imports OleDb
 Imports VB = Microsoft.VisualBasic
 Friend Class IClave
     Inherits System.Windows.Forms.Form

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Data
 Imports System.Drawing.Printing
 Partial Friend Class ISueldos

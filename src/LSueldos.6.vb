@@ -6,7 +6,6 @@ Partial Friend Class LSueldos
 	Private Punto As Integer
 	Private Pagina As Integer
 	
-	Public Shared Property DefInstance As LSueldos
 	
 	''' <summary>
 	''' Appends the heading for the employee in row Ciclo of TTablaSueldo, so it depends on the

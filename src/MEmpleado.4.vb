@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports VB = Microsoft.VisualBasic
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
-Imports System.Data.OleDb
+Imports OleDb
 Partial Friend Class MEmpleado
 	Inherits System.Windows.Forms.Form
 	''' <summary>
@@ -40,7 +40,7 @@ Partial Friend Class MEmpleado
 		' The legajo is the text before the first run of three spaces. For example, "123     Perez
 		' Juan" gives InStr 4, Left of 3 characters "123", and Val 123. The list items built below
 		' use five spaces, so this search matches them.
-		SubAbrirTablaBD("SELECT * FROM SEmpleados WHERE Legajo = " & Val(Left(CombinadaEmpleado.Text, InStr(CombinadaEmpleado.Text, "   ") - 1)))
+		SubAbrirTablaBD("SELECT * FROM SEmpleados WHERE Legajo = " & Val(Strings.Left(CombinadaEmpleado.Text, InStr(CombinadaEmpleado.Text, "   ") - 1)))
 		If FunErrorADONET() = True Then
 			GoTo Salir
 		End If
@@ -171,7 +171,7 @@ Salir:
 		LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.WaitCursor
 		'Abre la tabla para que se puedan modificar los datos. 
 		On Error Resume Next
-		SubAbrirTablaBD("SELECT * FROM SEmpleados WHERE Legajo = " & Val(Left(CombinadaEmpleado.Text, InStr(CombinadaEmpleado.Text, "   ") - 1)))
+		SubAbrirTablaBD("SELECT * FROM SEmpleados WHERE Legajo = " & Val(Strings.Left(CombinadaEmpleado.Text, InStr(CombinadaEmpleado.Text, "   ") - 1)))
 		If FunErrorADONET() = True Then
 			GoTo Salir
 		End If
@@ -343,7 +343,7 @@ Salir:
 		' InStr from position 2 finds the first space, and Val ignores the trailing space that
 		' Left keeps. "123     Perez" gives Left "123 " and Val 123. A row must be selected in
 		' TablaConceptoActual.
-		SubAbrirTablaBD("SELECT * FROM SEmpleadosConceptos WHERE Legajo = " & Val(Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " "))) & " AND Concepto = '" & TablaConceptoActual.SelectedItems.Item(0).SubItems(1).Text & "'")
+		SubAbrirTablaBD("SELECT * FROM SEmpleadosConceptos WHERE Legajo = " & Val(Strings.Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " "))) & " AND Concepto = '" & TablaConceptoActual.SelectedItems.Item(0).SubItems(1).Text & "'")
 		If FunErrorADONET() = True Then
 			GoTo Salir
 		End If
@@ -425,11 +425,11 @@ Salir:
 		End If
 		'Abre la tabla para que se puedan modificar los datos.
 		On Error Resume Next
-		SubAbrirTablaBD("SELECT * FROM SEmpleados WHERE Legajo = " & Val(Left(CombinadaEmpleado.Text, InStr(CombinadaEmpleado.Text, "   "))) & " ORDER BY Legajo")
+		SubAbrirTablaBD("SELECT * FROM SEmpleados WHERE Legajo = " & Val(Strings.Left(CombinadaEmpleado.Text, InStr(CombinadaEmpleado.Text, "   "))) & " ORDER BY Legajo")
 		
 		' Three tables are open at the same time: the employee, that employee's concepts, and the
 		' company. One error check follows all three opens.
-		SubAbrirTablaBD2("SELECT Empleador, Orden, Legajo, Concepto, Tipo, Categoria, Valor, Multiplicador, Alternativo, Desactivado FROM SEmpleadosConceptos WHERE Legajo = " & Int(Val(Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " ")))) & " ORDER BY Orden, Concepto")
+		SubAbrirTablaBD2("SELECT Empleador, Orden, Legajo, Concepto, Tipo, Categoria, Valor, Multiplicador, Alternativo, Desactivado FROM SEmpleadosConceptos WHERE Legajo = " & Int(Val(Strings.Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " ")))) & " ORDER BY Orden, Concepto")
 		SubAbrirTablaBD3("SELECT * FROM Empresa")
 		If FunErrorADONET() = True Then
 			GoTo Salir
@@ -447,7 +447,7 @@ Salir:
 			TFila3 = TTabla3.Rows(0)
 			
 			TFila2("Empleador") = TFila3.Item("Empleador").ToString
-			TFila2("Legajo") = Val(Left(CombinadaEmpleado.Text, InStr(CombinadaEmpleado.Text, "   ")))
+			TFila2("Legajo") = Val(Strings.Left(CombinadaEmpleado.Text, InStr(CombinadaEmpleado.Text, "   ")))
 			TFila2("Orden") = TextoOrdenConcepto.Text
 			TFila2("Concepto") = TablaConceptoDisponible.SelectedItems.Item(0).SubItems(1).Text
 			' The concept type text becomes a two-letter code. Only the hour-based types keep a
@@ -513,4 +513,7 @@ Salir:
 		LanbeRen.DefInstance.BarraEstado.Panels.Item(0).Text = "Antes de salir presione aquí para salvar, en caso necesario, los datos ingresados"
 	End Sub
 
+    Private Sub TextoFechas_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextoIngreso.KeyUp, TextoEgreso.KeyUp, TextoNacimiento.KeyUp, TextoNacimientoConyuge.KeyUp, TextoNacimientoHijo.KeyUp
+        Call Operacion.SubCondicionFecha(sender, e.KeyCode)
+    End Sub
 End Class

@@ -33,7 +33,7 @@ Partial Friend Class MEmpleado
 				' name. InStr from position 2 finds the first space and Val reads the number
 				' before it, e.g. "123     Perez Juan" gives 123. With empty text InStr returns 0,
 				' Left returns "" and the query runs with Legajo = 0.
-				Call SubAbrirTablaBD3("SELECT * FROM SEmpleadosConceptos WHERE Concepto = '" & Replace(TablDisponible.SelectedItems.Item(I).SubItems(1).Text, "'", "''") & "' AND Legajo = " & Val(Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " ", CompareMethod.Binary))))
+				Call SubAbrirTablaBD3("SELECT * FROM SEmpleadosConceptos WHERE Concepto = '" & Replace(TablDisponible.SelectedItems.Item(I).SubItems(1).Text, "'", "''") & "' AND Legajo = " & Val(Strings.Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " ", CompareMethod.Binary))))
 				If FunErrorADONET() = False Then
 					' With no matching row, Rows(0) raises and Resume Next carries on, so
 					' Err.Number reports the row as missing. Only the first matching row is
@@ -53,8 +53,8 @@ Partial Friend Class MEmpleado
 				End If
 			Next I
 			' Reopens the employee and its remaining pay items so the grid shows the deletions.
-			Call SubAbrirTablaBD("SELECT * FROM SEmpleados WHERE Legajo = " & Int(Val(Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " ", CompareMethod.Binary))))) 
-			Call SubAbrirTablaBD2("SELECT * FROM SEmpleadosConceptos WHERE Legajo = " & Val(Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " ", CompareMethod.Binary))) & " ORDER BY Orden, Concepto") 
+			Call SubAbrirTablaBD("SELECT * FROM SEmpleados WHERE Legajo = " & Int(Val(Strings.Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " ", CompareMethod.Binary))))) 
+			Call SubAbrirTablaBD2("SELECT * FROM SEmpleadosConceptos WHERE Legajo = " & Val(Strings.Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " ", CompareMethod.Binary))) & " ORDER BY Orden, Concepto") 
 			Call SubActualizarGrilla()
 			On Error GoTo 0
 			
@@ -75,7 +75,7 @@ Partial Friend Class MEmpleado
 		
 		On Error Resume Next
 		
-		Call SubAbrirTablaBD("SELECT  Legajo, NombreCampo, Expresion, Valor FROM SEmpleadosCampoSIJP WHERE NombreCampo = '" & Replace(TablaCampo.SelectedItems.Item(0).SubItems(0).Text, "'", "''") & "' AND Legajo = " & Int(Val(Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " ", CompareMethod.Binary)))))
+		Call SubAbrirTablaBD("SELECT  Legajo, NombreCampo, Expresion, Valor FROM SEmpleadosCampoSIJP WHERE NombreCampo = '" & Replace(TablaCampo.SelectedItems.Item(0).SubItems(0).Text, "'", "''") & "' AND Legajo = " & Int(Val(Strings.Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " ", CompareMethod.Binary)))))
 		
 		If FunErrorADONET() Then Exit Sub
 		
@@ -482,7 +482,7 @@ Partial Friend Class MEmpleado
 			
 			' Overwrites TTabla2, which Activated filled with the pay-item catalogue, with this
 			' employee's pay items.
-			Call SubAbrirTablaBD2("SELECT  Orden, Legajo, Concepto, Tipo, Categoria, Valor, Multiplicador, Alternativo, Desactivado FROM SEmpleadosConceptos WHERE Legajo = " & Int(Val(Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " ", CompareMethod.Binary)))) & " ORDER BY Orden, Concepto")
+			Call SubAbrirTablaBD2("SELECT  Orden, Legajo, Concepto, Tipo, Categoria, Valor, Multiplicador, Alternativo, Desactivado FROM SEmpleadosConceptos WHERE Legajo = " & Int(Val(Strings.Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " ", CompareMethod.Binary)))) & " ORDER BY Orden, Concepto")
 			
 			If FunErrorADONET() Then Exit Sub
 			
@@ -517,7 +517,7 @@ Partial Friend Class MEmpleado
 			
 			On Error Resume Next
 			
-			Call SubAbrirTablaBD2("SELECT  Orden, Legajo, Concepto, Tipo, Categoria, Valor, Multiplicador, Alternativo, Desactivado FROM SEmpleadosConceptos WHERE Legajo = " & Int(Val(Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " ", CompareMethod.Binary)))) & " ORDER BY Orden, Concepto")
+			Call SubAbrirTablaBD2("SELECT  Orden, Legajo, Concepto, Tipo, Categoria, Valor, Multiplicador, Alternativo, Desactivado FROM SEmpleadosConceptos WHERE Legajo = " & Int(Val(Strings.Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " ", CompareMethod.Binary)))) & " ORDER BY Orden, Concepto")
 
 			If FunErrorADONET() Then Exit Sub
 

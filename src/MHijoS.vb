@@ -499,4 +499,7 @@ Partial Friend Class MHijoS
         Me.TablaHijo.Sort()
     End Sub
 
+    Private Sub TextoNacimientoHijo_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Call Operacion.SubCondicionFecha(TextoNacimientoHijo, e.KeyCode)
+    End Sub
 End Class

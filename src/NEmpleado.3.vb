@@ -643,4 +643,7 @@ Siguiente:
 	Private Sub CombinadaCentroCosto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CombinadaCentroCosto.SelectedIndexChanged
 		DatosNoGuardados = True
 	End Sub
+    Private Sub TextoFechas_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextoIngreso.KeyUp, TextoEgreso.KeyUp, TextoNacimiento.KeyUp, TextoNacimientoConyuge.KeyUp, TextoNacimientoHijo.KeyUp
+        Call Operacion.SubCondicionFecha(sender, e.KeyCode)
+    End Sub
 End Class

@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports VB = Microsoft.VisualBasic
 Imports Microsoft.VisualBasic.Compatibility
-Imports System.Data.OleDb
+Imports OleDb
 Friend Class NEstado
 	Inherits System.Windows.Forms.Form
 	

@@ -309,4 +309,7 @@ Friend Class NHijo
     End Sub
 
 #End Region 
+    Private Sub TextoNacimientoHijo_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Call Operacion.SubCondicionFecha(TextoNacimientoHijo, e.KeyCode)
+    End Sub
 End Class

@@ -209,4 +209,7 @@ Partial Friend Class NHijoS
         Next
         TextoNumeroHijo.Text = ""
     End Sub
+    Private Sub TextoNacimientoHijo_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Call Operacion.SubCondicionFecha(TextoNacimientoHijo, e.KeyCode)
+    End Sub
 End Class

@@ -1,5 +1,5 @@
 Imports System.Data
-Imports System.Data.OleDb
+Imports OleDb
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 
 Friend Class Portada
@@ -113,7 +113,7 @@ Friend Class Portada
 
             If Fila("DocEmpleado").ToString = 0 Then
 
-                Randomize(Timer)
+                Randomize(Microsoft.VisualBasic.DateAndTime.Timer)
 
                 Fila = TConfiguracion.Rows(0)
                 ' Gives a value from 315 to 100,000,315, e.g. Rnd 0.5 gives 5000, squared

@@ -126,5 +126,4 @@ Module Variable
 
     Public Const Numerics As String = "Numeric"
     Public Const Dates As String = "Date"
-    Public Const Strings As String = "String"
 End Module
