@@ -18,7 +18,16 @@ Friend Module JetSql
         Dim b As New SqliteConnectionStringBuilder()
         b.DataSource = DataSourcePath(jetConnectionString)
         b.FailIfMissing = True
-        Return New SqliteConnection(b.ConnectionString)
+        Dim c As New SqliteConnection(b.ConnectionString)
+        ' Jet keeps the relationships of the file: SQLite checks its FOREIGN KEY clauses only when asked.
+        AddHandler c.StateChange, Sub(s, e)
+                                      If e.CurrentState = ConnectionState.Open Then
+                                          Using p As New SqliteCommand("PRAGMA foreign_keys = ON", c)
+                                              p.ExecuteNonQuery()
+                                          End Using
+                                      End If
+                                  End Sub
+        Return c
     End Function
 
     ''' <summary>Runs work on the connection's file: a missing file and SQLite's errors come out

@@ -1,0 +1,57 @@
+-- Datos de ejemplo de la empresa raíz: categorías, centros de costos, conceptos, empleados, sus conceptos e hijos.
+INSERT INTO SCategoria VALUES ('Empresa Modelo S.A.', 'Administrativo', 'Personal administrativo'),
+  ('Empresa Modelo S.A.', 'Operario', 'Personal de depósito, por jornal'),
+  ('Empresa Modelo S.A.', 'Vendedor', 'Personal de ventas');
+INSERT INTO SCentroCosto VALUES ('Empresa Modelo S.A.', 'Administración', 'ADM', ''),
+  ('Empresa Modelo S.A.', 'Depósito', 'DEP', ''), ('Empresa Modelo S.A.', 'Ventas', 'VTA', '');
+INSERT INTO SConceptos VALUES
+  ('Empresa Modelo S.A.', 'Jornal', 2, 'FM', 'Operario', '68', '22', 0, 0, 'Días trabajados por jornal diario'),
+  ('Empresa Modelo S.A.', 'Horas extras 50%', 3, 'FH', 'Operario', '12,75', '', 0, 0, 'Valor hora con recargo del 50%'),
+  ('Empresa Modelo S.A.', 'Antigüedad', 4, 'FF', 'Sin Categoría', '"FFijo:Sueldo básico"*"Antigüedad"/100', '', 0, 0, '1% del básico por año'),
+  ('Empresa Modelo S.A.', 'Asignación por hijo', 5, 'FA', 'Sin Categoría', '60', '', 0, 0, 'Por cada hijo'),
+  ('Empresa Modelo S.A.', 'Jubilación', 10, 'FD', 'Sin Categoría', '"TotalBruto"*0,11', '', 0, 1, 'Aporte 11%'),
+  ('Empresa Modelo S.A.', 'Ley 19032', 11, 'FD', 'Sin Categoría', '"TotalBruto"*0,03', '', 0, 1, 'Aporte INSSJP 3%'),
+  ('Empresa Modelo S.A.', 'Obra social', 12, 'FD', 'Sin Categoría', '"TotalBruto"*0,03', '', 0, 1, 'Aporte 3%');
+INSERT INTO SEmpleados VALUES
+  ('Empresa Modelo S.A.', 1, 1, 'Gómez', 'María Laura', 'DNI', 25123456, 'Administración', 'Mañana',
+   'Av. Rivadavia 5678 3º B', 'C.A.B.A.', 1406, 'Ciudad Autónoma de Buenos Aires', '4555-1234', 'mlgomez@example.com',
+   '1976-07-15 00:00:00', 'Argentina', 'Casado/a', '2001-03-01 00:00:00', NULL, 'Administrativo', 'Administrativa',
+   'MEN', 'Sueldo básico', 'FAECYS', 'OSECAC', 'Pérez Martín', 'DNI', 24987654, '1975-02-03 00:00:00', 'Argentina',
+   'PRI', 'Consolidar', '27-25123456-1', '01 - Activo', '01 - Servicios comunes mayor de 18 años',
+   '049 - Actividades no clasificadas', 'Capital Federal - 00', '008 - A tiempo completo indeterminado/trabajo permanente',
+   '126205 - Obra Social de los Empleados de Comercio y Actividades Civiles (OSECAC)', 'Administración', ''),
+  ('Empresa Modelo S.A.', 2, 2, 'Fernández', 'Jorge Alberto', 'DNI', 28456789, 'Depósito', 'Intermedio',
+   'Mitre 950', 'Avellaneda', 1870, 'Buenos Aires', '4201-5678', '',
+   '1980-11-02 00:00:00', 'Argentina', 'Casado/a', '2003-08-04 00:00:00', NULL, 'Operario', 'Operario de depósito',
+   'JOR', 'Jornal', 'FAECYS', 'OSECAC', 'López Carolina', 'DNI', 29876543, '1981-06-10 00:00:00', 'Argentina',
+   'EST', '', '20-28456789-8', '01 - Activo', '01 - Servicios comunes mayor de 18 años',
+   '049 - Actividades no clasificadas', 'Capital Federal - 00', '008 - A tiempo completo indeterminado/trabajo permanente',
+   '126205 - Obra Social de los Empleados de Comercio y Actividades Civiles (OSECAC)', 'Depósito', ''),
+  ('Empresa Modelo S.A.', 3, 3, 'Rodríguez', 'Ana', 'DNI', 32654321, 'Ventas', 'Tarde',
+   'Hipólito Yrigoyen 4321', 'Lanús', 1824, 'Buenos Aires', '4240-9876', 'arodriguez@example.com',
+   '1986-04-20 00:00:00', 'Argentina', 'Soltero/a', '2004-10-01 00:00:00', NULL, 'Vendedor', 'Vendedora',
+   'MEN', 'Sueldo básico', 'FAECYS', 'OSECAC', '', '', 0, NULL, '',
+   'EST', '', '27-32654321-2', '01 - Activo', '01 - Servicios comunes mayor de 18 años',
+   '049 - Actividades no clasificadas', 'Capital Federal - 00', '008 - A tiempo completo indeterminado/trabajo permanente',
+   '126205 - Obra Social de los Empleados de Comercio y Actividades Civiles (OSECAC)', 'Ventas', '');
+INSERT INTO SEmpleadosConceptos VALUES
+  ('Empresa Modelo S.A.', 1, 1, 'Sueldo básico', 'Sin Categoría', 'FF', '1500', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 1, 4, 'Antigüedad', 'Sin Categoría', 'FF', '"FFijo:Sueldo básico"*"Antigüedad"/100', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 1, 5, 'Asignación por hijo', 'Sin Categoría', 'FA', '60*2', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 1, 10, 'Jubilación', 'Sin Categoría', 'FD', '"TotalBruto"*0,11', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 1, 11, 'Ley 19032', 'Sin Categoría', 'FD', '"TotalBruto"*0,03', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 1, 12, 'Obra social', 'Sin Categoría', 'FD', '"TotalBruto"*0,03', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 2, 2, 'Jornal', 'Operario', 'FM', '68', '22', 0, 0),
+  ('Empresa Modelo S.A.', 2, 3, 'Horas extras 50%', 'Operario', 'FH', '12,75', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 2, 5, 'Asignación por hijo', 'Sin Categoría', 'FA', '60', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 2, 10, 'Jubilación', 'Sin Categoría', 'FD', '"TotalBruto"*0,11', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 2, 11, 'Ley 19032', 'Sin Categoría', 'FD', '"TotalBruto"*0,03', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 2, 12, 'Obra social', 'Sin Categoría', 'FD', '"TotalBruto"*0,03', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 3, 1, 'Sueldo básico', 'Sin Categoría', 'FF', '1200', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 3, 4, 'Antigüedad', 'Sin Categoría', 'FF', '"FFijo:Sueldo básico"*"Antigüedad"/100', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 3, 10, 'Jubilación', 'Sin Categoría', 'FD', '"TotalBruto"*0,11', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 3, 11, 'Ley 19032', 'Sin Categoría', 'FD', '"TotalBruto"*0,03', NULL, 0, 0),
+  ('Empresa Modelo S.A.', 3, 12, 'Obra social', 'Sin Categoría', 'FD', '"TotalBruto"*0,03', NULL, 0, 0);
+INSERT INTO SHijos VALUES ('Empresa Modelo S.A.', 1, 'Pérez Lucas', 'DNI', '43567890', '2003-05-10 00:00:00', ''),
+  ('Empresa Modelo S.A.', 1, 'Pérez Sofía', 'DNI', '46789012', '2005-09-22 00:00:00', ''),
+  ('Empresa Modelo S.A.', 2, 'Fernández Tomás', 'DNI', '44321098', '2004-02-15 00:00:00', '');
