@@ -18,16 +18,7 @@ Friend Module JetSql
         Dim b As New SqliteConnectionStringBuilder()
         b.DataSource = DataSourcePath(jetConnectionString)
         b.FailIfMissing = True
-        Dim c As New SqliteConnection(b.ConnectionString)
-        ' Jet keeps the relationships of the file: SQLite checks its FOREIGN KEY clauses only when asked.
-        AddHandler c.StateChange, Sub(s, e)
-                                      If e.CurrentState = ConnectionState.Open Then
-                                          Using p As New SqliteCommand("PRAGMA foreign_keys = ON", c)
-                                              p.ExecuteNonQuery()
-                                          End Using
-                                      End If
-                                  End Sub
-        Return c
+        Return New SqliteConnection(b.ConnectionString)
     End Function
 
     ''' <summary>Runs work on the connection's file: a missing file and SQLite's errors come out
@@ -35,10 +26,20 @@ Friend Module JetSql
     Friend Function Guard(Of T)(connection As IDbConnection, work As Func(Of T)) As T
         Dim file = New SqliteConnectionStringBuilder(connection.ConnectionString).DataSource
         If Not IO.File.Exists(file) Then Throw New OleDb.OleDbException("Could not find file '" & file & "'.")
+        Dim opened = connection.State = ConnectionState.Closed
         Try
+            If opened Then
+                connection.Open()
+                ' Jet keeps the file's relationships: SQLite checks its FOREIGN KEY clauses only when asked.
+                Using p As New SqliteCommand("PRAGMA foreign_keys = ON", DirectCast(connection, SqliteConnection))
+                    p.ExecuteNonQuery()
+                End Using
+            End If
             Return work()
         Catch ex As SqliteException
             Throw New OleDb.OleDbException(ex.Message.Replace(vbCrLf, ": ").Replace(vbLf, ": "), ex)
+        Finally
+            If opened Then connection.Close()
         End Try
     End Function
 
