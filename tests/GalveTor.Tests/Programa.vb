@@ -30,8 +30,25 @@ Public Module Programa
         For Each Archivo In IO.Directory.GetFiles(Salida)
             If {".ico", ".jpg", ".txt"}.Contains(IO.Path.GetExtension(Archivo)) Then IO.File.Copy(Archivo, IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(Archivo)), True)
         Next
+        ' Otras corridas de pruebas comparten Ruta.txt: se escribe y se lee bajo un bloqueo.
+        Dim Bloqueo As IO.FileStream = Nothing
+        Do While Bloqueo Is Nothing
+            Try
+                Bloqueo = New IO.FileStream(IO.Path.Combine(IO.Path.GetTempPath(), "galvetor-ruta.lock"), IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite, IO.FileShare.None)
+            Catch ex As IO.IOException
+                Threading.Thread.Sleep(100)
+            End Try
+        Loop
         IO.File.WriteAllText(IO.Path.Combine(Application.StartupPath, "Ruta.txt"), """" & Carpeta & """")
         Mensajes.Clear() : Errores.Clear() : Respuestas.Clear()
+        Try
+            Arrancar()
+        Finally
+            Bloqueo.Dispose()
+        End Try
+    End Sub
+
+    Private Sub Arrancar()
         If Hilo Is Nothing Then
             Dim Listo As New Threading.ManualResetEvent(False)
             Hilo = New Threading.Thread(Sub()
