@@ -88,8 +88,10 @@ Public Class MCentroCosto
         ' From here a failing statement is skipped and leaves Err set; the Err.Number checks below
         ' decide whether to report success.
         On Error Resume Next
-        ' Apostrophes are doubled so a name like O'Neil becomes 'O''Neil' inside the literal.
-        Operacion.SubAbrirTablaBD("SELECT * FROM SCentroCosto " & "WHERE CentroCosto = '" & Replace(CombinadaSeleccion.Text, "'", "''") & "'")
+        ' Apostrophes are doubled so a name like O'Neil becomes 'O''Neil' inside the literal. The row
+        ' is the centre shown in the text boxes (CentroSeleccionado): when the save is offered on
+        ' choosing another centre, the list already names the new one.
+        Operacion.SubAbrirTablaBD("SELECT * FROM SCentroCosto " & "WHERE CentroCosto = '" & Replace(CentroSeleccionado, "'", "''") & "'")
 
         Dim FilaMaestra As System.Data.DataRow = TTabla.Rows(0)
 
