@@ -1,0 +1,125 @@
+Imports System.Windows.Forms
+Imports System.Reflection
+
+Public Class SicossTests
+    Private Shared ReadOnly Menu As Func(Of Integer, MenuItem) = Function(i) LanbeRen.DefInstance.MainMenu1.MenuItems(2).MenuItems(9).MenuItems(i)
+
+    Private Shared Sub Evento(ByVal Control As Control, ByVal Metodo As String, ByVal Argumento As EventArgs)
+        GetType(Control).GetMethod(Metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {Argumento})
+    End Sub
+
+    ''' <summary>
+    ''' Acción sobre el editor de fórmulas ya abierto, fuera del turno que lo encontró (así se
+    ''' responden sus mensajes). EFormula.DefInstance sigue vivo al cerrarse: se le quita la marca
+    ''' de respondido para la próxima vez.
+    ''' </summary>
+    Private Shared Sub EnEditor(ByVal Accion As Action(Of EFormula))
+        Responder(New Action(Of Form)(Sub(f) f.BeginInvoke(New Action(Sub()
+                                                                            Accion(CType(f, EFormula))
+                                                                            f.Tag = Nothing
+                                                                        End Sub))))
+    End Sub
+
+    Private Shared Function Filas(ByVal Sql As String) As Object()
+        Return Consultar("director.mdb", Sql).Rows.Cast(Of DataRow).SelectMany(Function(r) r.ItemArray).ToArray()
+    End Function
+
+    ' Campo alfanumérico nuevo (enlazado a los tres empleados) y, en el Maestro, el valor de un
+    ' empleado y el nombre del campo cambiados, el listado y el campo eliminado.
+    <Fact>
+    Public Sub NuevoCampoYMaestro()
+        Programa.Iniciar()
+        Ejecutar(Sub()
+                     Menu(0).PerformClick()
+                     Dim N = NCampoSIJP.DefInstance
+                     N.TextoNombre.Text = "Convenio"
+                     N.OpcionAlfanumerico.Checked = True
+                     N.TextoValorAlfanumerico.Text = "130/75"
+                     N.BotonRegistrar.PerformClick()
+                 End Sub)
+        Assert.Equal({"El campo ha sido registrado con éxito.", "El campo fue enlazado a todos los empleados."}, Mensajes)
+        Assert.Equal({"Empresa Modelo S.A.", "V", "A", "130/75"}, Filas("SELECT Empleador, Tipo, Expresion, Valor FROM SCampoSIJP WHERE NombreCampo = 'Convenio'"))
+        Assert.Equal({1L, "A", "130/75", 2L, "A", "130/75", 3L, "A", "130/75"}, Filas("SELECT Legajo, Expresion, Valor FROM SEmpleadosCampoSIJP WHERE NombreCampo = 'Convenio' ORDER BY Legajo"))
+
+        Mensajes.Clear()
+        Dim M As MACampoSIJP = Nothing
+        Ejecutar(Sub()
+                     Menu(1).PerformClick()
+                     M = MACampoSIJP.DefInstance
+                     M.CombinadaCampo.SelectedItem = "Convenio"
+                     Assert.Equal({" 1  Gómez María Laura", " 2  Fernández Jorge Alberto", " 3  Rodríguez Ana"}, M.TablaCampo.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                     M.TablaCampo.Items(1).Selected = True
+                     Assert.Equal("130/75", M.TextoValorAlfanumerico.Text)
+                     M.TextoValorAlfanumerico.Text = "244/75"
+                     M.TextoNombreCampo.Text = "Convenio colectivo"
+                     M.BotonModificar.PerformClick()
+                     M.CombinadaCampo.SelectedItem = "Convenio colectivo"
+                     Assert.Equal({"130/75", "244/75", "130/75"}, M.TablaCampo.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
+                     M.CheckPrevisualizar.Checked = True
+                 End Sub)
+        Assert.Equal({"Los datos se modificaron con éxito."}, Mensajes)
+        CategoriaTests.VerPaginas(M.PrintDocumento, Sub() M.BotonListado.PerformClick())
+        Ejecutar(Sub()
+                     Responder(DialogResult.Yes)
+                     M.BotonEliminar.PerformClick()
+                 End Sub)
+        Assert.Contains("¿Desea eliminar el campo CONVENIO COLECTIVO en forma permanente?", Mensajes)
+        Assert.Empty(Filas("SELECT * FROM SCampoSIJP WHERE Tipo = 'V'"))
+        Assert.Empty(Filas("SELECT * FROM SEmpleadosCampoSIJP"))
+    End Sub
+    ' Campo numérico: su valor solo entra por el editor de fórmulas, que lista los conceptos por
+    ' tipo, inserta #SI y un concepto con doble clic, filtra lo tecleado, valida al Aceptar y
+    ' devuelve la fórmula; una fórmula inválida lo deja abierto y Cancelar no cambia nada.
+    <Fact>
+    Public Sub CampoNumericoConEditorDeFormulas()
+        Programa.Iniciar()
+        Dim N As NCampoSIJP = Nothing
+        Ejecutar(Sub()
+                     Menu(0).PerformClick()
+                     N = NCampoSIJP.DefInstance
+                     N.TextoNombre.Text = "Adicional"
+                     N.OpcionNumerico.Checked = True
+                     Evento(N.TextoValorNumerico, "OnKeyPress", New KeyPressEventArgs("5"c))
+                 End Sub)
+        Assert.Equal({"Para modificar este valor, presione el botón correspondiente para editar la ecuación."}, Mensajes)
+
+        Dim Lista As String() = Nothing, Insertado As String = Nothing
+        EnEditor(Sub(E)
+                     Lista = E.ListaConcepto.Items.Cast(Of String).ToArray()
+                     E.ListaFuncion.SelectedItem = "#SI[  ;  ;  ]"
+                     Evento(E.ListaFuncion, "OnDoubleClick", EventArgs.Empty)
+                     E.TextoExpresionFormula.SelectionStart = 4
+                     E.ListaConcepto.SelectedItem = "FFijo:Sueldo básico"
+                     Evento(E.ListaConcepto, "OnDoubleClick", EventArgs.Empty)
+                     Insertado = E.TextoExpresionFormula.Text
+                     Evento(E.TextoExpresionFormula, "OnKeyPress", New KeyPressEventArgs("x"c))
+                     E.TextoExpresionFormula.Text &= ">1000;10;5]"
+                     E.BotonAceptar.PerformClick()
+                 End Sub)
+        Mensajes.Clear()
+        Ejecutar(Sub() N.BotonFormula.PerformClick())
+        Assert.Contains("FFijo:Sueldo básico", Lista)
+        Assert.Contains("FMHorario:MultiJornal", Lista)
+        Assert.Contains("FDeductivo:Jubilación", Lista)
+        Assert.Equal("#SI[""FFijo:Sueldo básico""", Insertado)
+        Assert.StartsWith("Recuerde que al introducir la función #SI", Mensajes(1))
+        Assert.StartsWith("Recuerde que los caracteres permitidos son los numéricos", Mensajes(2))
+        Assert.Equal("#SI[""FFijo:Sueldo básico"">1000;10;5]", N.TextoValorNumerico.Text)
+
+        EnEditor(Sub(E)
+                     E.TextoExpresionFormula.Text = "#SI[5;1;2]"
+                     E.BotonAceptar.PerformClick()
+                     Insertado = If(E.Visible, "abierto", "cerrado")
+                     E.BotonCancelar.PerformClick()
+                 End Sub)
+        Mensajes.Clear()
+        Ejecutar(Sub()
+                     N.BotonFormula.PerformClick()
+                     N.BotonRegistrar.PerformClick()
+                 End Sub)
+        Assert.Equal("abierto", Insertado)
+        Assert.Equal({"Editor de fórmulas", "No existen Operadores de Comparación en la expresión condicional o es nula", "El campo ha sido registrado con éxito.", "El campo fue enlazado a todos los empleados."}, Mensajes.Where(Function(m) Not m.StartsWith("Recuerde")))
+        Assert.Equal({"N", "#SI[""FFijo:Sueldo básico"">1000;10;5]"}, Filas("SELECT Expresion, Valor FROM SCampoSIJP WHERE NombreCampo = 'Adicional'"))
+        Assert.Equal(3, Filas("SELECT Legajo FROM SEmpleadosCampoSIJP WHERE NombreCampo = 'Adicional' AND Expresion = 'N'").Length)
+    End Sub
+End Class
