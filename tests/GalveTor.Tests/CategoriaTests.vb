@@ -27,6 +27,7 @@ Public Class CategoriaTests
                      Assert.Equal("Cartelería", C.TextoObservacion.Text)
                      C.BotonCImpresion.PerformClick()
                  End Sub)
+        Assert.Equal("Page Setup", Mensajes.Last())
         VerPaginas(C.PrintDocumento, Sub()
                                          C.CheckPrevisualizar.Checked = True
                                          C.BotonListado.PerformClick()

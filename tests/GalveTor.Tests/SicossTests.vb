@@ -67,6 +67,61 @@ Public Class SicossTests
         Assert.Empty(Filas("SELECT * FROM SCampoSIJP WHERE Tipo = 'V'"))
         Assert.Empty(Filas("SELECT * FROM SEmpleadosCampoSIJP"))
     End Sub
+    ' Estructura: la grilla por Inicio; Inicio, Largo y valor genérico de un campo variable,
+    ' trasladado a los empleados; el listado; y "Verificar y Salir" con sus tres controles.
+    <Fact>
+    Public Sub EstructuraDelArchivo()
+        Programa.Iniciar()
+        Dim E As EDatosSIJP = Nothing
+        Dim Elegir = Sub(Campo As String) E.TablaDato.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(2).Text = Campo).Selected = True
+        Dim Cambiar = Sub(Campo As String, Largo As String)
+                          Elegir(Campo)
+                          E.TextoLargo.Text = Largo
+                          E.BotonModificar.PerformClick()
+                      End Sub
+        Ejecutar(Sub()
+                     Menu(0).PerformClick()
+                     NCampoSIJP.DefInstance.TextoNombre.Text = "Convenio"
+                     NCampoSIJP.DefInstance.TextoValorAlfanumerico.Text = "130/75"
+                     NCampoSIJP.DefInstance.BotonRegistrar.PerformClick()
+                     Menu(3).PerformClick()
+                     E = EDatosSIJP.DefInstance
+                     Assert.Equal({"Variable|Alfa numérico|Convenio|||130/75", "Fijo|Alfa numérico|CUIL|1|11|No aplicable", "Fijo|Alfa numérico|Apellido y Nombre|12|30|No aplicable"},
+                                  E.TablaDato.Items.Cast(Of ListViewItem).Take(3).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))))
+                     Elegir("Convenio")
+                     Assert.Equal("130/75", E.TextoValorAlfanumerico.Text)
+                     E.TextoInicio.Text = "63"
+                     E.TextoLargo.Text = "5"
+                     E.TextoValorAlfanumerico.Text = "244/75"
+                     Mensajes.Clear()
+                     Responder(DialogResult.OK, DialogResult.Yes)
+                     E.BotonModificar.PerformClick()
+                     E.CheckPrevisualizar.Checked = True
+                 End Sub)
+        Assert.Equal({"El campo se modificó con éxito.", "El campo se modificó con éxito. ¿Desea trasladar el valor de Expresión genérica a todos los empleados?"}, Mensajes)
+        Assert.Equal({63L, 5L, "244/75"}, Filas("SELECT Inicio, Largo, Valor FROM SCampoSIJP WHERE NombreCampo = 'Convenio'"))
+        Assert.Equal({"244/75", "244/75", "244/75"}, Filas("SELECT Valor FROM SEmpleadosCampoSIJP ORDER BY Legajo"))
+        CategoriaTests.VerPaginas(E.PrintDocumento, Sub() E.BotonListado.PerformClick())
+
+        Mensajes.Clear()
+        Ejecutar(Sub()
+                     Cambiar("CUIL", "10")
+                     Cambiar("Cónyuge", "2")
+                     Responder(DialogResult.No, DialogResult.No, DialogResult.Yes)
+                     E.BotonSalir.PerformClick()
+                     Assert.False(E.IsDisposed)
+                     Cambiar("CUIL", "11")
+                     Cambiar("Cónyuge", "1")
+                     E.BotonSalir.PerformClick()
+                     Assert.True(E.IsDisposed)
+                 End Sub)
+        Assert.Equal({"El campo se modificó con éxito.", "El campo se modificó con éxito.",
+                      "En el campo CUIL el largo es necesario que sea 11 en vez de 10. En esta situación no será posible realizar la exportación. ¿Desea anular la salida de la ventana para solucionar el problema?",
+                      "Entre los campos CUIL y APELLIDO Y NOMBRE existe un error de datos entre Largo e Inicio. En esta situación no será posible realizar la exportación. ¿Desea anular la salida de la ventana para solucionar el problema?",
+                      "En el campo CONYUGE el largo es necesario que sea 1 en vez de 2. En esta situación no será posible realizar la exportación. ¿Desea anular la salida de la ventana para solucionar el problema?",
+                      "El campo se modificó con éxito.", "El campo se modificó con éxito."}, Mensajes)
+    End Sub
+
     ' Campo numérico: su valor solo entra por el editor de fórmulas, que lista los conceptos por
     ' tipo, inserta #SI y un concepto con doble clic, filtra lo tecleado, valida al Aceptar y
     ' devuelve la fórmula; una fórmula inválida lo deja abierto y Cancelar no cambia nada.
