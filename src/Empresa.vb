@@ -129,10 +129,10 @@ Friend Class Empresa
         MkDir(Ruta & "\" & ConfiguracionFila("DirectorioContador").ToString)
         Dim Rutatotal As String
         Rutatotal = Ruta & "\" & ConfiguracionFila("DirectorioContador").ToString & "\"
-        ' The copies are named Director.mdb and Sueldos.mdb because SubAbrirTablaBDLocal,
+        ' The copies are named director.mdb and sueldos.mdb because SubAbrirTablaBDLocal,
         ' SubAbrirSueldoBDLocal and the delete code open and remove files by those names.
-        FileCopy(Ruta & "\Direct.mdb", Rutatotal & "Director.mdb")
-        FileCopy(Ruta & "\Sueld.mdb", Rutatotal & "Sueldos.mdb")
+        FileCopy(Ruta & "\Direct.mdb", Rutatotal & "director.mdb")
+        FileCopy(Ruta & "\Sueld.mdb", Rutatotal & "sueldos.mdb")
         If Err.Number <> 0 Then
             MsgBox("La creación de directorios y archivos no es posible.   Error : " & Err.Description, MsgBoxStyle.Critical)
             LanbeRen.DefInstance.Cursor = Cursors.Default
@@ -330,18 +330,18 @@ Friend Class Empresa
             Exit Sub
         End If
         ' Directorio was set on selection as "\n\", so with folder 8 the file is Ruta &
-        ' "\8\Director.mdb".
+        ' "\8\director.mdb".
         EliminacionEmpresa = Ruta & Directorio
-        ' Director.mdb is removed first; if that fails nothing has changed yet, so the operation
+        ' director.mdb is removed first; if that fails nothing has changed yet, so the operation
         ' stops with the company still registered.
-        Kill(EliminacionEmpresa & "Director.mdb")
+        Kill(EliminacionEmpresa & "director.mdb")
         If Err.Number <> 0 Then
             MsgBox("No es posible eliminar la base de datos, ya que posiblemente este en uso." & vbCrLf & "Para poder realizar esta operación, cierre LanbeRen 2010, vuelva a ingresar al programa, y en primer lugar ejecute esta operación.", MsgBoxStyle.Critical)
             On Error GoTo 0
             Exit Sub
         End If
-        Kill(EliminacionEmpresa & "Sueldos.mdb")
-        ' Only error 70, permission denied, on Sueldos.mdb leads to unregistering here; other
+        Kill(EliminacionEmpresa & "sueldos.mdb")
+        ' Only error 70, permission denied, on sueldos.mdb leads to unregistering here; other
         ' error numbers carry on to the next deletions.
         If Err.Number = 70 Then
             MsgBox("No es posible eliminar la base de datos, ya que posiblemente este en uso." & vbCrLf & "De todas maneras, la empresa será desregistrada, pero debe ser eliminada del disco duro manualmente por el usuario.", MsgBoxStyle.Critical)

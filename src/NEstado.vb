@@ -178,7 +178,7 @@ Friend Class NEstado
 				Operacion = "open"
 				Mensaje = "mailto:" & EtiquetaEmail.Text & "?subject=Activar empleador LanbeRen® 2010&body=Código estado " & FnCalculoCodigo(TEmpleador, TPrograma) & " - Empleador : " & CombinadaEmpleador.Text
 				Archivo = Nothing
-				ShellExecute(Handle.ToInt32, Operacion, Mensaje, Nothing, Archivo, SW_SHOW)
+				ShellExecute(Handle.ToInt32, Operacion, Mensaje, "", "", SW_SHOW)
 			Catch exError As Exception 
 				MsgBox("No es posible generar el correo electrónico, deberá hacerlo manualmente." & vbNewLine & " Error : " & exError.Message, 16)
 			End Try 

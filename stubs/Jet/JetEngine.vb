@@ -12,7 +12,6 @@ Namespace JRO
             If IO.File.Exists(destination) Then Throw New OleDb.OleDbException("Database already exists: " & destination)
             Using source = JetSql.Connection(SourceConnection)
                 JetSql.Guard(source, Function()
-                                         source.Open()
                                          Using command = source.CreateCommand()
                                              command.CommandText = "VACUUM INTO '" & destination.Replace("'", "''") & "'"
                                              Return command.ExecuteNonQuery()

@@ -130,7 +130,8 @@ Public Module Programa
                 If Dialogo.GetType().Name <> "MessageBoxForm" OrElse Botones.Count = 0 Then
                     Dialogo.Close()
                 ElseIf TypeOf Respuesta Is DialogResult Then
-                    Botones.First(Function(b) b.DialogResult = CType(Respuesta, DialogResult)).PerformClick()
+                    ' Mono deja sin DialogResult el botón Sí (y da Cancel al No): se busca también por el texto.
+                    Botones.First(Function(b) b.Text = Respuesta.ToString() OrElse b.DialogResult = CType(Respuesta, DialogResult)).PerformClick()
                 Else
                     Botones.First().PerformClick()
                 End If
