@@ -31,10 +31,12 @@ Public Module Programa
             If {".ico", ".jpg", ".txt"}.Contains(IO.Path.GetExtension(Archivo)) Then IO.File.Copy(Archivo, IO.Path.Combine(Application.StartupPath, IO.Path.GetFileName(Archivo)), True)
         Next
         ' Otras corridas de pruebas comparten Ruta.txt: se escribe y se lee bajo un bloqueo.
-        Dim Bloqueo As IO.FileStream = Nothing
-        Do While Bloqueo Is Nothing
+        Dim Bloqueo As String = IO.Path.Combine(IO.Path.GetTempPath(), "galvetor-ruta.lock")
+        Do
             Try
-                Bloqueo = New IO.FileStream(IO.Path.Combine(IO.Path.GetTempPath(), "galvetor-ruta.lock"), IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite, IO.FileShare.None)
+                If IO.File.Exists(Bloqueo) AndAlso IO.File.GetCreationTime(Bloqueo) < Date.Now.AddMinutes(-2) Then IO.File.Delete(Bloqueo)
+                IO.File.Open(Bloqueo, IO.FileMode.CreateNew).Dispose()
+                Exit Do
             Catch ex As IO.IOException
                 Threading.Thread.Sleep(100)
             End Try
@@ -44,7 +46,7 @@ Public Module Programa
         Try
             Arrancar()
         Finally
-            Bloqueo.Dispose()
+            IO.File.Delete(Bloqueo)
         End Try
     End Sub
 
