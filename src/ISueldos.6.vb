@@ -15,11 +15,11 @@ Partial Friend Class ISueldos
 		' one runs. Err is checked only once, after both queries, so a failure in either query
 		' blanks the totals and leaves the item list empty.
 		On Error Resume Next
-		' The employee number is the first four characters of the list text, read with Val: "0123
-		' Perez" gives 123, and non-numeric text gives 0. Doubling quotes keeps the payroll name a
+		' The employee number is the list text up to its first space, read with Val: "12345  Perez"
+		' gives 12345, and non-numeric text gives 0. Doubling quotes keeps the payroll name a
 		' single SQL string literal.
-		Call SubAbrirTablaBDSueldo("SELECT NombreSueldo, Legajo, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE NombreSueldo = '" & Replace(ListaSueldo.Text, "'", "''") & "' AND Legajo = " & Val(VB.Left(ListaEmpleado.Text, 4)))
-		Call SubAbrirTablaBDSueldo2("SELECT NombreSueldo, Legajo, Orden, Concepto, Tipo, Resultado, Multiplicador FROM Parcial WHERE NombreSueldo = '" & Replace(ListaSueldo.Text, "'", "''") & "' AND Legajo = " & Val(VB.Left(ListaEmpleado.Text, 4)) & " ORDER BY Orden, Concepto")
+		Call SubAbrirTablaBDSueldo("SELECT NombreSueldo, Legajo, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE NombreSueldo = '" & Replace(ListaSueldo.Text, "'", "''") & "' AND Legajo = " & Val(VB.Left(ListaEmpleado.Text, InStr(ListaEmpleado.Text, " "))))
+		Call SubAbrirTablaBDSueldo2("SELECT NombreSueldo, Legajo, Orden, Concepto, Tipo, Resultado, Multiplicador FROM Parcial WHERE NombreSueldo = '" & Replace(ListaSueldo.Text, "'", "''") & "' AND Legajo = " & Val(VB.Left(ListaEmpleado.Text, InStr(ListaEmpleado.Text, " "))) & " ORDER BY Orden, Concepto")
 		If Err.Number Then
 			MsgBox("No es posible abrir la base de datos.   Error : " & Err.Description, MsgBoxStyle.Critical)
 			LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.Default
