@@ -153,26 +153,26 @@ Partial Friend Class ISueldos
                     ' line at 140. They are drawn before the text so the text lands on top. Unlike
                     ' the logo, a missing FondoRecibo.jpg is not caught and raises an exception
                     ' out of this handler.
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 42, 109, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 58, 189, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 74, 209, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 89, 94, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 42, 109, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 58, 189, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 74, 209, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 89, 94, 15)
 
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 361, 58, 190, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 361, 74, 190, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 351, 89, 79, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 361, 58, 190, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 361, 74, 190, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 351, 89, 79, 15)
 
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 104, 84, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 120, 94, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 136, 79, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 152, 159, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 104, 84, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 120, 94, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 136, 79, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 152, 159, 15)
 
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 170, 104, 89, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 226, 120, 104, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 531, 120, 69, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 170, 104, 89, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 226, 120, 104, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 531, 120, 69, 15)
 
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 301, 136, 89, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 581, 136, 79, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 301, 136, 89, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 581, 136, 79, 15)
 
                     'logo en blanco y negro
                     On Error Resume Next
@@ -321,26 +321,26 @@ Partial Friend Class ISueldos
 
                     e.Graphics.DrawLine(Pens.LightGreen, 190, 151, 190, 167)
 
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 42, 109, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 58, 189, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 74, 209, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 89, 94, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 42, 109, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 58, 189, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 74, 209, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 89, 94, 15)
 
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 361, 58, 190, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 361, 74, 190, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 351, 89, 79, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 361, 58, 190, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 361, 74, 190, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 351, 89, 79, 15)
 
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 104, 84, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 120, 94, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 136, 79, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 152, 159, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 104, 84, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 120, 94, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 136, 79, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 152, 159, 15)
 
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 170, 104, 89, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 226, 120, 104, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 531, 120, 69, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 170, 104, 89, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 226, 120, 104, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 531, 120, 69, 15)
 
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 301, 136, 89, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 581, 136, 79, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 301, 136, 89, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 581, 136, 79, 15)
 
                     'logo en blanco y negro
                     On Error Resume Next
@@ -408,26 +408,26 @@ Partial Friend Class ISueldos
 
                     e.Graphics.DrawLine(Pens.LightGreen, 190, 151 + Sumar, 190, 167 + Sumar)
 
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 42 + Sumar, 109, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 58 + Sumar, 189, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 74 + Sumar, 209, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 90 + Sumar, 94, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 42 + Sumar, 109, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 58 + Sumar, 189, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 74 + Sumar, 209, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 90 + Sumar, 94, 15)
 
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 361, 58 + Sumar, 190, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 361, 74 + Sumar, 190, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 351, 89 + Sumar, 79, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 361, 58 + Sumar, 190, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 361, 74 + Sumar, 190, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 351, 89 + Sumar, 79, 15)
 
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 104 + Sumar, 84, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 120 + Sumar, 94, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 136 + Sumar, 79, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 31, 152 + Sumar, 159, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 104 + Sumar, 84, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 120 + Sumar, 94, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 136 + Sumar, 79, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 31, 152 + Sumar, 159, 15)
 
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 170, 104 + Sumar, 89, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 226, 120 + Sumar, 104, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 531, 120 + Sumar, 69, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 170, 104 + Sumar, 89, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 226, 120 + Sumar, 104, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 531, 120 + Sumar, 69, 15)
 
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 301, 136 + Sumar, 89, 15)
-                    e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\FondoRecibo.jpg"), 581, 136 + Sumar, 79, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 301, 136 + Sumar, 89, 15)
+                    e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "FondoRecibo.jpg")), 581, 136 + Sumar, 79, 15)
 
                     'logo en blanco y negro
                     On Error Resume Next
