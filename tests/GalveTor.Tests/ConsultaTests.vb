@@ -1,0 +1,163 @@
+Imports System.Windows.Forms
+Imports System.Reflection
+
+''' <summary>
+''' Administración > Consulta/Impresión de sueldos, abierta desde el menú tras la clave, sobre la
+''' liquidación modelo y sobre una liquidación de prueba armada en la copia de los datos.
+''' </summary>
+Public Class ConsultaTests
+    Private Const Modelo As String = "1º ENERO 2006"
+    Private Const Prueba As String = "PRUEBA MARZO 2024"
+
+    ''' <summary>
+    ''' Actúa sobre el diálogo después del tic que lo encontró, así los diálogos que abra también se
+    ''' responden. Cerrado, el diálogo pierde su marca de respondido: las ventanas DefInstance se
+    ''' ocultan y vuelven a mostrarse.
+    ''' </summary>
+    Private Shared Function Luego(Of T As Form)(ByVal Accion As Action(Of T)) As Action(Of Form)
+        Return Sub(f) f.BeginInvoke(New Action(Sub()
+                                                   Accion(CType(f, T))
+                                                   If Not f.Visible Then f.Tag = Nothing
+                                               End Sub))
+    End Function
+
+    ''' <summary>Cierra un mensaje con la respuesta dada (los botones de los mensajes de Mono no llevan DialogResult).</summary>
+    Private Shared Function Boton(ByVal Respuesta As DialogResult) As Action(Of Form)
+        Return Sub(f) f.DialogResult = Respuesta
+    End Function
+
+    ''' <summary>Teclea la clave con los botones de dígitos y acepta; si la ventana sigue abierta, la cancela.</summary>
+    Private Shared Function Clave(ByVal Digitos As String) As Action(Of Form)
+        Return Luego(Of IClave)(Sub(c)
+                                    For Each d In Digitos
+                                        c.BotonNumero(CShort(Val(d))).PerformClick()
+                                    Next
+                                    c.BotonAceptar.PerformClick()
+                                    If Not c.IsDisposed AndAlso c.Visible Then c.BotonCancelar.PerformClick()
+                                End Sub)
+    End Function
+
+    ''' <summary>Deja el diálogo abierto un momento (la vista previa genera sus páginas al pintarse) y lo cierra.</summary>
+    Private Shared Function Cerrar() As Action(Of Form)
+        Return Sub(d)
+                   Dim Reloj As New Timer With {.Interval = 1000}
+                   AddHandler Reloj.Tick, Sub()
+                                              Reloj.Stop()
+                                              d.Close()
+                                              d.Tag = Nothing
+                                          End Sub
+                   Reloj.Start()
+               End Sub
+    End Function
+
+    ''' <summary>Consulta abierta por el menú con la clave inicial, y la liquidación elegida en la lista.</summary>
+    Private Shared Function Abrir(Optional ByVal Liquidacion As String = Modelo) As ISueldos
+        Responder(Clave("1234"))
+        Ejecutar(Sub() LanbeRen.DefInstance.MainMenu1.MenuItems(1).MenuItems(1).PerformClick())
+        Dim F As ISueldos = Nothing
+        Ejecutar(Sub()
+                     F = LanbeRen.DefInstance.MdiChildren.OfType(Of ISueldos)().Single()
+                     F.ListaSueldo.SelectedItem = Liquidacion
+                 End Sub)
+        Return F
+    End Function
+
+    ''' <summary>Una fila nueva en una tabla de sueldos.mdb, escrita con el INSERT parametrizado del adaptador.</summary>
+    Private Shared Sub Agregar(ByVal Tabla As String, ByVal ParamArray Valores() As Object)
+        Dim Adaptador As New OleDb.OleDbDataAdapter("SELECT * FROM " & Tabla & " WHERE 0 = 1", "Data Source=" & IO.Path.Combine(Carpeta, "sueldos.mdb"))
+        Adaptador.InsertCommand = New OleDb.OleDbCommandBuilder(Adaptador).GetInsertCommand()
+        Dim T As New DataTable
+        Adaptador.Fill(T)
+        T.Rows.Add(Valores)
+        Adaptador.Update(T)
+    End Sub
+
+    ''' <summary>Liquidación de un empleado de legajo de cinco cifras con un concepto fijo "1000" y un deductivo del 11 % del bruto, sin calcular.</summary>
+    Private Shared Sub ArmarPrueba()
+        Agregar("Descripcion", Prueba, #3/31/2024#, #3/1/2024#, "Empresa Modelo S.A.", "Calle 1", "Comercio", "Calle 1", "30-12345678-1", "1", "SIJP", "Marzo", Nothing, "Banco", "DNI", "CI", "LC", "LE", "CUIL", "CUIT", "IB", "Caja", "Prueba", False, Nothing)
+        Agregar("Empleado", Prueba, 12345, "Pérez Juan", #1/1/2020#, Nothing, "Ventas", "Vendedor", "", "Vendedor", "Soltero/a", "20-12345678-6", "", "", "", "", "", "", "")
+        Agregar("Parcial", Prueba, 12345, "Pérez", "Juan", 1, "Sueldo", "FF", 0, 0, Nothing, Nothing, Nothing, Nothing, "1000")
+        Agregar("Parcial", Prueba, 12345, "Pérez", "Juan", 10, "Jubilación", "FD", 0, Nothing, Nothing, 0, Nothing, Nothing, """TotalBruto""*0,11")
+        Agregar("Resultado", Prueba, 12345, "Pérez", "Juan", 0, 0, 0, 0, 0, "", False)
+        Agregar("Hijos", Prueba, 12345, "Pérez Ana", "DNI", "50123456", #5/5/2015#)
+    End Sub
+
+    Private Shared Function Fila(ByVal Sql As String) As DataRow
+        Return Consultar("sueldos.mdb", Sql).Rows(0)
+    End Function
+
+    ''' <summary>Eleva un evento de un control como lo hace el usuario (OnDoubleClick, OnKeyUp...).</summary>
+    Private Shared Sub Elevar(ByVal Control As Control, ByVal Evento As String, ByVal Argumentos As EventArgs)
+        Control.GetType().GetMethod("On" & Evento, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {Argumentos.GetType()}, Nothing).Invoke(Control, {Argumentos})
+    End Sub
+
+    ''' <summary>El texto que la ventana armó para imprimir.</summary>
+    Private Shared Function Impreso(ByVal Ventana As Form) As String
+        Return CStr(Ventana.GetType().GetField("InformacionImpresion", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Ventana))
+    End Function
+
+    Private Shared Function Columnas(ByVal Item As ListViewItem) As String()
+        Return Item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray()
+    End Function
+
+    ' IClave: sin clave pide datos, una clave errada se rechaza y la ventana no se abre; la
+    ' correcta abre la consulta y deshabilita su elemento de menú.
+    <Fact>
+    Public Sub ClaveDeAcceso()
+        Programa.Iniciar()
+        Dim Menu = LanbeRen.DefInstance.MainMenu1.MenuItems(1).MenuItems(1)
+        Responder(Clave(""), Nothing, Luego(Of IClave)(Sub(c)
+                                                           c.TextoClave.Text = "9999"
+                                                           c.BotonAceptar.PerformClick()
+                                                       End Sub))
+        Ejecutar(Sub() Menu.PerformClick())
+        Ejecutar(Sub() Menu.PerformClick())
+        Assert.Equal({"Ingresar clave", "Faltan datos requeridos.", "Ingresar clave", "La clave no es correcta."}, Mensajes)
+        Assert.Empty(LanbeRen.DefInstance.MdiChildren.OfType(Of ISueldos))
+        Assert.True(Menu.Enabled)
+        Dim F = Abrir()
+        Assert.False(Menu.Enabled)
+        Ejecutar(Sub() F.BotonSalir.PerformClick())
+        Assert.True(Menu.Enabled)
+    End Sub
+
+    ' La liquidación elegida muestra sus empleados, grandes totales, fechas, observación y
+    ' confirmación; el empleado, sus totales y cada concepto con su resultado en la columna de su tipo.
+    <Fact>
+    Public Sub LiquidacionYEmpleado()
+        Programa.Iniciar()
+        Dim F = Abrir()
+        Ejecutar(Sub()
+                     Assert.Equal({"1  Gómez   María Laura", "2  Fernández   Jorge Alberto", "3  Rodríguez   Ana"}, F.ListaEmpleado.Items.Cast(Of String))
+                     Assert.Equal({"4.370,00", "180,00", "742,90", "0,00", "3.807,10"}, {F.TextoLiqBruto.Text, F.TextoLiqAdicional.Text, F.TextoLiqDeduccion.Text, F.TextoLiqInvisible.Text, F.TextoLiqNeto.Text})
+                     Assert.Equal({"03/02/2006", "01/01/2006", "Liquidación modelo de enero de 2006"}, {F.TextoFecha.Text, F.TextoFechaPeriodo.Text, F.TextoObservacion.Text})
+                     Assert.False(F.CheckConfirmada.Checked)
+                     F.ListaEmpleado.SelectedIndex = 1
+                     Assert.Equal({"1.598,00", "60,00", "271,66", "0,00", "1.386,34", "Sí"}, {F.TextoBruto.Text, F.TextoAdicional.Text, F.TextoDeduccion.Text, F.TextoInvisible.Text, F.TextoNeto.Text, F.TextoHistorico.Text})
+                     Assert.Equal({"2", "Jornal", "FMHorario", "22,00", "1.496,00"}, Columnas(F.TablaConcepto.Items(0)))
+                     Assert.Equal({"5", "Asignación por hijo", "FAdicional", "", "", "60,00"}, Columnas(F.TablaConcepto.Items(2)))
+                     Assert.Equal({"10", "Jubilación", "FDeductivo", "", "", "", "175,78"}, Columnas(F.TablaConcepto.Items(3)))
+                 End Sub)
+    End Sub
+
+    ' Recalcular evalúa las fórmulas del empleado (legajo de cinco cifras) y graba los resultados,
+    ' los totales, el neto en letras y los grandes totales.
+    <Fact>
+    Public Sub RecalcularEmpleado()
+        Programa.Iniciar()
+        ArmarPrueba()
+        Dim F = Abrir(Prueba)
+        Ejecutar(Sub()
+                     F.ListaEmpleado.SelectedIndex = 0
+                     Assert.Equal(2, F.TablaConcepto.Items.Count)
+                     F.BotonCalculo.PerformClick()
+                     Assert.Equal({"1.000,00", "110,00", "890,00", "890,00"}, {F.TextoBruto.Text, F.TextoDeduccion.Text, F.TextoNeto.Text, F.TextoLiqNeto.Text})
+                 End Sub)
+        Assert.Empty(Mensajes.Skip(1))
+        Dim R = Fila("SELECT * FROM Resultado WHERE Legajo = 12345")
+        Assert.Equal({1000.0, 0.0, 110.0, 890.0, 0.0}, {R("Bruto"), R("Adicional"), R("Deduccion"), R("Neto"), R("Invisible")})
+        Assert.Equal("ochocientos noventa", R("Letra").ToString.Trim)
+        Assert.Equal({1000.0, 1000.0, 110.0, 110.0}, {Fila("SELECT Resultado FROM Parcial WHERE Concepto = 'Sueldo'")(0), Fila("SELECT Retencion FROM Parcial WHERE Concepto = 'Sueldo'")(0),
+                                                     Fila("SELECT Resultado FROM Parcial WHERE Legajo = 12345 AND Tipo = 'FD'")(0), Fila("SELECT Descuento FROM Parcial WHERE Legajo = 12345 AND Tipo = 'FD'")(0)})
+    End Sub
+End Class
