@@ -160,4 +160,109 @@ Public Class ConsultaTests
         Assert.Equal({1000.0, 1000.0, 110.0, 110.0}, {Fila("SELECT Resultado FROM Parcial WHERE Concepto = 'Sueldo'")(0), Fila("SELECT Retencion FROM Parcial WHERE Concepto = 'Sueldo'")(0),
                                                      Fila("SELECT Resultado FROM Parcial WHERE Legajo = 12345 AND Tipo = 'FD'")(0), Fila("SELECT Descuento FROM Parcial WHERE Legajo = 12345 AND Tipo = 'FD'")(0)})
     End Sub
+    ' Adicionar (IAConcepto), modificar con doble click (IMFConcepto) y eliminar un concepto cambian
+    ' Parcial, y Valores en un concepto horario, y recalculan al empleado.
+    <Fact>
+    Public Sub ConceptosDelEmpleado()
+        Programa.Iniciar()
+        Dim F = Abrir()
+        Dim Elegir = Sub(Lista As ListView, Concepto As String) Lista.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = Concepto).Selected = True
+        Responder(Luego(Of IAConcepto)(Sub(a)
+                                           Elegir(a.TablaConceptoDisponible, "Asignación por hijo")
+                                           a.BotonAceptar.PerformClick()
+                                       End Sub),
+                  Luego(Of IAConcepto)(Sub(a)
+                                           Elegir(a.TablaConceptoDisponible, "Jubilación")
+                                           a.BotonAceptar.PerformClick()
+                                           a.BotonCancelar.PerformClick()
+                                       End Sub), Nothing,
+                  Luego(Of IMFConcepto)(Sub(m)
+                                            m.TextoValor.Text = "1300"
+                                            m.BotonAceptar.PerformClick()
+                                        End Sub),
+                  Boton(DialogResult.Yes),
+                  Luego(Of IMFConcepto)(Sub(m)
+                                            m.TextoMulti.Text = "10"
+                                            m.BotonAceptar.PerformClick()
+                                        End Sub))
+        Ejecutar(Sub()
+                     F.ListaEmpleado.SelectedIndex = 2
+                     F.BotonAdicion.PerformClick()
+                     Assert.Equal("60,00", Columnas(F.TablaConcepto.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = "Asignación por hijo"))(5))
+                     Assert.Equal("1.065,96", F.TextoNeto.Text)
+                     F.BotonAdicion.PerformClick()
+                     Elegir(F.TablaConcepto, "Sueldo básico")
+                     Elevar(F.TablaConcepto, "DoubleClick", EventArgs.Empty)
+                 End Sub)
+        Assert.Equal("El concepto a adicionar ya existe.", Mensajes(3))
+        Assert.Equal({1300.0, 60.0, 1313.0, 60.0, 1149.79}, {Fila("SELECT Resultado FROM Parcial WHERE Legajo = 3 AND Concepto = 'Sueldo básico'")(0), Fila("SELECT Exento FROM Parcial WHERE Legajo = 3 AND Concepto = 'Asignación por hijo'")(0),
+                                                          Fila("SELECT Bruto FROM Resultado WHERE Legajo = 3")(0), Fila("SELECT Adicional FROM Resultado WHERE Legajo = 3")(0), Fila("SELECT Neto FROM Resultado WHERE Legajo = 3")(0)})
+        Ejecutar(Sub()
+                     Elegir(F.TablaConcepto, "Asignación por hijo")
+                     F.BotonEliminarConcepto.PerformClick()
+                     F.ListaEmpleado.SelectedIndex = 1
+                     Elegir(F.TablaConcepto, "Horas extras 50%")
+                     F.BotonModificar.PerformClick()
+                 End Sub)
+        Assert.Empty(Consultar("sueldos.mdb", "SELECT * FROM Parcial WHERE Legajo = 3 AND Concepto = 'Asignación por hijo'").Rows)
+        Assert.Equal({0.0, 1089.79}, {Fila("SELECT Adicional FROM Resultado WHERE Legajo = 3")(0), Fila("SELECT Neto FROM Resultado WHERE Legajo = 3")(0)})
+        Assert.Equal({10.0, 127.5}, {Fila("SELECT Multiplicador FROM Valores WHERE Legajo = 2")(0), Fila("SELECT Resultado FROM Parcial WHERE Legajo = 2 AND Tipo = 'FH'")(0)})
+    End Sub
+    ' Eliminar sueldo: la liquidación modelo se rechaza en Demo; otra se borra entera tras confirmar.
+    <Fact>
+    Public Sub EliminarLiquidacion()
+        Programa.Iniciar()
+        ArmarPrueba()
+        Dim F = Abrir()
+        Responder(Nothing, Boton(DialogResult.Yes))
+        Ejecutar(Sub()
+                     F.BotonEliminar.PerformClick()
+                     F.ListaSueldo.SelectedItem = Prueba
+                     F.BotonEliminar.PerformClick()
+                     Assert.Equal({Modelo}, F.ListaSueldo.Items.Cast(Of String))
+                 End Sub)
+        Assert.Equal({"Disculpe, en estado Demo, o prueba, no es posible eliminar la Liquidación de sueldos modelo.", "¿Desea eliminar la Liquidación de sueldos PRUEBA MARZO 2024 en forma permanente?"}, Mensajes.Skip(1))
+        For Each Tabla In {"Descripcion", "Empleado", "Parcial", "Resultado", "Hijos"}
+            Assert.Equal(0L, Fila("SELECT COUNT(*) FROM " & Tabla & " WHERE NombreSueldo = '" & Prueba & "'")(0))
+            Assert.NotEqual(0L, Fila("SELECT COUNT(*) FROM " & Tabla & " WHERE NombreSueldo = '" & Modelo & "'")(0))
+        Next
+    End Sub
+
+    ' Confirmar graba Descripcion.Confirmado y bloquea la edición; desconfirmar pide la clave: una
+    ' errada deja la liquidación confirmada, la correcta la libera.
+    <Fact>
+    Public Sub ConfirmarLiquidacion()
+        Programa.Iniciar()
+        Dim F = Abrir()
+        Dim Confirmado = Function() CBool(Fila("SELECT Confirmado FROM Descripcion WHERE NombreSueldo = '" & Modelo & "'")(0))
+        Ejecutar(Sub() Elevar(F.CheckConfirmada, "Click", EventArgs.Empty))
+        Assert.True(Confirmado())
+        Assert.False(F.BotonCalculo.Enabled Or F.BotonAdicion.Enabled Or F.BotonEliminar.Enabled Or F.BotonHijoSueldo.Enabled)
+        Responder(Luego(Of IClave)(Sub(c)
+                                       c.TextoClave.Text = "1111"
+                                       c.BotonAceptar.PerformClick()
+                                   End Sub), Nothing, Clave("1234"))
+        Ejecutar(Sub() Elevar(F.CheckConfirmada, "Click", EventArgs.Empty))
+        Assert.True(F.CheckConfirmada.Checked)
+        Assert.True(Confirmado())
+        Ejecutar(Sub() Elevar(F.CheckConfirmada, "Click", EventArgs.Empty))
+        Assert.False(Confirmado())
+        Assert.True(F.BotonCalculo.Enabled And F.BotonAdicion.Enabled And F.BotonEliminar.Enabled And F.BotonHijoSueldo.Enabled)
+        Assert.Contains(F, LanbeRen.DefInstance.MdiChildren)
+    End Sub
+
+    ' Doble click en Histórico alterna Resultado.Historico del empleado.
+    <Fact>
+    Public Sub HistoricoDelEmpleado()
+        Programa.Iniciar()
+        Dim F = Abrir()
+        Ejecutar(Sub()
+                     F.ListaEmpleado.SelectedIndex = 0
+                     Elevar(F.TextoHistorico, "DoubleClick", EventArgs.Empty)
+                     Assert.Equal("No", F.TextoHistorico.Text)
+                 End Sub)
+        Assert.False(CBool(Fila("SELECT Historico FROM Resultado WHERE Legajo = 1")(0)))
+        Ejecutar(Sub() Elevar(F.TextoHistorico, "DoubleClick", EventArgs.Empty))
+        Assert.True(CBool(Fila("SELECT Historico FROM Resultado WHERE Legajo = 1")(0)))
+    End Sub
 End Class
