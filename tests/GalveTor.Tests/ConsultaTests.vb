@@ -265,4 +265,47 @@ Public Class ConsultaTests
         Ejecutar(Sub() Elevar(F.TextoHistorico, "DoubleClick", EventArgs.Empty))
         Assert.True(CBool(Fila("SELECT Historico FROM Resultado WHERE Legajo = 1")(0)))
     End Sub
+    ' Hijos sueldo: MHijoS lista, modifica y elimina los hijos del empleado en la liquidación, y NHijoS
+    ' agrega uno; la fecha de nacimiento agrega sus barras al teclear y rechaza letras.
+    <Fact>
+    Public Sub HijosDeLaLiquidacion()
+        Programa.Iniciar()
+        Dim F = Abrir()
+        Dim Hijos As String() = Nothing
+        Dim Teclear = Sub(Caja As TextBox, Texto As String, Tecla As Keys)
+                          Caja.Text = Texto
+                          Caja.SelectionStart = Texto.Length
+                          Elevar(Caja, "KeyUp", New KeyEventArgs(Tecla))
+                      End Sub
+        Responder(Luego(Of MHijoS)(Sub(m)
+                                       m.CombinadaEmpleado.SelectedIndex = 0
+                                       Hijos = m.TablaHijo.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", Columnas(i))).ToArray()
+                                       m.TablaHijo.Items(0).Selected = True
+                                       m.TextoNumeroHijo.Text = "43567899"
+                                       m.BotonRegistrarHijo.PerformClick()
+                                       m.TablaHijo.Items(0).Selected = False
+                                       m.TablaHijo.Items(1).Selected = True
+                                       m.BotonEliminar.PerformClick()
+                                       m.BotonRegistrarHijoNuevo.PerformClick()
+                                       m.BotonSalir.PerformClick()
+                                   End Sub), Boton(DialogResult.Yes),
+                  Luego(Of NHijoS)(Sub(n)
+                                       n.TextoNombreHijo.Text = "PÉREZ JUAN"
+                                       n.OpcionDNIHijo.Checked = True
+                                       n.TextoNumeroHijo.Text = "55123456"
+                                       Teclear(n.TextoNacimientoHijo, "0", Keys.D0)
+                                       Teclear(n.TextoNacimientoHijo, "01", Keys.D1)
+                                       Teclear(n.TextoNacimientoHijo, "01/02", Keys.D2)
+                                       Teclear(n.TextoNacimientoHijo, "01/02/2020a", Keys.A)
+                                       Assert.Equal("01/02/2020", n.TextoNacimientoHijo.Text)
+                                       n.BotonRegistrarHijo.PerformClick()
+                                   End Sub))
+        Ejecutar(Sub() F.BotonHijoSueldo.PerformClick())
+        Assert.Equal({"Pérez Lucas|DNI|43567890|10/05/2003", "Pérez Sofía|DNI|46789012|22/09/2005"}, Hijos)
+        Assert.Contains("Recuerde que los caracteres permitidos son solo numéricos." & vbCr & "La barra se genera automáticamente.", Mensajes)
+        Dim Filas = Consultar("sueldos.mdb", "SELECT ApellidoNombreHijo, DocumentoHijo, NumeroHijo, NacimientoHijo FROM Hijos WHERE Legajo = 1 ORDER BY ApellidoNombreHijo").Rows
+        Assert.Equal({"PÉREZ JUAN", "DNI", "55123456", #2/1/2020#}, Filas(0).ItemArray)
+        Assert.Equal({"Pérez Lucas", "DNI", "43567899", #5/10/2003#}, Filas(1).ItemArray)
+        Assert.Equal(2, Filas.Count)
+    End Sub
 End Class
