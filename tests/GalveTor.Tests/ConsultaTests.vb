@@ -308,4 +308,40 @@ Public Class ConsultaTests
         Assert.Equal({"Pérez Lucas", "DNI", "43567899", #5/10/2003#}, Filas(1).ItemArray)
         Assert.Equal(2, Filas.Count)
     End Sub
+    ' Recibos en vista previa, dos por hoja y uno por hoja, de la liquidación modelo en Demo: el
+    ' texto del recibo y una página por hoja dibujada; Config. Imp. abre la configuración de página.
+    <Fact>
+    Public Sub RecibosEnVistaPrevia()
+        Programa.Iniciar()
+        Dim F = Abrir()
+        Dim Paginas = 0
+        AddHandler F.PrintDocumento2R.PrintPage, Sub() Paginas += 1
+        AddHandler F.PrintDocumentoR.PrintPage, Sub() Paginas += 1
+        Responder(Nothing, Cerrar())
+        Ejecutar(Sub()
+                     F.CheckPrevisualizar.Checked = True
+                     F.BotonRecibos.PerformClick()
+                 End Sub)
+        Assert.Equal({"Disculpe, en estado Demo no se actualizará el reporte. Se visualizarán los recibos de la liquidación Demo.", "TelteRix LanbeRen 2010"}, Mensajes.Skip(1))
+        Assert.Equal(3, Paginas)
+        Dim Texto = Impreso(F)
+        For Each Linea In {"RECIBO DE HABERES - Ley Nº 20.744 - Empresa :  Empresa Modelo S.A.", "Legajo :  1      Nombre :  Gómez María Laura",
+                           "Cargo :  Administrativa         Sector :  Administración        Básico :  1.500,00",
+                           "Sueldo básico                          1.500,00", "Asignación por hijo                                  120,00",
+                           "Jubilación                                                       171,60", "   Total neto $ 1.414,80",
+                           "Son pesos :  un mil cuatrocientos catorse con 80/100", "Jornal                       22,00     1.496,00"}
+            Assert.Contains(vbTab & Linea & vbCrLf, Texto)
+        Next
+        Assert.Equal(3, Split(Texto, " Firma empleado" & vbCrLf).Length - 1)
+        Assert.Equal(3, Split(Texto, " Firma empleador" & vbCrLf).Length - 1)
+        Paginas = 0
+        Responder(Nothing, Cerrar(), Cerrar())
+        Ejecutar(Sub()
+                     F.Check2Recibos.Checked = False
+                     F.BotonRecibos.PerformClick()
+                     F.BotonCImpresionR.PerformClick()
+                 End Sub)
+        Assert.Equal(6, Paginas)
+        Assert.Equal("Page Setup", Mensajes.Last())
+    End Sub
 End Class
