@@ -344,4 +344,38 @@ Public Class ConsultaTests
         Assert.Equal(6, Paginas)
         Assert.Equal("Page Setup", Mensajes.Last())
     End Sub
+    ' Libro de sueldos (ILibro) en vista previa con encabezado y numeración, y las hojas de
+    ' encabezado en blanco, de la liquidación modelo en Demo.
+    <Fact>
+    Public Sub LibroDeSueldos()
+        Programa.Iniciar()
+        Dim F = Abrir()
+        Dim Libro As ILibro = Nothing
+        Dim Paginas, Hojas As Integer
+        Responder(Luego(Of ILibro)(Sub(l)
+                                       Libro = l
+                                       AddHandler l.PrintDocumento.PrintPage, Sub() Paginas += 1
+                                       AddHandler l.PrintDocumentoEncabezado.PrintPage, Sub() Hojas += 1
+                                       l.CheckPrevisualizarLibro.Checked = True
+                                       l.CheckEncabezado.Checked = True
+                                       l.CheckNumeracion.Checked = True
+                                       l.TextoNumeracion.Text = "7"
+                                       l.BotonLibro.PerformClick()
+                                       l.CheckPrevisualizarEncabezado.Checked = True
+                                       l.TextoHoja.Text = "3"
+                                       l.BotonEncabezado.PerformClick()
+                                       l.BotonSalir.PerformClick()
+                                   End Sub), Nothing, Cerrar(), Cerrar())
+        Ejecutar(Sub() F.BotonLibro.PerformClick())
+        Assert.Equal({"Impresión Libro de sueldos", "Disculpe, en estado Demo no se actualizará el reporte. Se visualizará el Libro de Sueldos de la liquidación Demo.", "TelteRix LanbeRen 2010", "TelteRix LanbeRen 2010"}, Mensajes.Skip(1))
+        Assert.Equal({1, 3}, {Paginas, Hojas})
+        Assert.Equal(8L, Libro.GetType().GetField("NumeroHojaLibro", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Libro))
+        Dim Texto = Impreso(Libro)
+        For Each Linea In {"Legajo : 2 Fernández Jorge Alberto  Estado Civil : Casado/a  Cargo : Operario de depósito",
+                           "Sueldo básico                1.500,00                   Pérez Lucas                        10/05/2003 DNI43567890",
+                           "Horas extras 50%        8,00   102,00", "Jubilación                                       171,60",
+                           "    TOTALES                  1.560,00   120,00   265,20                      TOTAL NETO  1.414,80"}
+            Assert.Contains(vbTab & Linea & vbCrLf, Texto)
+        Next
+    End Sub
 End Class
