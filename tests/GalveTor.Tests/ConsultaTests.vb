@@ -378,4 +378,30 @@ Public Class ConsultaTests
             Assert.Contains(vbTab & Linea & vbCrLf, Texto)
         Next
     End Sub
+    ' Exportación SICOSS de la liquidación modelo en Demo: pide el archivo y escribe una línea de
+    ' ancho fijo por empleado; un largo de Cónyuge distinto de 1 detiene la exportación.
+    <Fact>
+    Public Sub ExportacionSicoss()
+        Programa.Iniciar()
+        Dim F = Abrir()
+        Dim Archivo = IO.Path.Combine(Carpeta, "sicoss.txt")
+        Responder(Nothing, Luego(Of Form)(Sub(d)
+                                              d.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = Archivo
+                                              d.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                                          End Sub))
+        Ejecutar(Sub() F.BotonExportacionSIJP.PerformClick())
+        Assert.Equal("El archivo de exportación ha sido generado con éxito.", Mensajes.Last())
+        Dim Lineas = IO.File.ReadAllLines(Archivo)
+        Assert.Equal(3, Lineas.Length)
+        Assert.Equal("27251234561" & "Gómez María Laura".PadRight(30) & "T" & " 2" & "01" & "01" & "049" & "00" & "008" & "126205", Lineas(0))
+        Assert.Equal("Rodríguez Ana".PadRight(30) & "F 0", Lineas(2).Substring(11, 33))
+        Dim Adaptador As New OleDb.OleDbDataAdapter("SELECT * FROM CampoSIJP WHERE NombreCampo = 'Cónyuge'", "Data Source=" & IO.Path.Combine(Carpeta, "sueldos.mdb"))
+        Adaptador.UpdateCommand = New OleDb.OleDbCommandBuilder(Adaptador).GetUpdateCommand()
+        Dim T As New DataTable
+        Adaptador.Fill(T)
+        T.Rows(0)("Largo") = 2
+        Adaptador.Update(T)
+        Ejecutar(Sub() F.BotonExportacionSIJP.PerformClick())
+        Assert.Equal("En el campo CONYUGE el largo es necesario que sea 1 en vez de 2. No es posible realizar la exportación de datos.", Mensajes.Last())
+    End Sub
 End Class
