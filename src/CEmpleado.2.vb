@@ -189,7 +189,7 @@ Partial Friend Class CEmpleado
                 .Items.Add(Z("ApellidoNombreHijo").ToString, Ix)
                 .Items(Ix + 1).SubItems.Add("" & Z("DocumentoHijo").ToString)
                 .Items(Ix + 1).SubItems.Add("" & Z("NumeroHijo").ToString)
-                .Items(Ix + 1).SubItems.Add("" & FormatDateTime(Z("NacimientoHijo").ToString, DateFormat.ShortDate))
+                .Items(Ix + 1).SubItems.Add("" & If(IsDBNull(Z("NacimientoHijo")), "", FormatDateTime(Z("NacimientoHijo").ToString, DateFormat.ShortDate)))
                 .Items(Ix + 1).SubItems.Add("" & Z("ObservacionHijo").ToString)
             Next Ciclo
         End With
@@ -200,7 +200,7 @@ Partial Friend Class CEmpleado
 	
 	Private Sub EtiquetaEmailURL_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EtiquetaEmailURL.Click
         On Error Resume Next
-        Call ShellExecute(Me.Handle.ToInt32, "open", "mailto:" & EtiquetaEmailURL.Text, Nothing, Nothing, 5)
+        Call ShellExecute(Me.Handle.ToInt32, "open", "mailto:" & EtiquetaEmailURL.Text, "", "", 5)
         If Err.Number <> 0 Then
             MsgBox("No es posible realizar el enlace con el correo electrónico.   Error : " & Err.Description, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
         End If

@@ -80,7 +80,7 @@ Friend Class CHijos
                         .Add(P("ApellidoNombreHijo").ToString, Cuenta)
                         .Item(Cuenta + 1).SubItems.Add("" & P("DocumentoHijo").ToString)
                         .Item(Cuenta + 1).SubItems.Add("" & P("NumeroHijo").ToString)
-                        .Item(Cuenta + 1).SubItems.Add("" & FormatDateTime(CDate(P("NacimientoHijo").ToString), DateFormat.ShortDate))
+                        .Item(Cuenta + 1).SubItems.Add("" & If(IsDBNull(P("NacimientoHijo")), "", FormatDateTime(CDate(P("NacimientoHijo").ToString), DateFormat.ShortDate)))
                         .Item(Cuenta + 1).SubItems.Add("" & P("ObservacionHijo").ToString)
                     End With
                 Next

@@ -395,7 +395,7 @@ Partial Friend Class MEmpleado
                     Next Numero
                 End If
                 .Items.Item(Var + 1).SubItems.Add("" & FilaHijo.Item("NumeroHijo").ToString)
-                .Items.Item(Var + 1).SubItems.Add("" & FormatDateTime(CDate(FilaHijo.Item("NacimientoHijo").ToString), DateFormat.ShortDate))
+                .Items.Item(Var + 1).SubItems.Add("" & If(IsDBNull(FilaHijo.Item("NacimientoHijo")), "", FormatDateTime(CDate(FilaHijo.Item("NacimientoHijo").ToString), DateFormat.ShortDate)))
                 .Items.Item(Var + 1).SubItems.Add("" & FilaHijo.Item("ObservacionHijo").ToString)
                 GrillaHijoFila = GrillaHijoFila + 1
             Next Ciclo

@@ -217,7 +217,7 @@ Friend Class MHijo
                 .Items(TotalItems + 1).SubItems.Add("" & Fila("NumeroHijo").ToString)
                 ' Format 2 is the short date form, which is the dd/mm/aaaa shape the birth date
                 ' box expects.
-                .Items(TotalItems + 1).SubItems.Add("" & FormatDateTime(Fila("NacimientoHijo").ToString, 2))
+                .Items(TotalItems + 1).SubItems.Add("" & If(IsDBNull(Fila("NacimientoHijo")), "", FormatDateTime(Fila("NacimientoHijo").ToString, 2)))
                 .Items(TotalItems + 1).SubItems.Add("" & Fila("ObservacionHijo").ToString)
 
             Next

@@ -130,7 +130,7 @@ Public Module Programa
                 If Dialogo.GetType().Name <> "MessageBoxForm" OrElse Botones.Count = 0 Then
                     Dialogo.Close()
                 ElseIf TypeOf Respuesta Is DialogResult Then
-                    Botones.First(Function(b) b.DialogResult = CType(Respuesta, DialogResult)).PerformClick()
+                    Botones.First(Function(b) b.Text = Respuesta.ToString()).PerformClick() ' Mono: el botón No de Sí/No lleva DialogResult Cancel
                 Else
                     Botones.First().PerformClick()
                 End If
