@@ -40,6 +40,16 @@ Public Class EmpleadosTests
         If PrinterSettings.InstalledPrinters.Count = 0 Then Assert.Contains("No printers are installed.", Mensajes) Else Assert.True(Paginas > 0)
     End Sub
 
+    ' Escribe la ecuación en el editor de fórmulas y la acepta. El editor es una sola ventana que se
+    ' oculta al cerrarse: se borra su marca de respondido para la próxima vez que se muestre.
+    Private Shared Function Formula(ByVal Ecuacion As String) As Action(Of Form)
+        Return Sub(d)
+                   CType(d, EFormula).TextoExpresionFormula.Text = Ecuacion
+                   CType(d, EFormula).BotonAceptar.PerformClick()
+                   d.Tag = Nothing
+               End Sub
+    End Function
+
     <Fact>
     Public Sub ConsultarEmpleado()
         Programa.Iniciar()
@@ -64,6 +74,7 @@ Public Class EmpleadosTests
         Previsualizar(F.PrintDocumentoF, F.BotonListadoF)
         Previsualizar(F.PrintDocumentoE, F.BotonListadoE)
         Ejecutar(Sub() F.BotonCImpresion.PerformClick())
+        Assert.Equal(If(PrinterSettings.InstalledPrinters.Count = 0, "No printers are installed.", "Page Setup"), Mensajes.Last())
         ' La etiqueta del correo llama a ShellExecuteA (el stand-in solo informa), sin mensaje de error.
         Mensajes.Clear()
         Ejecutar(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.EtiquetaEmailURL, {EventArgs.Empty}))
@@ -104,5 +115,178 @@ Public Class EmpleadosTests
         Ejecutar(Sub() F.BotonSalir.PerformClick())
         Assert.Equal("No guardó los datos de Nuevo empleado. ¿Desea guardar los datos?", Mensajes.Last())
         Assert.True(F.IsDisposed)
+    End Sub
+    <Fact>
+    Public Sub ModificarEmpleado()
+        Programa.Iniciar()
+        ' Un campo SICOSS variable nuevo queda enlazado a cada empleado.
+        Ejecutar(Sub()
+                     Datos().MenuItems(9).MenuItems(0).PerformClick()
+                     With NCampoSIJP.DefInstance
+                         .TextoNombre.Text = "Adicional"
+                         .OpcionAlfanumerico.Checked = True
+                         .TextoValorAlfanumerico.Text = "A1"
+                         .BotonRegistrar.PerformClick()
+                         .Close()
+                     End With
+                     Datos().MenuItems(0).MenuItems(2).PerformClick()
+                 End Sub)
+        Dim F = MEmpleado.DefInstance
+        Mensajes.Clear()
+        Responder(DialogResult.OK, DialogResult.Yes)
+        Ejecutar(Sub()
+                     F.CombinadaEmpleado.SelectedIndex = 0
+                     Assert.Equal({"Gómez", "15/07/1976", "27-25123456-1", "Administrativo", "Sueldo básico"}, {F.TextoApellido.Text, F.TextoNacimiento.Text, F.TextoCUIL.Text, F.CombinadaCategoria.Text, F.CombinadaRemuneracionAsignada.Text})
+                     Assert.Equal({6, 2, 1}, {F.TablaConceptoActual.Items.Count, F.TablaHijo.Items.Count, F.TablaCampo.Items.Count})
+                     F.BotonRegistrar.PerformClick()
+                     F.BotonEliminar.PerformClick()
+                     F.OrejaEmpleado.SelectedIndex = 5
+                     Elegir(F.TablaCampo, "Adicional")
+                     F.TextoValorAlfanumerico.Text = "B2"
+                     F.BotonRegistrarCampo.PerformClick()
+                     F.OrejaEmpleado.SelectedIndex = 2
+                     Elegir(F.TablaHijo, "Pérez Lucas")
+                     F.TextoNumeroHijo.Text = "43567891"
+                     F.BotonRegistrarHijo.PerformClick()
+                 End Sub)
+        Assert.Equal({"Disculpe, en estado Demo no está permitida esta operación.", "¿Desea eliminar el Empleado activo en forma permanente?"}, Mensajes.Take(2))
+        Assert.StartsWith("No es posible eliminar el Empleado. Recuerde que antes de eliminar al Empleado, debe desenlazar los Conceptos y eliminar los Hijos", Mensajes(2))
+        Assert.Equal("B2", Consultar("director.mdb", "SELECT Valor FROM SEmpleadosCampoSIJP WHERE Legajo = 1").Rows(0)(0))
+        Responder(DialogResult.Yes)
+        Ejecutar(Sub()
+                     Elegir(F.TablaHijo, "Pérez Sofía")
+                     F.BotonElimnarHijo.PerformClick()
+                     Assert.Equal({"Pérez Lucas"}, Celdas(F.TablaHijo, 0))
+                 End Sub)
+        Assert.Equal({"43567891"}, Consultar("director.mdb", "SELECT NumeroHijo FROM SHijos WHERE Legajo = 1").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+        ' Fernández (Operario): orden, valor y multiplicador por el editor de fórmulas, y Alternativo.
+        Responder(Formula("24"))
+        Ejecutar(Sub()
+                     F.CombinadaEmpleado.SelectedIndex = 1
+                     F.OrejaEmpleado.SelectedIndex = 3
+                     Elegir(F.TablaConceptoActual, "Jornal")
+                     F.TextoOrdenConceptoActual.Text = "7"
+                     F.TextoValorActual.Text = "70"
+                     F.BotonRegistrarActual.PerformClick()
+                     F.BotonFormula(2).PerformClick()
+                     F.CheckAlternativoActual.CheckState = CheckState.Checked
+                 End Sub)
+        Assert.Equal({7L, "70", "24", True}, Consultar("director.mdb", "SELECT Orden, Valor, Multiplicador, Alternativo FROM SEmpleadosConceptos WHERE Legajo = 2 AND Concepto = 'Jornal'").Rows(0).ItemArray)
+        ' Rodríguez (Vendedor): el Jornal de Operario no se enlaza; Asignación por hijo sí.
+        Mensajes.Clear()
+        Ejecutar(Sub()
+                     F.CombinadaEmpleado.SelectedIndex = 2
+                     F.OrejaEmpleado.SelectedIndex = 4
+                     Elegir(F.TablaConceptoDisponible, "Jornal")
+                     F.BotonRegistrarConcepto.PerformClick()
+                     Elegir(F.TablaConceptoDisponible, "Asignación por hijo")
+                     F.BotonRegistrarConcepto.PerformClick()
+                     F.OrejaEmpleado.SelectedIndex = 3
+                     F.TablaConceptoActual.SelectedItems.Clear()
+                     F.TablaConceptoActual.Items(0).Selected = True
+                     F.TablaConceptoActual.Items(1).Selected = True
+                 End Sub)
+        Responder(DialogResult.Yes)
+        Ejecutar(Sub() F.BotonEliminarConcepto.PerformClick())
+        Assert.Equal({"La categoría seleccionada no corresponde con el empleado activo.", "El concepto de liquidación fue enlazado."}, Mensajes.Take(2))
+        Assert.Equal({"Asignación por hijo", "Jubilación", "Ley 19032", "Obra social"}, Consultar("director.mdb", "SELECT Concepto FROM SEmpleadosConceptos WHERE Legajo = 3 ORDER BY Concepto").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+    End Sub
+
+    <Fact>
+    Public Sub MaestroDeConceptosDeEmpleados()
+        Programa.Iniciar()
+        Ejecutar(Sub() Datos().MenuItems(0).MenuItems(4).PerformClick())
+        Dim F = MAConcepto.DefInstance
+        Responder(Formula("65"))
+        Ejecutar(Sub()
+                     Assert.Equal(17, F.TablaConcepto.Items.Count)
+                     Elegir(F.TablaConcepto, "Horas extras 50%")
+                     F.TextoOrden.Text = "6"
+                     F.BotonRegistrar.PerformClick()
+                     F.CombinadaCambioConcepto.Text = "FAdicional:Asignación por hijo"
+                     F.BotonFormula(1).PerformClick()
+                     F.CheckModificarValor.CheckState = CheckState.Checked
+                     F.BotonMacroModificar.PerformClick()
+                     F.TablaConcepto.SelectedItems.Clear()
+                     F.TablaConcepto.Items.Cast(Of ListViewItem).Where(Function(i) i.SubItems(3).Text = "Obra social").ToList().ForEach(Sub(i) i.Selected = True)
+                 End Sub)
+        Responder(DialogResult.Yes)
+        Ejecutar(Sub() F.BotonEliminar.PerformClick())
+        Assert.Contains("La Macro-Modificación ha sido finalizada con éxito.", Mensajes)
+        Assert.Equal(6L, Consultar("director.mdb", "SELECT Orden FROM SEmpleadosConceptos WHERE Concepto = 'Horas extras 50%'").Rows(0)(0))
+        Assert.Equal({"65", "65"}, Consultar("director.mdb", "SELECT Valor FROM SEmpleadosConceptos WHERE Concepto = 'Asignación por hijo'").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+        Assert.Empty(Consultar("director.mdb", "SELECT Legajo FROM SEmpleadosConceptos WHERE Concepto = 'Obra social'").Rows)
+        Ejecutar(Sub() Assert.Equal(14, F.TablaConcepto.Items.Count))
+        Previsualizar(F.PrintDocumento, F.BotonListado)
+    End Sub
+
+    <Fact>
+    Public Sub Hijos()
+        Programa.Iniciar()
+        Dim Menu = Datos().MenuItems(1)
+        Ejecutar(Sub() Menu.MenuItems(1).PerformClick())
+        Dim N = NHijo.DefInstance
+        Ejecutar(Sub()
+                     N.BotonRegistrarHijo.PerformClick()
+                     N.TextoNombreHijo.Text = "Rodríguez Pablo"
+                     N.BotonRegistrarHijo.PerformClick()
+                     N.CombinadaEmpleado.SelectedIndex = 2
+                     N.OpcionHijo(0).Checked = True
+                     N.TextoNumeroHijo.Text = "50111222"
+                     Teclear(N.TextoNacimientoHijo, "01012006")
+                     N.BotonRegistrarHijo.PerformClick()
+                     Assert.Equal({"Rodríguez Pablo", "DNI", "50111222", "01/01/2006", ""}, N.TablaHijo.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))
+                     N.BotonSalir.PerformClick()
+                 End Sub)
+        Assert.Equal({"Faltan datos requeridos.", "El empleado seleccionado no puede ser encontrado, o no ha sido seleccionado."}, Mensajes)
+        Assert.Equal({"DNI", "50111222", New Date(2006, 1, 1)}, Consultar("director.mdb", "SELECT DocumentoHijo, NumeroHijo, NacimientoHijo FROM SHijos WHERE Legajo = 3").Rows(0).ItemArray)
+        Ejecutar(Sub()
+                     Menu.MenuItems(0).PerformClick()
+                     CHijos.DefInstance.CombinadaEmpleado.SelectedIndex = 0
+                     Assert.Equal({"Pérez Lucas", "Pérez Sofía"}, Celdas(CHijos.DefInstance.TablaHijo, 0))
+                     Menu.MenuItems(2).PerformClick()
+                 End Sub)
+        Dim M = MHijo.DefInstance
+        Ejecutar(Sub()
+                     M.CombinadaEmpleado.SelectedIndex = 2
+                     Elegir(M.TablaHijo, "Rodríguez Pablo")
+                     M.TextoObservacionHijo.Text = "Jardín"
+                     M.BotonRegistrarHijo.PerformClick()
+                 End Sub)
+        Assert.Equal("Jardín", Consultar("director.mdb", "SELECT ObservacionHijo FROM SHijos WHERE Legajo = 3").Rows(0)(0))
+        Responder(DialogResult.Yes)
+        Ejecutar(Sub() M.BotonEliminar.PerformClick())
+        Assert.Empty(Consultar("director.mdb", "SELECT Legajo FROM SHijos WHERE Legajo = 3").Rows)
+    End Sub
+
+    ' Un hijo registrado sin fecha de nacimiento queda con NULL; las ventanas que listan los hijos
+    ' de ese empleado lo muestran con la fecha vacía y se puede seleccionar.
+    <Fact>
+    Public Sub HijoSinFechaDeNacimiento()
+        Programa.Iniciar()
+        Ejecutar(Sub()
+                     Datos().MenuItems(1).MenuItems(1).PerformClick()
+                     NHijo.DefInstance.CombinadaEmpleado.SelectedIndex = 2
+                     NHijo.DefInstance.TextoNombreHijo.Text = "Rodríguez Pablo"
+                     NHijo.DefInstance.BotonRegistrarHijo.PerformClick()
+                 End Sub)
+        Assert.IsType(Of DBNull)(Consultar("director.mdb", "SELECT NacimientoHijo FROM SHijos WHERE Legajo = 3").Rows(0)(0))
+        Ejecutar(Sub()
+                     Datos().MenuItems(1).MenuItems(0).PerformClick()
+                     CHijos.DefInstance.CombinadaEmpleado.SelectedIndex = 2
+                     CHijos.DefInstance.TablaHijo.Items(0).Selected = True
+                     Assert.Equal({"", ""}, {CHijos.DefInstance.TextoNacimientoHijo.Text, CHijos.DefInstance.TextoObservacionHijo.Text})
+                     Datos().MenuItems(1).MenuItems(2).PerformClick()
+                     MHijo.DefInstance.CombinadaEmpleado.SelectedIndex = 2
+                     MHijo.DefInstance.TablaHijo.Items(0).Selected = True
+                     Assert.Equal("Rodríguez Pablo", MHijo.DefInstance.TextoNombreHijo.Text)
+                     Datos().MenuItems(0).MenuItems(0).PerformClick()
+                     CEmpleado.DefInstance.CombinadaEmpleado.SelectedIndex = 2
+                     Assert.Equal("", CEmpleado.DefInstance.TablaHijos.Items(0).SubItems(3).Text)
+                     Datos().MenuItems(0).MenuItems(2).PerformClick()
+                     MEmpleado.DefInstance.CombinadaEmpleado.SelectedIndex = 2
+                     Assert.Equal("", MEmpleado.DefInstance.TablaHijo.Items(0).SubItems(3).Text)
+                 End Sub)
+        Assert.Empty(Mensajes)
     End Sub
 End Class
