@@ -42,7 +42,7 @@ Public Module Programa
             End Try
         Loop
         IO.File.WriteAllText(IO.Path.Combine(Application.StartupPath, "Ruta.txt"), """" & Carpeta & """")
-        Mensajes.Clear() : Errores.Clear() : Respuestas.Clear()
+        Errores.Clear() : Respuestas.Clear()
         Try
             Arrancar()
         Finally
@@ -62,6 +62,7 @@ Public Module Programa
                                         End Sub)
             Hilo.SetApartmentState(Threading.ApartmentState.STA)
             Hilo.IsBackground = True
+            Mensajes.Clear()
             Hilo.Start()
             Listo.WaitOne()
             Ejecutar(Sub() Esperar())
@@ -70,6 +71,8 @@ Public Module Programa
                          For Each Hija In LanbeRen.DefInstance.MdiChildren
                              Hija.Close()
                          Next
+                         Esperar()
+                         Mensajes.Clear()
                          Dim Inicio As New Portada
                          Inicio.Show()
                          Esperar()
@@ -122,24 +125,33 @@ Public Module Programa
         For Each Dialogo As Form In Application.OpenForms
             If Dialogo.Modal AndAlso Dialogo.Visible AndAlso Not "respondido".Equals(Dialogo.Tag) Then
                 Dialogo.Tag = "respondido"
+                ' Las ventanas que DefInstance reutiliza se responden de nuevo cada vez que se muestran.
+                AddHandler Dialogo.VisibleChanged, Sub(s, a) If Not CType(s, Form).Visible Then CType(s, Form).Tag = Nothing
                 Mensajes.Add(TextoDialogo(Dialogo))
                 Dim Respuesta As Object = If(Respuestas.Count > 0, Respuestas.Dequeue(), Nothing)
-                If TypeOf Respuesta Is Action(Of Form) Then
-                    CType(Respuesta, Action(Of Form))(Dialogo)
-                    Exit Sub
-                End If
-                Dim Botones = Dialogo.Controls.OfType(Of Button)().ToList()
-                If Dialogo.GetType().Name <> "MessageBoxForm" OrElse Botones.Count = 0 Then
-                    Dialogo.Close()
-                ElseIf TypeOf Respuesta Is DialogResult Then
-                    ' Mono deja sin DialogResult el botón Sí (y da Cancel al No): se busca también por el texto.
-                    Botones.First(Function(b) b.Text = Respuesta.ToString() OrElse b.DialogResult = CType(Respuesta, DialogResult)).PerformClick()
-                Else
-                    Botones.First().PerformClick()
-                End If
+                ' Fuera del tick, para que una respuesta que abre otro diálogo no detenga el reloj.
+                Dialogo.BeginInvoke(New Action(Sub() Contestar(Dialogo, Respuesta)))
                 Exit Sub
             End If
         Next
+    End Sub
+
+    Private Sub Contestar(ByVal Dialogo As Form, ByVal Respuesta As Object)
+        Try
+            If TypeOf Respuesta Is Action(Of Form) Then
+                CType(Respuesta, Action(Of Form))(Dialogo)
+            ElseIf TypeOf Respuesta Is DialogResult Then
+                ' Los botones de los mensajes de Mono no llevan siempre su DialogResult: se fija en el diálogo.
+                Dialogo.DialogResult = CType(Respuesta, DialogResult)
+            ElseIf Dialogo.GetType().Name = "MessageBoxForm" AndAlso Dialogo.Controls.OfType(Of Button)().Any() Then
+                Dialogo.Controls.OfType(Of Button)().First().PerformClick()
+            Else
+                Dialogo.Close()
+            End If
+        Catch ex As Exception
+            Errores.Add(ex)
+            Dialogo.Close()
+        End Try
     End Sub
 
     ''' <summary>Filas de una consulta sobre un archivo de la carpeta de datos.</summary>
