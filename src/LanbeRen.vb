@@ -92,7 +92,11 @@ Partial Friend Class LanbeRen
 				version.DefInstance.EtiquetaURL_Click(version.DefInstance.EtiquetaURL, New System.EventArgs())
 				
 			Case 4 'Programa - Actualizaciones
+				' As with Ayuda and Calculadora, a failure to start the browser is ignored (Mono
+				' does not hand a URL to xdg-open, so Process.Start raises Win32Exception).
+				On Error Resume Next
 				System.Diagnostics.Process.Start("http://www.telterix.example/lanberen2actualizacion.htm")
+				On Error GoTo 0
 				
 			Case 5
 				'Programa - Transferencia entre empresas
@@ -129,10 +133,10 @@ Partial Friend Class LanbeRen
 				'Administración - Generación de sueldos
 				If Not Operacion.FnRestriccionVentana("Generación de sueldos") Then
 					If Not Operacion.FnRestriccionVentanaCompactar("Generación de sueldos") Then
-						' Reads the enabled state of Datos item 12 by position. A disabled item
+						' Reads the enabled state of Datos item 13 by position. A disabled item
 						' means its window is open, and in that case Generación de sueldos is
 						' refused.
-						If Not MainMenu1.MenuItems(2).MenuItems(12).Enabled Then
+						If Not MainMenu1.MenuItems(2).MenuItems(13).Enabled Then
 							MsgBox("Si la ventana Estado está abierta, no es posible ingresar a la ventana Generación de sueldos.", MsgBoxStyle.Critical)
 						Else
 							DefInstance.Cursor = System.Windows.Forms.Cursors.WaitCursor

@@ -137,9 +137,9 @@ Partial Friend Class Maestro
             Return
         End If
 
-        ' A disabled item 12 under menu 2 is read as the Estado window being open, as the message
+        ' A disabled item 13 under menu 2 is read as the Estado window being open, as the message
         ' says.
-        If LanbeRen.DefInstance.MainMenu1.MenuItems.Item(2).MenuItems(12).Enabled = False Then
+        If LanbeRen.DefInstance.MainMenu1.MenuItems.Item(2).MenuItems(13).Enabled = False Then
             MsgBox("Si la ventana Estado está abierta, no es posible ingresar a la ventana Generación de sueldos.", MsgBoxStyle.Critical)
         Else
             With LanbeRen.DefInstance
@@ -373,8 +373,10 @@ Partial Friend Class Maestro
         ' whatever EtiquetaEmail.Text holds, so editing the label changes the address.
         archivo = "mailto:" & EtiquetaEmail.Text
         op = "open"
-        parameters = vbNullString
-        directory = vbNullString
+        ' Empty strings rather than vbNullString (Nothing): Mono's marshalling of a Declare's String
+        ' argument fails on Nothing once the call returns.
+        parameters = ""
+        directory = ""
 
 
         ' hwnd is in parentheses, so it is passed as a copied value.

@@ -246,7 +246,7 @@ Public Class TDEmpresa
                                         FilaD.Item("Nacionalidad") = FilaO.Item("Nacionalidad").ToString
                                         FilaD.Item("EestadoCivil") = FilaO.Item("EestadoCivil").ToString
                                         FilaD.Item("Ingreso") = FilaO.Item("Ingreso").ToString
-                                        FilaD.Item("Egreso") = FilaO.Item("Egreso").ToString
+                                        FilaD.Item("Egreso") = FilaO.Item("Egreso")
                                         FilaD.Item("Categoria") = FilaO.Item("Categoria").ToString
                                         FilaD.Item("Cargo") = FilaO.Item("Cargo").ToString
                                         FilaD.Item("Jornal/Mensual") = FilaO.Item("Jornal/Mensual").ToString
@@ -255,7 +255,7 @@ Public Class TDEmpresa
                                         FilaD.Item("NombreConyuge") = FilaO.Item("NombreConyuge").ToString
                                         FilaD.Item("DocumentoConyuge") = FilaO.Item("DocumentoConyuge").ToString
                                         FilaD.Item("NumeroConyuge") = FilaO.Item("NumeroConyuge").ToString
-                                        FilaD.Item("NacimientoConyuge") = FilaO.Item("NacimientoConyuge").ToString
+                                        FilaD.Item("NacimientoConyuge") = FilaO.Item("NacimientoConyuge")
                                         FilaD.Item("NacionalidadConyuge") = FilaO.Item("NacionalidadConyuge").ToString
                                         FilaD.Item("OpcionJubilacion") = FilaO.Item("OpcionJubilacion").ToString
                                         FilaD.Item("AFJP") = FilaO.Item("AFJP").ToString

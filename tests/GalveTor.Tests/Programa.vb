@@ -120,6 +120,9 @@ Public Module Programa
         For Each Dialogo As Form In Application.OpenForms
             If Dialogo.Modal AndAlso Dialogo.Visible AndAlso Not "respondido".Equals(Dialogo.Tag) Then
                 Dialogo.Tag = "respondido"
+                ' Un diálogo que vuelve a mostrarse (DefInstance con ShowDialog) se responde otra vez.
+                RemoveHandler Dialogo.VisibleChanged, AddressOf Desmarcar
+                AddHandler Dialogo.VisibleChanged, AddressOf Desmarcar
                 Mensajes.Add(TextoDialogo(Dialogo))
                 Dim Respuesta As Object = If(Respuestas.Count > 0, Respuestas.Dequeue(), Nothing)
                 If TypeOf Respuesta Is Action(Of Form) Then
@@ -137,6 +140,10 @@ Public Module Programa
                 Exit Sub
             End If
         Next
+    End Sub
+
+    Private Sub Desmarcar(ByVal sender As Object, ByVal e As EventArgs)
+        If Not CType(sender, Form).Visible Then CType(sender, Form).Tag = Nothing
     End Sub
 
     ''' <summary>Filas de una consulta sobre un archivo de la carpeta de datos.</summary>
