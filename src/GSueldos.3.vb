@@ -60,7 +60,7 @@ Partial Friend Class GSueldos
                 Call SubAbrirTablaBD("SELECT * FROM Empresa")
 
                 'abre tabla de empleados
-                Call SubAbrirTablaBD2("SELECT * FROM SEmpleados WHERE NOT Egreso <> NULL ORDER BY Legajo")
+                Call SubAbrirTablaBD2("SELECT * FROM SEmpleados WHERE Not (Egreso) Is Not Null ORDER BY Legajo")
 
                 'abre la tabla de campos de trabajo
                 Call SubAbrirTablaBD3("SELECT NombreCampo, Inicio, Largo, Tipo, Expresion FROM SCampoSIJP WHERE Inicio <> 0")

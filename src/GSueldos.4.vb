@@ -9,7 +9,7 @@ Partial Friend Class GSueldos
         ' The employee list is reloaded on every activation until ValoresRealizado is set.
         If ValoresRealizado = False Then
             On Error Resume Next
-            Call SubAbrirTablaBD("SELECT * FROM SEmpleados WHERE NOT Egreso <> NULL ORDER BY Legajo")
+            Call SubAbrirTablaBD("SELECT * FROM SEmpleados WHERE Not (Egreso) Is Not Null ORDER BY Legajo")
             ' With Resume Next active, load errors are only detected here. On failure the list
             ' keeps its previous items.
             If FunErrorADONET() Then Exit Sub

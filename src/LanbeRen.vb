@@ -129,10 +129,10 @@ Partial Friend Class LanbeRen
 				'Administración - Generación de sueldos
 				If Not Operacion.FnRestriccionVentana("Generación de sueldos") Then
 					If Not Operacion.FnRestriccionVentanaCompactar("Generación de sueldos") Then
-						' Reads the enabled state of Datos item 12 by position. A disabled item
+						' Reads the enabled state of Datos item 13 by position. A disabled item
 						' means its window is open, and in that case Generación de sueldos is
 						' refused.
-						If Not MainMenu1.MenuItems(2).MenuItems(12).Enabled Then
+						If Not MainMenu1.MenuItems(2).MenuItems(13).Enabled Then
 							MsgBox("Si la ventana Estado está abierta, no es posible ingresar a la ventana Generación de sueldos.", MsgBoxStyle.Critical)
 						Else
 							DefInstance.Cursor = System.Windows.Forms.Cursors.WaitCursor

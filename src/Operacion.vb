@@ -228,7 +228,7 @@ Module Operacion
     ''' </summary>
     Public Function FnRestriccionVentanaCompactar(ByRef NombreVentana As String) As Boolean
 
-        If LanbeRen.DefInstance.MainMenu1.MenuItems(2).MenuItems(11).Enabled = False Then
+        If LanbeRen.DefInstance.MainMenu1.MenuItems(2).MenuItems(12).Enabled = False Then
             MsgBox("Si la ventana Compactar bases de datos está abierta, no es posible ingresar a la ventana " & NombreVentana & ".", 16)
             FnRestriccionVentanaCompactar = True
         Else
@@ -242,7 +242,7 @@ Module Operacion
     ''' </summary>
     Public Function FnRestriccionVentana(ByRef NombreVentana As String) As Boolean
 
-        If LanbeRen.DefInstance.MainMenu1.MenuItems(2).MenuItems(5).Enabled = False Then
+        If LanbeRen.DefInstance.MainMenu1.MenuItems(2).MenuItems(6).Enabled = False Then
             MsgBox("Si la ventana Empresa está abierta, no es posible ingresar a la ventana " & NombreVentana & ".", 16)
             FnRestriccionVentana = True
         Else
