@@ -18,12 +18,20 @@ Public Class GSueldosTests
         Return GSueldos.DefInstance
     End Function
 
-    ''' <summary>Una liquidación sin terminar impide cerrar la ventana: se cancela al final de la prueba.</summary>
+    ''' <summary>
+    ''' Al final de cada prueba se cancela la liquidación sin terminar, que impide cerrar la ventana, y
+    ''' la ventana se cierra (su pregunta se acepta), para que la prueba siguiente empiece sin mensajes.
+    ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         If BloqueoTabla Then
             Responder(Pulsar("Yes"))
             Ejecutar(Sub() GSueldos.DefInstance.BotonCancelar.PerformClick())
         End If
+        Ejecutar(Sub()
+                     For Each Ventana In LanbeRen.DefInstance.MdiChildren.OfType(Of GSueldos)()
+                         Ventana.Close()
+                     Next
+                 End Sub)
     End Sub
 
     ''' <summary>Los mensajes de Mono dan DialogResult sólo al botón de cancelar: se pulsa por su texto.</summary>
@@ -83,7 +91,8 @@ Public Class GSueldosTests
         Assert.False(LanbeRen.DefInstance.MainMenu1.MenuItems(1).MenuItems(0).Enabled)
     End Sub
 
-    ' Valores de sueldo: datos que faltan, filtros de nombre y fecha, nombre repetido y el comienzo.
+    ' Valores de sueldo: datos que faltan, filtros de nombre y fecha, nombre repetido y el comienzo con
+    ' sólo los empleados seleccionados.
     <Fact>
     Public Sub ValoresDeSueldoComienzaLaLiquidacion()
         Dim F = Abrir()
@@ -103,13 +112,17 @@ Public Class GSueldosTests
         Assert.StartsWith("Los datos no pueden ser registrados.", Mensajes(1))
         Assert.False(BloqueoTabla)
         Mensajes.Clear()
+        Ejecutar(Sub()
+                     F.OpcionSeleccion.Checked = True
+                     F.ListaEmpleado.SetSelected(1, True)
+                 End Sub)
         Comenzar(F, "Febrero 2024")
         Assert.Equal(1, Mensajes.Count)
         Assert.StartsWith("Recuerde que los Datos de sueldo no pueden ser modificados", Mensajes(0))
         Dim Descripcion = Consultar("sueldos.mdb", "SELECT * FROM Descripcion WHERE NombreSueldo = 'Febrero 2024'").Rows(0)
         Assert.Equal({#2/5/2024#, CDate("01/01/" & Today.Year)}, {Descripcion("FechaDerecha"), Descripcion("FechaPeriodoDerecho")})
         Assert.Equal({"Empresa Modelo S.A.", "Prueba", "CUIL"}, {Descripcion("Empleador"), Descripcion("Descripcion"), Descripcion("DocEmpleadoA")})
-        Assert.Equal({" 1 Gómez María Laura;;;Sí", " 2 Fernández Jorge Alberto;;;Sí"}, Grilla(F))
+        Assert.Equal({" 2 Fernández Jorge Alberto;;;Sí"}, Grilla(F))
         Assert.Equal({"2   Fernández   Jorge Alberto", "Horas extras 50%", "12,75"}, {F.TextoEmpleadoValor.Text, F.TextoConcepto.Text, F.TextoValor.Text})
         Assert.True(BloqueoTabla And F.TextoValorMulti.Enabled And F.BotonCancelar.Enabled)
         Assert.False(F.BotonDatos.Enabled Or F.BotonSalir.Enabled Or F.TextoNombre.Enabled)
@@ -160,7 +173,7 @@ Public Class GSueldosTests
         Next
         Assert.Equal(1414.8, CDbl(Consultar("sueldos.mdb", "SELECT Neto FROM Resultado WHERE NombreSueldo = 'Febrero 2024' AND Legajo = 1").Rows(0)(0)))
         Assert.Equal("&Nuevo Sueldos", F.BotonDatos.Text)
-        Assert.False(BloqueoTabla Or F.BotonCalculo.Enabled Or Estado.DefInstance.Visible)
+        Assert.False(BloqueoTabla Or F.BotonCalculo.Enabled Or Application.OpenForms.OfType(Of Estado).Any())
         Assert.True(F.Enabled And F.BotonSalir.Enabled)
         Responder(New Action(Of Form)(Sub(d)
                                           CType(d, IClave).TextoClave.Text = "1234"
