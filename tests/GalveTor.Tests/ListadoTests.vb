@@ -1,0 +1,167 @@
+Imports System.Drawing.Printing
+Imports System.Windows.Forms
+
+' Listado de sueldos (LSueldos) y Emitir certificado de trabajo (ECertificado), abiertos desde el
+' menú Administración tras la clave de acceso (1234), sobre la liquidación modelo '1º ENERO 2006'.
+Public Class ListadoTests
+    Private Const Sueldo As String = "1º ENERO 2006"
+
+    ' Abre el elemento del menú Administración y responde la clave de acceso con 1234.
+    Private Shared Sub Abrir(ByVal Elemento As Integer)
+        ' Un diálogo modal se oculta al cerrarse e IClave lo reutiliza: se le quita la marca de
+        ' respondido de una prueba anterior.
+        Ejecutar(Sub() IClave.DefInstance.Tag = Nothing)
+        Responder(New Action(Of Form)(Sub(f)
+                                          Dim Clave = CType(f, IClave)
+                                          For Each Numero As Short In {1, 2, 3, 4}
+                                              Clave.BotonNumero(Numero).PerformClick()
+                                          Next
+                                          Clave.BotonAceptar.PerformClick()
+                                      End Sub))
+        Ejecutar(Sub()
+                     LanbeRen.DefInstance.MainMenu1.MenuItems(1).MenuItems(Elemento).PerformClick()
+                     Esperar()
+                 End Sub)
+    End Sub
+
+    ' Corre la acción, que abre la vista previa del documento, y la cierra cuando se generó;
+    ' devuelve las páginas que dibujó PrintPage. Sin impresora instalada, Mono no genera la vista
+    ' previa y lo avisa.
+    Private Shared Function Previsualizar(ByVal Documento As PrintDocument, ByVal Accion As Action) As Integer
+        Dim Paginas = 0
+        Dim Contar As PrintPageEventHandler = Sub(s, e) Paginas += 1
+        AddHandler Documento.PrintPage, Contar
+        Responder(New Action(Of Form)(Sub(f)
+                                          Dim Cierre As New Timer With {.Interval = 1500}
+                                          AddHandler Cierre.Tick, Sub()
+                                                                      Cierre.Stop()
+                                                                      f.Close()
+                                                                  End Sub
+                                          Cierre.Start()
+                                      End Sub))
+        Ejecutar(Accion)
+        RemoveHandler Documento.PrintPage, Contar
+        If PrinterSettings.InstalledPrinters.Count = 0 Then Assert.Contains("No printers are installed.", Mensajes) Else Assert.True(Paginas > 0)
+        Return Paginas
+    End Function
+
+    Private Shared Function Texto(ByVal Ventana As Form) As String
+        Return CStr(Ventana.GetType().GetField("InformacionImpresion", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Ventana))
+    End Function
+
+    ' Cambia filas de un archivo de la carpeta de datos por el mismo adaptador que usa el programa.
+    Private Shared Sub Cambiar(ByVal Archivo As String, ByVal Sql As String, ByVal Cambio As Action(Of DataTable))
+        Dim Adaptador As New OleDb.OleDbDataAdapter(Sql, "Data Source=" & IO.Path.Combine(Carpeta, Archivo))
+        Dim Constructor As New OleDb.OleDbCommandBuilder(Adaptador)
+        Adaptador.InsertCommand = Constructor.GetInsertCommand
+        Adaptador.DeleteCommand = Constructor.GetDeleteCommand
+        Dim Tabla As New DataTable
+        Adaptador.Fill(Tabla)
+        Cambio(Tabla)
+        Adaptador.Update(Tabla)
+    End Sub
+
+    ' Elige la liquidación, todos los empleados y todos los conceptos listados.
+    Private Shared Sub Elegir(ByVal L As LSueldos)
+        L.ListaSueldo.SetSelected(0, True)
+        For i = 0 To L.ListaEmpleado.Items.Count - 1
+            L.ListaEmpleado.SetSelected(i, True)
+        Next
+        For i = 0 To L.ListaConcepto.Items.Count - 1
+            L.ListaConcepto.SetSelected(i, True)
+        Next
+    End Sub
+
+    ' Las listas se llenan con la liquidación elegida según el tipo de concepto, y cada diseño del
+    ' listado se previsualiza con sus líneas; Config. Imp. abre la configuración de página.
+    <Fact>
+    Public Sub ListadoEnCadaDiseno()
+        Programa.Iniciar()
+        Abrir(2)
+        Dim L = LSueldos.DefInstance
+        Ejecutar(Sub() L.ListaSueldo.SetSelected(0, True))
+        Assert.Equal({Sueldo}, L.ListaSueldo.Items.Cast(Of String))
+        Assert.Equal({"1   Gómez  María Laura", "2   Fernández  Jorge Alberto", "3   Rodríguez  Ana"}, L.ListaEmpleado.Items.Cast(Of String))
+        Assert.Equal({"Antigüedad", "Horas extras 50%", "Jornal", "Sueldo básico"}, L.ListaConcepto.Items.Cast(Of String))
+        Ejecutar(Sub() L.OpcionDeduccion.Checked = True)
+        Assert.Equal({"Jubilación", "Ley 19032", "Obra social"}, L.ListaConcepto.Items.Cast(Of String))
+        Ejecutar(Sub() L.OpcionRetencion.Checked = True)
+
+        Dim Disenos = {(L.OpcionTotal, False, "    2  Fernández                 1.598,00         60,00        271,66      1.386,34          0,00  True"),
+                       (L.OpcionSueldo, True, "  Total del Empleado 2   Fernández del sueldo 1º ENERO 2006       30,00    1.598,00"),
+                       (L.OpcionCentro, False, "Total General Centro de costo Depósito                            30,00    1.598,00"),
+                       (L.OpcionCentro, True, "Totales del C. de costos :       1.598,00         60,00        271,66      1.386,34          0,00"),
+                       (L.OpcionEmpleado, True, "Total Bruto : 1.598,00        Total Adicional : 60,00         Total Deducción : 271,66"),
+                       (L.OpcionTabla, False, "2   Fernández               0,00        102,00      1.496,00          0,00          0,00          0,00")}
+        For Each Diseno In Disenos
+            Previsualizar(L.PrintDocumento, Sub()
+                                                Diseno.Item1.Checked = True
+                                                If L.CheckTotal.Enabled Then L.CheckTotal.Checked = Diseno.Item2
+                                                Elegir(L)
+                                                L.CheckPrevisualizar.Checked = True
+                                                L.BotonImprimirLista.PerformClick()
+                                            End Sub)
+            Assert.Contains(Diseno.Item3, Texto(L))
+        Next
+        Mensajes.Clear()
+        Ejecutar(Sub() L.BotonCImpresion.PerformClick())
+        Assert.Equal({If(PrinterSettings.InstalledPrinters.Count = 0, "No printers are installed.", "Page Setup")}, Mensajes)
+    End Sub
+
+    ' Las filas del listado de Totales pasan por TablaExportacion a Excel, cuyo sustituto escribe la
+    ' hoja como CSV y dice dónde.
+    <Fact>
+    Public Sub ExportarTotalesAExcel()
+        Programa.Iniciar()
+        Abrir(2)
+        Dim L = LSueldos.DefInstance
+        Dim Consola = Console.Out
+        Dim Salida As New IO.StringWriter
+        Console.SetOut(Salida)
+        Try
+            Ejecutar(Sub()
+                         L.OpcionTotal.Checked = True
+                         Elegir(L)
+                         L.BotonExportarExcel.PerformClick()
+                     End Sub)
+        Finally
+            Console.SetOut(Consola)
+        End Try
+        Assert.Empty(Mensajes.Skip(1))
+        Assert.Equal(11, L.TablaExportacion.Items.Count)
+        Dim Lineas = IO.File.ReadAllLines(Salida.ToString().Trim())
+        Assert.Equal(11, Lineas.Length)
+        Assert.Equal("Liquidación de sueldo : ,1º ENERO 2006,Total Bruto,Total Adicional,Total Deduccion,Total Neto,Total Invisible,", Lineas(1))
+        Assert.Equal("2,Fernández,""1.598,00"",""60,00"",""271,66"",""1.386,34"",""0,00"",True", Lineas(4))
+        Assert.Equal("Totales generales :,,""4.370,00"",""180,00"",""742,90"",""3.807,10"",""0,00"",", Lineas(10))
+    End Sub
+
+    ' Sin liquidación, o sin concepto en un listado que los usa, no se lista ni se exporta; el
+    ' listado Tabla admite una sola liquidación.
+    <Fact>
+    Public Sub ComprobacionesAntesDeListar()
+        Programa.Iniciar()
+        Cambiar("sueldos.mdb", "SELECT * FROM Descripcion", Sub(t) t.Rows.Add("2º FEBRERO 2006", Nothing, #3/1/2006#))
+        Abrir(2)
+        Dim L = LSueldos.DefInstance
+        Mensajes.Clear()
+        ' Los botones se habilitan al elegir una liquidación y quedan así al quitarla.
+        Ejecutar(Sub()
+                     L.ListaSueldo.SetSelected(0, True)
+                     L.ListaSueldo.SetSelected(0, False)
+                     L.BotonImprimirLista.PerformClick()
+                 End Sub)
+        Ejecutar(Sub()
+                     L.ListaSueldo.SetSelected(0, True)
+                     L.BotonExportarExcel.PerformClick()
+                 End Sub)
+        Ejecutar(Sub()
+                     L.OpcionTabla.Checked = True
+                     L.ListaSueldo.SetSelected(1, True)
+                     L.ListaConcepto.SetSelected(0, True)
+                     L.BotonImprimirLista.PerformClick()
+                 End Sub)
+        Assert.Equal({"Seleccione, al menos, una Liquidación de sueldos.", "Seleccione, al menos, un Concepto.", "En el listado Tabla, sólo se puede seleccionar una liquidación de sueldos."}, Mensajes)
+        Assert.Equal(0, L.TablaExportacion.Items.Count)
+    End Sub
+End Class
