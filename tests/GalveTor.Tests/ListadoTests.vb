@@ -31,19 +31,23 @@ Public Class ListadoTests
         Dim Paginas = 0
         Dim Contar As PrintPageEventHandler = Sub(s, e) Paginas += 1
         AddHandler Documento.PrintPage, Contar
-        Responder(New Action(Of Form)(Sub(f)
-                                          Dim Cierre As New Timer With {.Interval = 1500}
-                                          AddHandler Cierre.Tick, Sub()
-                                                                      Cierre.Stop()
-                                                                      f.Close()
-                                                                  End Sub
-                                          Cierre.Start()
-                                      End Sub))
+        Responder(CerrarLuego)
         Ejecutar(Accion)
         RemoveHandler Documento.PrintPage, Contar
         If PrinterSettings.InstalledPrinters.Count = 0 Then Assert.Contains("No printers are installed.", Mensajes) Else Assert.True(Paginas > 0)
         Return Paginas
     End Function
+
+    ' Respuesta que cierra la vista previa cuando tuvo tiempo de generarse (o de avisar que no
+    ' hay impresora).
+    Private Shared ReadOnly CerrarLuego As New Action(Of Form)(Sub(f)
+                                                                   Dim Cierre As New Timer With {.Interval = 1500}
+                                                                   AddHandler Cierre.Tick, Sub()
+                                                                                               Cierre.Stop()
+                                                                                               f.Close()
+                                                                                           End Sub
+                                                                   Cierre.Start()
+                                                               End Sub)
 
     Private Shared Function Texto(ByVal Ventana As Form) As String
         Return CStr(Ventana.GetType().GetField("InformacionImpresion", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Ventana))
@@ -130,6 +134,7 @@ Public Class ListadoTests
         Assert.Empty(Mensajes.Skip(1))
         Assert.Equal(11, L.TablaExportacion.Items.Count)
         Dim Lineas = IO.File.ReadAllLines(Salida.ToString().Trim())
+        IO.File.Delete(Salida.ToString().Trim())
         Assert.Equal(11, Lineas.Length)
         Assert.Equal("Liquidación de sueldo : ,1º ENERO 2006,Total Bruto,Total Adicional,Total Deduccion,Total Neto,Total Invisible,", Lineas(1))
         Assert.Equal("2,Fernández,""1.598,00"",""60,00"",""271,66"",""1.386,34"",""0,00"",True", Lineas(4))
@@ -163,5 +168,54 @@ Public Class ListadoTests
                  End Sub)
         Assert.Equal({"Seleccione, al menos, una Liquidación de sueldos.", "Seleccione, al menos, un Concepto.", "En el listado Tabla, sólo se puede seleccionar una liquidación de sueldos."}, Mensajes)
         Assert.Equal(0, L.TablaExportacion.Items.Count)
+    End Sub
+
+    ' El certificado del empleado elegido en la liquidación elegida se previsualiza en dos copias,
+    ' una por página; el doble clic en la liquidación la abre en Consulta/Impresión de sueldos.
+    <Fact>
+    Public Sub CertificadoEnDosCopias()
+        Programa.Iniciar()
+        Abrir(3)
+        Dim C = LanbeRen.DefInstance.MdiChildren.OfType(Of ECertificado).Single()
+        Ejecutar(Sub() C.BotonListado.PerformClick())
+        Assert.Equal({"Faltan datos requeridos."}, Mensajes.Skip(1))
+        Dim Paginas = Previsualizar(C.PrintDocumento, Sub()
+                                                          C.ListaEmpleado.SelectedIndex = 1
+                                                          C.ListaSueldo.SelectedIndex = 0
+                                                          C.CheckPrevisualizar.Checked = True
+                                                          C.BotonListado.PerformClick()
+                                                      End Sub)
+        If Paginas > 0 Then Assert.Equal(2, Paginas)
+        Dim Copia = "Por medio del presente se certifica que Fernández Jorge Alberto Domiciliado en Mitre 950, de la localidad de Avellaneda, trabajó en relación de dependencia para nuestra firma, desde el día 04/08/2003 hasta la actualidad, habiéndose desempeñado en  el cargo de Operario de depósito, siendo su última remuneración de $ 1386,34 mensual/jornal."
+        Dim Certificado = Texto(C)
+        Assert.Equal(2, (Certificado.Length - Certificado.Replace(Copia, "").Length) \ Copia.Length)
+        Assert.Contains("En la ciudad de Av. Belgrano 1234, C.A.B.A., a los " & Today.Day & " días del mes de ", Certificado)
+
+        Ejecutar(Sub()
+                     C.ListaSueldo.SelectedIndex = 0
+                     GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C.ListaSueldo, {EventArgs.Empty})
+                     Esperar()
+                 End Sub)
+        Assert.Equal(Sueldo, GlbLiquidacionAbrir)
+        Assert.Contains(LanbeRen.DefInstance.MdiChildren, Function(f) TypeOf f Is ISueldos)
+    End Sub
+
+    ' Un empleado sin resultado en la liquidación elegida no tiene certificado.
+    <Fact>
+    Public Sub CertificadoSinLiquidacionDelEmpleado()
+        Programa.Iniciar()
+        Cambiar("sueldos.mdb", "SELECT * FROM Resultado WHERE Legajo = 3", Sub(t) t.Rows(0).Delete())
+        Abrir(3)
+        Dim C = LanbeRen.DefInstance.MdiChildren.OfType(Of ECertificado).Single()
+        ' Tras el mensaje, que se acepta, se abre la vista previa del texto vacío.
+        Responder(Nothing, CerrarLuego)
+        Ejecutar(Sub()
+                     C.ListaEmpleado.SelectedIndex = 2
+                     C.ListaSueldo.SelectedIndex = 0
+                     C.CheckPrevisualizar.Checked = True
+                     C.BotonListado.PerformClick()
+                 End Sub)
+        Assert.StartsWith("El empleado no existe, y/o la liquidación de sueldos seleccionada no existe o no posee liquidación del empleado seleccionado.", Mensajes(1))
+        Assert.Equal("", Texto(C))
     End Sub
 End Class
