@@ -54,12 +54,9 @@ Public Class DatosTests
         Assert.Equal(5678.0 ^ 2 - 257, CDbl(Consultar("director.mdb", "SELECT Clave FROM Configuracion").Rows(0)(0)))
 
         For Each Pin In {"1234", "5678"}
-            ' Se pulsa después del tic del reloj que responde, para que responda también el mensaje;
-            ' la misma ventana vuelve a mostrarse, sin la marca de respondida.
-            Ejecutar(Sub() IClave.DefInstance.Tag = Nothing)
             Responder(New Action(Of Form)(Sub(d)
                                               CType(d, IClave).TextoClave.Text = Pin
-                                              d.BeginInvoke(New Action(AddressOf CType(d, IClave).BotonAceptar.PerformClick))
+                                              CType(d, IClave).BotonAceptar.PerformClick()
                                           End Sub))
             Menu(1, 1)
         Next

@@ -72,6 +72,15 @@ Public Module Programa
                              Hija.Close()
                          Next
                          Esperar()
+                         ' Como al iniciar el programa: ninguna ventana marcada como abierta en el menú.
+                         For Each Grupo As MenuItem In LanbeRen.DefInstance.MainMenu1.MenuItems
+                             For Each Elemento As MenuItem In Grupo.MenuItems
+                                 Elemento.Enabled = True
+                                 For Each Hijo As MenuItem In Elemento.MenuItems
+                                     Hijo.Enabled = True
+                                 Next
+                             Next
+                         Next
                          Mensajes.Clear()
                          Dim Inicio As New Portada
                          Inicio.Show()
@@ -149,7 +158,7 @@ Public Module Programa
                 Dialogo.Close()
             End If
         Catch ex As Exception
-            Errores.Add(ex)
+            Errores.Add(New Exception(TextoDialogo(Dialogo) & ": " & ex.Message, ex))
             Dialogo.Close()
         End Try
     End Sub
