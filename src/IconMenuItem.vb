@@ -25,7 +25,7 @@ Friend Class IconMenuItem
 	
 	Protected Overrides Sub OnMeasureItem(ByVal e As System.Windows.Forms.MeasureItemEventArgs)
 		Dim Medida As System.Drawing.SizeF = e.Graphics.MeasureString(Me.Text & "     " & FnTextoAtajo(), System.Windows.Forms.SystemInformation.MenuFont)
-		e.ItemWidth = AnchoIcono + CInt(Medida.Width) + 8
+		e.ItemWidth = AnchoIcono + CInt(Medida.Width) + 20
 		e.ItemHeight = Math.Max(AnchoIcono, CInt(Medida.Height) + 4)
 	End Sub
 	
