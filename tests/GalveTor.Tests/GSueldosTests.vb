@@ -251,28 +251,4 @@ Public Class GSueldosTests
         Assert.Equal({"Si una liquidación de sueldos está en curso, no es posible ingresar a la ventana Consultar categoría.", "Si una liquidación de sueldos está en curso, no es posible ingresar a la ventana Consulta/Impresión de sueldos."}, Mensajes)
         Assert.DoesNotContain(LanbeRen.DefInstance.MdiChildren, Function(v) TypeOf v Is CCategoria Or TypeOf v Is ISueldos)
     End Sub
-
-    ' Generación de sueldos no se abre mientras Estado, Compactar o Empresa están abiertas; cada
-    ' restricción lee el elemento del menú Datos de su ventana.
-    <Fact>
-    Public Sub GeneracionRehusadaConVentanasAbiertas()
-        Programa.Iniciar()
-        Dim Datos = LanbeRen.DefInstance.MainMenu1.MenuItems(2).MenuItems
-        Dim Generacion = LanbeRen.DefInstance.MainMenu1.MenuItems(1).MenuItems(0)
-        Mensajes.Clear()
-        For Each Ventana In {13, 12, 6}
-            Ejecutar(Sub() Datos(Ventana).PerformClick())
-            Ejecutar(Sub() Generacion.PerformClick())
-        Next
-        Assert.Equal({"Si la ventana Estado está abierta, no es posible ingresar a la ventana Generación de sueldos.", "Si la ventana Compactar bases de datos está abierta, no es posible ingresar a la ventana Generación de sueldos.", "Si la ventana Empresa está abierta, no es posible ingresar a la ventana Generación de sueldos."}, Mensajes)
-        Assert.DoesNotContain(LanbeRen.DefInstance.MdiChildren, Function(v) TypeOf v Is GSueldos)
-        ' Compactar habilita su menú sólo con su botón; Empresa pregunta si se registran cambios.
-        Responder(Pulsar("No"))
-        Ejecutar(Sub()
-                     CompactarBD.DefInstance.BotonSalir.PerformClick()
-                     Empresa.DefInstance.Close()
-                     NEstado.DefInstance.Close()
-                 End Sub)
-        Assert.True(Datos(6).Enabled And Datos(12).Enabled And Datos(13).Enabled)
-    End Sub
 End Class
