@@ -58,31 +58,4 @@ Public Class CategoriaTests
         Assert.Equal(4, Mensajes.Count)
         Assert.Equal({"Administrativo", "Operario", "Sin Categoría", "Vendedor"}, Consultar("director.mdb", "SELECT Categoria FROM SCategoria ORDER BY Categoria").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
     End Sub
-
-    ''' <summary>
-    ''' Pulsa, en el hilo del programa, un botón que abre la vista previa del documento; la vista
-    ''' queda abierta un momento (así se dibuja y pide sus páginas) y se cierra. Sin impresora, Mono
-    ''' no arma la vista previa y lo avisa; con ella, el documento dio al menos una página.
-    ''' </summary>
-    Public Shared Function VerPaginas(ByVal Documento As Drawing.Printing.PrintDocument, ByVal Pulsar As Action) As Integer
-        Dim Paginas = 0
-        Dim Contar As Drawing.Printing.PrintPageEventHandler = Sub(s, e) Paginas += 1
-        AddHandler Documento.PrintPage, Contar
-        Responder(New Action(Of Form)(Sub(f)
-                                          Dim Cierre As New Timer With {.Interval = 1500}
-                                          AddHandler Cierre.Tick, Sub()
-                                                                      Cierre.Stop()
-                                                                      f.Close()
-                                                                  End Sub
-                                          Cierre.Start()
-                                      End Sub))
-        Ejecutar(Pulsar)
-        RemoveHandler Documento.PrintPage, Contar
-        If Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 Then
-            Assert.Contains("No printers are installed.", Mensajes)
-        Else
-            Assert.True(Paginas > 0)
-        End If
-        Return Paginas
-    End Function
 End Class

@@ -31,7 +31,7 @@ Public Class CentroCostoTests
                      Assert.Equal({"LOG", "Envíos"}, {C.TextoCodigo.Text, C.TextoObservacion.Text})
                      C.CheckPrevisualizar.Checked = True
                  End Sub)
-        CategoriaTests.VerPaginas(C.PrintDocumento, Sub() C.BotonListado.PerformClick())
+        VerPaginas(C.PrintDocumento, Sub() C.BotonListado.PerformClick())
 
         Mensajes.Clear()
         Ejecutar(Sub()

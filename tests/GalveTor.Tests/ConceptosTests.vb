@@ -158,33 +158,4 @@ Public Class ConceptosTests
         Lista.SelectedItem = Elemento
         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Lista, {EventArgs.Empty})
     End Sub
-
-    Private Shared Function SinImpresora() As Boolean
-        Return Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0
-    End Function
-
-    ''' <summary>
-    ''' Pulsa el botón que abre la vista previa; queda abierta un momento (se dibuja y pide sus
-    ''' páginas) y se cierra. Sin impresora Mono no la arma y lo avisa; con ella hay páginas.
-    ''' </summary>
-    Private Shared Sub VerPaginas(ByVal Documento As Drawing.Printing.PrintDocument, ByVal Pulsar As Action)
-        Dim Paginas = 0
-        Dim Contar As Drawing.Printing.PrintPageEventHandler = Sub(s, e) Paginas += 1
-        AddHandler Documento.PrintPage, Contar
-        Responder(New Action(Of Form)(Sub(f)
-                                          Dim Cierre As New Timer With {.Interval = 1500}
-                                          AddHandler Cierre.Tick, Sub()
-                                                                      Cierre.Stop()
-                                                                      f.Close()
-                                                                  End Sub
-                                          Cierre.Start()
-                                      End Sub))
-        Ejecutar(Pulsar)
-        RemoveHandler Documento.PrintPage, Contar
-        If SinImpresora() Then
-            Assert.Contains("No printers are installed.", Mensajes)
-        Else
-            Assert.True(Paginas > 0)
-        End If
-    End Sub
 End Class

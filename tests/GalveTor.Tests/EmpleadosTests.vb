@@ -26,18 +26,7 @@ Public Class EmpleadosTests
     ' Pulsa el botón que abre la vista previa y la cierra cuando se generó. Sin impresora instalada,
     ' Mono no genera la vista previa y lo avisa.
     Private Shared Sub Previsualizar(ByVal Documento As PrintDocument, ByVal Boton As Button)
-        Dim Paginas = 0
-        AddHandler Documento.PrintPage, Sub(s, e) Paginas += 1
-        Responder(New Action(Of Form)(Sub(f)
-                                          Dim Cierre As New Timer With {.Interval = 1500}
-                                          AddHandler Cierre.Tick, Sub()
-                                                                      Cierre.Stop()
-                                                                      f.Close()
-                                                                  End Sub
-                                          Cierre.Start()
-                                      End Sub))
-        Ejecutar(Sub() Boton.PerformClick())
-        If PrinterSettings.InstalledPrinters.Count = 0 Then Assert.Contains("No printers are installed.", Mensajes) Else Assert.True(Paginas > 0)
+        VerPaginas(Documento, Sub() Boton.PerformClick())
     End Sub
 
     ' Escribe la ecuación en el editor de fórmulas y la acepta. El editor es una sola ventana que se

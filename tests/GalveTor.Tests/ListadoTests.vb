@@ -27,27 +27,7 @@ Public Class ListadoTests
     ' Corre la acción, que abre la vista previa del documento, y la cierra cuando se generó;
     ' devuelve las páginas que dibujó PrintPage. Sin impresora instalada, Mono no genera la vista
     ' previa y lo avisa.
-    Private Shared Function Previsualizar(ByVal Documento As PrintDocument, ByVal Accion As Action) As Integer
-        Dim Paginas = 0
-        Dim Contar As PrintPageEventHandler = Sub(s, e) Paginas += 1
-        AddHandler Documento.PrintPage, Contar
-        Responder(CerrarLuego)
-        Ejecutar(Accion)
-        RemoveHandler Documento.PrintPage, Contar
-        If PrinterSettings.InstalledPrinters.Count = 0 Then Assert.Contains("No printers are installed.", Mensajes) Else Assert.True(Paginas > 0)
-        Return Paginas
-    End Function
 
-    ' Respuesta que cierra la vista previa cuando tuvo tiempo de generarse (o de avisar que no
-    ' hay impresora).
-    Private Shared ReadOnly CerrarLuego As New Action(Of Form)(Sub(f)
-                                                                   Dim Cierre As New Timer With {.Interval = 1500}
-                                                                   AddHandler Cierre.Tick, Sub()
-                                                                                               Cierre.Stop()
-                                                                                               f.Close()
-                                                                                           End Sub
-                                                                   Cierre.Start()
-                                                               End Sub)
 
     Private Shared Function Texto(ByVal Ventana As Form) As String
         Return CStr(Ventana.GetType().GetField("InformacionImpresion", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Ventana))
@@ -98,7 +78,7 @@ Public Class ListadoTests
                        (L.OpcionEmpleado, True, "Total Bruto : 1.598,00        Total Adicional : 60,00         Total Deducción : 271,66"),
                        (L.OpcionTabla, False, "2   Fernández               0,00        102,00      1.496,00          0,00          0,00          0,00")}
         For Each Diseno In Disenos
-            Previsualizar(L.PrintDocumento, Sub()
+            VerPaginas(L.PrintDocumento, Sub()
                                                 Diseno.Item1.Checked = True
                                                 If L.CheckTotal.Enabled Then L.CheckTotal.Checked = Diseno.Item2
                                                 Elegir(L)
@@ -179,7 +159,7 @@ Public Class ListadoTests
         Dim C = LanbeRen.DefInstance.MdiChildren.OfType(Of ECertificado).Single()
         Ejecutar(Sub() C.BotonListado.PerformClick())
         Assert.Equal({"Faltan datos requeridos."}, Mensajes.Skip(1))
-        Dim Paginas = Previsualizar(C.PrintDocumento, Sub()
+        Dim Paginas = VerPaginas(C.PrintDocumento, Sub()
                                                           C.ListaEmpleado.SelectedIndex = 1
                                                           C.ListaSueldo.SelectedIndex = 0
                                                           C.CheckPrevisualizar.Checked = True

@@ -163,6 +163,41 @@ Public Module Programa
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Pulsa, en el hilo del programa, un botón que abre la vista previa del documento; la vista
+    ''' queda abierta un momento (así se dibuja y pide sus páginas) y se cierra. Sin impresora, Mono
+    ''' no arma la vista previa y lo avisa; con ella, el documento dio al menos una página.
+    ''' </summary>
+    Public Function VerPaginas(ByVal Documento As Drawing.Printing.PrintDocument, ByVal Pulsar As Action) As Integer
+        Dim Paginas = 0
+        Dim Contar As Drawing.Printing.PrintPageEventHandler = Sub(s, e) Paginas += 1
+        AddHandler Documento.PrintPage, Contar
+        Responder(CerrarLuego)
+        Ejecutar(Pulsar)
+        RemoveHandler Documento.PrintPage, Contar
+        If SinImpresora() Then
+            Assert.Contains("No printers are installed.", Mensajes)
+        Else
+            Assert.True(Paginas > 0)
+        End If
+        Return Paginas
+    End Function
+
+    ''' <summary>Respuesta que cierra la vista previa cuando tuvo tiempo de generarse (o de avisar
+    ''' que no hay impresora).</summary>
+    Public ReadOnly CerrarLuego As New Action(Of Form)(Sub(f)
+                                                           Dim Cierre As New Timer With {.Interval = 1500}
+                                                           AddHandler Cierre.Tick, Sub()
+                                                                                       Cierre.Stop()
+                                                                                       f.Close()
+                                                                                   End Sub
+                                                           Cierre.Start()
+                                                       End Sub)
+
+    Public Function SinImpresora() As Boolean
+        Return Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0
+    End Function
+
     ''' <summary>Filas de una consulta sobre un archivo de la carpeta de datos.</summary>
     Public Function Consultar(ByVal Archivo As String, ByVal Sql As String) As DataTable
         Dim Tabla As New DataTable

@@ -58,7 +58,7 @@ Public Class SicossTests
                      M.CheckPrevisualizar.Checked = True
                  End Sub)
         Assert.Equal({"Los datos se modificaron con éxito."}, Mensajes)
-        CategoriaTests.VerPaginas(M.PrintDocumento, Sub() M.BotonListado.PerformClick())
+        VerPaginas(M.PrintDocumento, Sub() M.BotonListado.PerformClick())
         Ejecutar(Sub()
                      Responder(DialogResult.Yes)
                      M.BotonEliminar.PerformClick()
@@ -101,7 +101,7 @@ Public Class SicossTests
         Assert.Equal({"El campo se modificó con éxito.", "El campo se modificó con éxito. ¿Desea trasladar el valor de Expresión genérica a todos los empleados?"}, Mensajes)
         Assert.Equal({63L, 5L, "244/75"}, Filas("SELECT Inicio, Largo, Valor FROM SCampoSIJP WHERE NombreCampo = 'Convenio'"))
         Assert.Equal({"244/75", "244/75", "244/75"}, Filas("SELECT Valor FROM SEmpleadosCampoSIJP ORDER BY Legajo"))
-        CategoriaTests.VerPaginas(E.PrintDocumento, Sub() E.BotonListado.PerformClick())
+        VerPaginas(E.PrintDocumento, Sub() E.BotonListado.PerformClick())
 
         Mensajes.Clear()
         Ejecutar(Sub()
