@@ -35,8 +35,9 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             End Get
         End Property
 
-        ' Each array hooks the element events that the forms handle through it.
-        Protected MustOverride Sub HookEvents(ByVal Element As T)
+        ' Each array hooks the element events that the forms handle through it (none by default).
+        Protected Overridable Sub HookEvents(ByVal Element As T)
+        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

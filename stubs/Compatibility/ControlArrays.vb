@@ -77,9 +77,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             MyBase.New(Container)
         End Sub
 
-        Protected Overrides Sub HookEvents(ByVal Element As TextBox)
-        End Sub
-
     End Class
 
     Public Class GroupBoxArray
@@ -87,9 +84,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
         Public Sub New(ByVal Container As IContainer)
             MyBase.New(Container)
-        End Sub
-
-        Protected Overrides Sub HookEvents(ByVal Element As GroupBox)
         End Sub
 
     End Class
