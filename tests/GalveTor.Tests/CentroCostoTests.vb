@@ -1,10 +1,6 @@
 Imports System.Windows.Forms
 
 Public Class CentroCostoTests
-    Private Shared Function Ventana(Of T As Form)() As T
-        Return LanbeRen.DefInstance.MdiChildren.OfType(Of T)().First()
-    End Function
-
     ' Nuevo (nombre requerido), Consultar (ver y vista previa del listado), Modificar y Eliminar.
     <Fact>
     Public Sub NuevoConsultarModificarEliminar()
@@ -12,7 +8,7 @@ Public Class CentroCostoTests
         Dim Datos = LanbeRen.DefInstance.MainMenu1.MenuItems(2).MenuItems(2)
         Ejecutar(Sub()
                      Datos.MenuItems(1).PerformClick()
-                     Dim N = Ventana(Of NCentroCosto)()
+                     Dim N = Hija(Of NCentroCosto)()
                      N.BotonRegistrar.PerformClick()
                      N.TextoNombre.Text = "Logística"
                      N.TextoCodigo.Text = "LOG"
@@ -25,7 +21,7 @@ Public Class CentroCostoTests
         Dim C As CCentroCosto = Nothing
         Ejecutar(Sub()
                      Datos.MenuItems(0).PerformClick()
-                     C = Ventana(Of CCentroCosto)()
+                     C = Hija(Of CCentroCosto)()
                      Assert.DoesNotContain("Sin Centro de costos", C.CombinadaSeleccion.Items.Cast(Of String))
                      C.CombinadaSeleccion.SelectedItem = "Logística"
                      Assert.Equal({"LOG", "Envíos"}, {C.TextoCodigo.Text, C.TextoObservacion.Text})
@@ -36,7 +32,7 @@ Public Class CentroCostoTests
         Mensajes.Clear()
         Ejecutar(Sub()
                      Datos.MenuItems(2).PerformClick()
-                     Dim M = Ventana(Of MCentroCosto)()
+                     Dim M = Hija(Of MCentroCosto)()
                      M.CombinadaSeleccion.SelectedItem = "Logística"
                      M.TextoCodigo.Text = "LGT"
                      M.BotonRegistrar.PerformClick()
@@ -54,7 +50,7 @@ Public Class CentroCostoTests
         Programa.Iniciar()
         Ejecutar(Sub()
                      LanbeRen.DefInstance.MainMenu1.MenuItems(2).MenuItems(2).MenuItems(2).PerformClick()
-                     Dim M = Ventana(Of MCentroCosto)()
+                     Dim M = Hija(Of MCentroCosto)()
                      M.CombinadaSeleccion.SelectedItem = "Administración"
                      M.TextoCodigo.Text = "ADX"
                      Responder(DialogResult.Yes)

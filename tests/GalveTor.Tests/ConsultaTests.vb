@@ -9,21 +9,9 @@ Public Class ConsultaTests
     Private Const Modelo As String = "1º ENERO 2006"
     Private Const Prueba As String = "PRUEBA MARZO 2024"
 
-    ''' <summary>
-    ''' Actúa sobre el diálogo después del tic que lo encontró, así los diálogos que abra también se
-    ''' responden. Cerrado, el diálogo pierde su marca de respondido: las ventanas DefInstance se
-    ''' ocultan y vuelven a mostrarse.
-    ''' </summary>
+    ''' <summary>Acción sobre el diálogo de tipo T que el programa mostró.</summary>
     Private Shared Function Luego(Of T As Form)(ByVal Accion As Action(Of T)) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(New Action(Sub()
-                                                   Accion(CType(f, T))
-                                                   If Not f.Visible Then f.Tag = Nothing
-                                               End Sub))
-    End Function
-
-    ''' <summary>Cierra un mensaje con la respuesta dada (los botones de los mensajes de Mono no llevan DialogResult).</summary>
-    Private Shared Function Boton(ByVal Respuesta As DialogResult) As Action(Of Form)
-        Return Sub(f) f.DialogResult = Respuesta
+        Return Sub(f) Accion(CType(f, T))
     End Function
 
     ''' <summary>Teclea la clave con los botones de dígitos y acepta; si la ventana sigue abierta, la cancela.</summary>
@@ -35,19 +23,6 @@ Public Class ConsultaTests
                                     c.BotonAceptar.PerformClick()
                                     If Not c.IsDisposed AndAlso c.Visible Then c.BotonCancelar.PerformClick()
                                 End Sub)
-    End Function
-
-    ''' <summary>Deja el diálogo abierto un momento (la vista previa genera sus páginas al pintarse) y lo cierra.</summary>
-    Private Shared Function Cerrar() As Action(Of Form)
-        Return Sub(d)
-                   Dim Reloj As New Timer With {.Interval = 1000}
-                   AddHandler Reloj.Tick, Sub()
-                                              Reloj.Stop()
-                                              d.Close()
-                                              d.Tag = Nothing
-                                          End Sub
-                   Reloj.Start()
-               End Sub
     End Function
 
     ''' <summary>Consulta abierta por el menú con la clave inicial, y la liquidación elegida en la lista.</summary>
@@ -180,7 +155,7 @@ Public Class ConsultaTests
                                             m.TextoValor.Text = "1300"
                                             m.BotonAceptar.PerformClick()
                                         End Sub),
-                  Boton(DialogResult.Yes),
+                  DialogResult.Yes,
                   Luego(Of IMFConcepto)(Sub(m)
                                             m.TextoMulti.Text = "10"
                                             m.BotonAceptar.PerformClick()
@@ -214,7 +189,7 @@ Public Class ConsultaTests
         Programa.Iniciar()
         ArmarPrueba()
         Dim F = Abrir()
-        Responder(Nothing, Boton(DialogResult.Yes))
+        Responder(Nothing, DialogResult.Yes)
         Ejecutar(Sub()
                      F.BotonEliminar.PerformClick()
                      F.ListaSueldo.SelectedItem = Prueba
@@ -288,7 +263,7 @@ Public Class ConsultaTests
                                        m.BotonEliminar.PerformClick()
                                        m.BotonRegistrarHijoNuevo.PerformClick()
                                        m.BotonSalir.PerformClick()
-                                   End Sub), Boton(DialogResult.Yes),
+                                   End Sub), DialogResult.Yes,
                   Luego(Of NHijoS)(Sub(n)
                                        n.TextoNombreHijo.Text = "PÉREZ JUAN"
                                        n.OpcionDNIHijo.Checked = True
@@ -317,7 +292,7 @@ Public Class ConsultaTests
         Dim Paginas = 0
         AddHandler F.PrintDocumento2R.PrintPage, Sub() Paginas += 1
         AddHandler F.PrintDocumentoR.PrintPage, Sub() Paginas += 1
-        Responder(Nothing, Cerrar())
+        Responder(Nothing, CerrarLuego)
         Ejecutar(Sub()
                      F.CheckPrevisualizar.Checked = True
                      F.BotonRecibos.PerformClick()
@@ -335,7 +310,7 @@ Public Class ConsultaTests
         Assert.Equal(3, Split(Texto, " Firma empleado" & vbCrLf).Length - 1)
         Assert.Equal(3, Split(Texto, " Firma empleador" & vbCrLf).Length - 1)
         Paginas = 0
-        Responder(Nothing, Cerrar(), Cerrar())
+        Responder(Nothing, CerrarLuego, CerrarLuego)
         Ejecutar(Sub()
                      F.Check2Recibos.Checked = False
                      F.BotonRecibos.PerformClick()
@@ -365,7 +340,7 @@ Public Class ConsultaTests
                                        l.TextoHoja.Text = "3"
                                        l.BotonEncabezado.PerformClick()
                                        l.BotonSalir.PerformClick()
-                                   End Sub), Nothing, Cerrar(), Cerrar())
+                                   End Sub), Nothing, CerrarLuego, CerrarLuego)
         Ejecutar(Sub() F.BotonLibro.PerformClick())
         Assert.Equal({"Impresión Libro de sueldos", "Disculpe, en estado Demo no se actualizará el reporte. Se visualizará el Libro de Sueldos de la liquidación Demo.", "TelteRix LanbeRen 2010", "TelteRix LanbeRen 2010"}, Mensajes.Skip(1))
         Assert.Equal({1, 3}, {Paginas, Hojas})

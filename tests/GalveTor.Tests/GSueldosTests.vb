@@ -24,7 +24,7 @@ Public Class GSueldosTests
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         If BloqueoTabla Then
-            Responder(Pulsar("Yes"))
+            Responder(DialogResult.Yes)
             Ejecutar(Sub() GSueldos.DefInstance.BotonCancelar.PerformClick())
         End If
         Ejecutar(Sub()
@@ -33,13 +33,6 @@ Public Class GSueldosTests
                      Next
                  End Sub)
     End Sub
-
-    ''' <summary>Los mensajes de Mono dan DialogResult sólo al botón de cancelar: se pulsa por su texto.</summary>
-    Private Shared Function Pulsar(ByVal Texto As String) As Action(Of Form)
-        Return Sub(d)
-                   d.Controls.OfType(Of Button)().First(Function(b) b.Text = Texto).PerformClick()
-               End Sub
-    End Function
 
     ''' <summary>Llama a un On... protegido del control, como lo hace el teclado o el ratón.</summary>
     Private Shared Sub Evento(ByVal Control As Control, ByVal Nombre As String, ByVal Argumento As EventArgs)
@@ -62,7 +55,7 @@ Public Class GSueldosTests
                      F.TextoNombre.Text = Nombre
                      F.TextoObservacion.Text = "Prueba"
                  End Sub)
-        Responder(Pulsar("Yes"))
+        Responder(DialogResult.Yes)
         Ejecutar(Sub() F.BotonDatos.PerformClick())
         Ejecutar(Sub() Esperar())
     End Sub
@@ -198,10 +191,10 @@ Public Class GSueldosTests
         Ejecutar(Sub() F.BotonCalculo.PerformClick())
         Ejecutar(Sub() Esperar())
         Mensajes.Clear()
-        Responder(Pulsar("No"))
+        Responder(DialogResult.No)
         Ejecutar(Sub() F.BotonCancelar.PerformClick())
         Assert.Equal(17, Filas("Parcial", "Febrero 2024"))
-        Responder(Pulsar("Yes"))
+        Responder(DialogResult.Yes)
         Ejecutar(Sub() F.BotonCancelar.PerformClick())
         Assert.Equal(2, Mensajes.Count)
         Assert.StartsWith("Al cancelar perderá todos los datos calculados", Mensajes(1))
@@ -229,7 +222,7 @@ Public Class GSueldosTests
         Assert.Equal("&Valores de sueldo", F.BotonDatos.Text)
         Assert.True(F.TextoNombre.Enabled And F.TextoNombre.Text = "" And F.TablaConcepto.Items.Count = 0)
         Mensajes.Clear()
-        Responder(Pulsar("No"), Pulsar("Yes"))
+        Responder(DialogResult.No, DialogResult.Yes)
         Ejecutar(Sub() F.BotonSalir.PerformClick())
         Assert.False(F.IsDisposed)
         Ejecutar(Sub() F.BotonSalir.PerformClick())

@@ -8,9 +8,6 @@ Public Class ListadoTests
 
     ' Abre el elemento del menú Administración y responde la clave de acceso con 1234.
     Private Shared Sub Abrir(ByVal Elemento As Integer)
-        ' Un diálogo modal se oculta al cerrarse e IClave lo reutiliza: se le quita la marca de
-        ' respondido de una prueba anterior.
-        Ejecutar(Sub() IClave.DefInstance.Tag = Nothing)
         Responder(New Action(Of Form)(Sub(f)
                                           Dim Clave = CType(f, IClave)
                                           For Each Numero As Short In {1, 2, 3, 4}

@@ -13,10 +13,6 @@ Public Class MenuProgramaTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Control, {EventArgs.Empty})
     End Sub
 
-    Private Shared Function Hija(Of T As Form)() As T
-        Return LanbeRen.DefInstance.MdiChildren.OfType(Of T)().Single()
-    End Function
-
     ' Cada botón abre su ventana como el elemento del menú (Consulta/Impresión y Listados tras la
     ' clave de acceso) y deshabilita el mismo elemento; el correo pasa por ShellExecuteA sin error;
     ' cerrar el Maestro vuelve a habilitar su elemento.

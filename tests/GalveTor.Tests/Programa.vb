@@ -68,8 +68,8 @@ Public Module Programa
             Ejecutar(Sub() Esperar())
         Else
             Ejecutar(Sub()
-                         For Each Hija In LanbeRen.DefInstance.MdiChildren
-                             Hija.Close()
+                         For Each Ventana In LanbeRen.DefInstance.MdiChildren
+                             Ventana.Close()
                          Next
                          Esperar()
                          ' Como al iniciar el programa: ninguna ventana marcada como abierta en el menú.
@@ -135,7 +135,8 @@ Public Module Programa
             If Dialogo.Modal AndAlso Dialogo.Visible AndAlso Not "respondido".Equals(Dialogo.Tag) Then
                 Dialogo.Tag = "respondido"
                 ' Las ventanas que DefInstance reutiliza se responden de nuevo cada vez que se muestran.
-                AddHandler Dialogo.VisibleChanged, Sub(s, a) If Not CType(s, Form).Visible Then CType(s, Form).Tag = Nothing
+                RemoveHandler Dialogo.VisibleChanged, AddressOf Desmarcar
+                AddHandler Dialogo.VisibleChanged, AddressOf Desmarcar
                 Mensajes.Add(TextoDialogo(Dialogo))
                 Dim Respuesta As Object = If(Respuestas.Count > 0, Respuestas.Dequeue(), Nothing)
                 ' Fuera del tick, para que una respuesta que abre otro diálogo no detenga el reloj.
@@ -143,6 +144,10 @@ Public Module Programa
                 Exit Sub
             End If
         Next
+    End Sub
+
+    Private Sub Desmarcar(ByVal sender As Object, ByVal e As EventArgs)
+        If Not CType(sender, Form).Visible Then CType(sender, Form).Tag = Nothing
     End Sub
 
     Private Sub Contestar(ByVal Dialogo As Form, ByVal Respuesta As Object)
@@ -196,6 +201,11 @@ Public Module Programa
 
     Public Function SinImpresora() As Boolean
         Return Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0
+    End Function
+
+    ''' <summary>La ventana hija abierta de tipo T.</summary>
+    Public Function Hija(Of T As Form)() As T
+        Return LanbeRen.DefInstance.MdiChildren.OfType(Of T)().Single()
     End Function
 
     ''' <summary>Filas de una consulta sobre un archivo de la carpeta de datos.</summary>
