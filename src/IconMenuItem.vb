@@ -13,7 +13,7 @@ Friend Class IconMenuItem
 	
 	Public Sub New(ByVal Texto As String, ByVal IconoMenu As System.Drawing.Icon, ByVal AlHacerClick As System.EventHandler, ByVal Atajo As System.Windows.Forms.Shortcut)
 		MyBase.New(Texto, AlHacerClick, Atajo)
-		Icono = IconoMenu
+		If Not IconoMenu Is Nothing Then Icono = New System.Drawing.Icon(IconoMenu, 16, 16)
 		Me.OwnerDraw = True
 	End Sub
 	
@@ -40,7 +40,7 @@ Friend Class IconMenuItem
 			ColorTexto = System.Drawing.SystemColors.MenuText
 		End If
 		e.Graphics.FillRectangle(If(Seleccionado And Me.Enabled, System.Drawing.SystemBrushes.Highlight, System.Drawing.SystemBrushes.Menu), e.Bounds)
-		If Not Icono Is Nothing Then e.Graphics.DrawIcon(New System.Drawing.Icon(Icono, 16, 16), e.Bounds.Left + 3, e.Bounds.Top + (e.Bounds.Height - 16) \ 2)
+		If Not Icono Is Nothing Then e.Graphics.DrawIcon(Icono, e.Bounds.Left + 3, e.Bounds.Top + (e.Bounds.Height - 16) \ 2)
 		Dim Formato As New System.Drawing.StringFormat
 		Formato.HotkeyPrefix = System.Drawing.Text.HotkeyPrefix.Show
 		Formato.LineAlignment = System.Drawing.StringAlignment.Center
