@@ -27,7 +27,7 @@ Public Class ConsultaTests
 
     ''' <summary>Consulta abierta por el menú con la clave inicial, y la liquidación elegida en la lista.</summary>
     Private Shared Function Abrir(Optional ByVal Liquidacion As String = Modelo) As ISueldos
-        Responder(Clave("1234"))
+        Responder(Clave("1111"))
         Ejecutar(Sub() LanbeRen.DefInstance.MainMenu1.MenuItems(1).MenuItems(1).PerformClick())
         Dim F As ISueldos = Nothing
         Ejecutar(Sub()
@@ -82,7 +82,7 @@ Public Class ConsultaTests
         Programa.Iniciar()
         Dim Menu = LanbeRen.DefInstance.MainMenu1.MenuItems(1).MenuItems(1)
         Responder(Clave(""), Nothing, Luego(Of IClave)(Sub(c)
-                                                           c.TextoClave.Text = "9999"
+                                                           c.TextoClave.Text = "1234"
                                                            c.BotonAceptar.PerformClick()
                                                        End Sub))
         Ejecutar(Sub() Menu.PerformClick())
@@ -214,9 +214,9 @@ Public Class ConsultaTests
         Assert.True(Confirmado())
         Assert.False(F.BotonCalculo.Enabled Or F.BotonAdicion.Enabled Or F.BotonEliminar.Enabled Or F.BotonHijoSueldo.Enabled)
         Responder(Luego(Of IClave)(Sub(c)
-                                       c.TextoClave.Text = "1111"
+                                       c.TextoClave.Text = "1234"
                                        c.BotonAceptar.PerformClick()
-                                   End Sub), Nothing, Clave("1234"))
+                                   End Sub), Nothing, Clave("1111"))
         Ejecutar(Sub() Elevar(F.CheckConfirmada, "Click", EventArgs.Empty))
         Assert.True(F.CheckConfirmada.Checked)
         Assert.True(Confirmado())

@@ -33,7 +33,7 @@ Public Class DatosTests
         Menu(2, 11)
         Dim F = Clave.DefInstance
         Dim Barra As String = Nothing
-        For Each Datos In {({"", "5678", "5678"}), ({"4321", "5678", "5678"}), ({"1234", "5678", "8765"}), ({"12a", "5678", "5678"})}
+        For Each Datos In {({"", "5678", "5678"}), ({"4321", "5678", "5678"}), ({"1111", "5678", "8765"}), ({"12a", "5678", "5678"})}
             Ejecutar(Sub()
                          F.TextoClaveAnterior.Text = Datos(0) : F.TextoClaveActual.Text = Datos(1) : F.TextoConfirmar.Text = Datos(2)
                          F.BotonAceptar.PerformClick()
@@ -47,13 +47,13 @@ Public Class DatosTests
         Assert.True(Tecla.Handled)
         Assert.Equal("Recuerde que los caracteres permitidos son solo numéricos.", Mensajes.Last())
         Ejecutar(Sub()
-                     F.TextoClaveAnterior.Text = "1234"
+                     F.TextoClaveAnterior.Text = "1111"
                      F.BotonAceptar.PerformClick()
                  End Sub)
         Assert.True(F.IsDisposed)
         Assert.Equal(5678.0 ^ 2 - 257, CDbl(Consultar("director.mdb", "SELECT Clave FROM Configuracion").Rows(0)(0)))
 
-        For Each Pin In {"1234", "5678"}
+        For Each Pin In {"1111", "5678"}
             Responder(New Action(Of Form)(Sub(d)
                                               CType(d, IClave).TextoClave.Text = Pin
                                               CType(d, IClave).BotonAceptar.PerformClick()

@@ -165,11 +165,14 @@ Public Class GSueldosTests
             Assert.Equal(Filas(Tabla, "1º ENERO 2006"), Filas(Tabla, "Febrero 2024"))
         Next
         Assert.Equal(1414.8, CDbl(Consultar("sueldos.mdb", "SELECT Neto FROM Resultado WHERE NombreSueldo = 'Febrero 2024' AND Legajo = 1").Rows(0)(0)))
+        Dim Centros = Function(Nombre As String) Consultar("sueldos.mdb", "SELECT Legajo, CentroCosto FROM Empleado WHERE NombreSueldo = '" & Nombre & "' ORDER BY Legajo").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1))
+        Assert.Equal({"1 Administración", "2 Depósito", "3 Ventas"}, Centros("1º ENERO 2006"))
+        Assert.Equal(Centros("1º ENERO 2006"), Centros("Febrero 2024"))
         Assert.Equal("&Nuevo Sueldos", F.BotonDatos.Text)
         Assert.False(BloqueoTabla Or F.BotonCalculo.Enabled Or Application.OpenForms.OfType(Of Estado).Any())
         Assert.True(F.Enabled And F.BotonSalir.Enabled)
         Responder(New Action(Of Form)(Sub(d)
-                                          CType(d, IClave).TextoClave.Text = "1234"
+                                          CType(d, IClave).TextoClave.Text = "1111"
                                           CType(d, IClave).BotonAceptar.PerformClick()
                                       End Sub))
         Ejecutar(Sub() LanbeRen.DefInstance.MainMenu1.MenuItems(1).MenuItems(1).PerformClick())

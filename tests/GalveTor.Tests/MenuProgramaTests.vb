@@ -29,7 +29,7 @@ Public Class MenuProgramaTests
         Ejecutar(Sub() Pulsar(M.EtiquetaEmail))
         Assert.Empty(Mensajes)
         Dim Clave = New Action(Of Form)(Sub(f)
-                                            CType(f, IClave).TextoClave.Text = "1234"
+                                            CType(f, IClave).TextoClave.Text = "1111"
                                             CType(f, IClave).BotonAceptar.PerformClick()
                                         End Sub)
         Responder(Clave, Clave)
@@ -210,5 +210,19 @@ Public Class MenuProgramaTests
         Assert.Empty(Mensajes)
         Assert.IsType(Of GSueldos)(LanbeRen.DefInstance.ActiveMdiChild)
         Ejecutar(Sub() Hija(Of GSueldos)().Close())
+    End Sub
+
+    ' Ctrl+M, Ctrl+O, Ctrl+C y Ctrl+L abren el elemento que los muestra (el primero del menú), no
+    ' los de Ventana: Maestro de ventanas, Configuración general, Cambiar clave y la clave de Listado.
+    <Fact>
+    Public Sub AtajosDelMenu()
+        Programa.Iniciar()
+        Ejecutar(Sub() Maestro.DefInstance.BotonSalir.PerformClick())
+        Responder(DialogResult.Cancel)
+        For Each Letra In {Keys.M, Keys.O, Keys.C, Keys.L}
+            Ejecutar(Sub() GetType(Form).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(LanbeRen.DefInstance, {New Message(), Keys.Control Or Letra}))
+        Next
+        Assert.Equal({GetType(Maestro), GetType(Configuracion), GetType(Clave)}, LanbeRen.DefInstance.MdiChildren.Select(Function(f) f.GetType()))
+        Assert.Equal({"Ingresar clave"}, Mensajes)
     End Sub
 End Class
