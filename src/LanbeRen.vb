@@ -648,14 +648,14 @@ Partial Friend Class LanbeRen
 		' Ubica la sección de ventana del menú
 		Me.MainMenu1.MenuItems.Add("&Ventana")
 		With Me.MainMenu1.MenuItems(3)
-			.MenuItems.Add(New IconMenuItem("&Mosaico ", New Icon(System.Windows.Forms.Application.StartupPath & "\mosaico.ico"), AddressOf MenuItemVentanaClick, Shortcut.CtrlM))
-			.MenuItems.Add(New IconMenuItem("&Cascada ", New Icon(System.Windows.Forms.Application.StartupPath & "\cascada.ico"), AddressOf MenuItemVentanaClick, Shortcut.CtrlC))
+			.MenuItems.Add(New IconMenuItem("&Mosaico ", New Icon(System.Windows.Forms.Application.StartupPath & "\mosaico.ico"), AddressOf MenuItemVentanaClick, Shortcut.None))
+			.MenuItems.Add(New IconMenuItem("&Cascada ", New Icon(System.Windows.Forms.Application.StartupPath & "\cascada.ico"), AddressOf MenuItemVentanaClick, Shortcut.None))
 			.MenuItems.Add("-")
 			.MenuItems.Add(New IconMenuItem("&Ayuda ", Nothing, AddressOf MenuItemVentanaClick, Shortcut.F1))
 			.MenuItems.Add("-")
 			.MenuItems.Add(New IconMenuItem("Calc&uladora de Windows", Nothing, AddressOf MenuItemVentanaClick, Nothing))
-			.MenuItems.Add(New IconMenuItem("&Ordenar Iconos ", Nothing, AddressOf MenuItemVentanaClick, Shortcut.CtrlO))
-			.MenuItems.Add(New IconMenuItem("&Listado de ventanas ", Nothing, AddressOf MenuItemVentanaClick, Shortcut.CtrlL))
+			.MenuItems.Add(New IconMenuItem("&Ordenar Iconos ", Nothing, AddressOf MenuItemVentanaClick, Shortcut.None))
+			.MenuItems.Add(New IconMenuItem("&Listado de ventanas ", Nothing, AddressOf MenuItemVentanaClick, Shortcut.None))
 		End With
 		' Errors after this point raise exceptions again.
 		On Error GoTo 0
