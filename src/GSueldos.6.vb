@@ -383,6 +383,7 @@ Partial Friend Class GSueldos
             FTablaSueldo2("Cargo") = FTablaSueldo8("Cargo").ToString
             FTablaSueldo2("EstadoCivil") = FTablaSueldo8("EstadoCivil").ToString
             FTablaSueldo2("CUIL") = FTablaSueldo8("CUIL").ToString
+            FTablaSueldo2("CentroCosto") = FTablaSueldo8("CentroCosto").ToString
             FTablaSueldo2("SituacionSIJP") = "" & FTablaSueldo8("SituacionSIJP").ToString
             FTablaSueldo2("CondicionSIJP") = "" & FTablaSueldo8("CondicionSIJP").ToString
             FTablaSueldo2("ActividadSIJP") = "" & FTablaSueldo8("ActividadSIJP").ToString
