@@ -485,15 +485,15 @@ Partial Friend Class NEmpleado
 			
 			DiseñoDocumentoConyuge.Enabled = True
 			TextoNombreConyuge.Enabled = True
-			' FromOle values with the high bit set are system colors, so enabled and disabled
+			' The system colours Window and Control, so enabled and disabled
 			' backgrounds follow the Windows theme.
-			TextoNombreConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+			TextoNombreConyuge.BackColor = System.Drawing.SystemColors.Window
 			TextoNacimientoConyuge.Enabled = True
-			TextoNacimientoConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+			TextoNacimientoConyuge.BackColor = System.Drawing.SystemColors.Window
 			TextoNumeroConyuge.Enabled = True
-			TextoNumeroConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+			TextoNumeroConyuge.BackColor = System.Drawing.SystemColors.Window
 			TextoNacionalidadConyuge.Enabled = True
-			TextoNacionalidadConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+			TextoNacionalidadConyuge.BackColor = System.Drawing.SystemColors.Window
 		Else
 			EtiquetaNombreConyuge.Enabled = False
 			EtiquetaNacimientoConyuge.Enabled = False
@@ -508,13 +508,13 @@ Partial Friend Class NEmpleado
 			
 			DiseñoDocumentoConyuge.Enabled = False
 			TextoNombreConyuge.Enabled = False
-			TextoNombreConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			TextoNombreConyuge.BackColor = System.Drawing.SystemColors.Control
 			TextoNacimientoConyuge.Enabled = False
-			TextoNacimientoConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			TextoNacimientoConyuge.BackColor = System.Drawing.SystemColors.Control
 			TextoNumeroConyuge.Enabled = False
-			TextoNumeroConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			TextoNumeroConyuge.BackColor = System.Drawing.SystemColors.Control
 			TextoNacionalidadConyuge.Enabled = False
-			TextoNacionalidadConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			TextoNacionalidadConyuge.BackColor = System.Drawing.SystemColors.Control
 			
 		End If
 		

@@ -130,7 +130,7 @@ Partial Friend Class MEmpleado
 		
 		DatosNoGuardados = True
 		' Only the exact text "Casado/a" enables the spouse fields, and any other state disables
-		' them. &H80000005 is the OLE system window colour and &H8000000F is the button face
+		' them. Window is the system window colour and Control is the button face
 		' colour, so disabled boxes look greyed.
 		If CombinadaCivil.Text = "Casado/a" Then 
 			EtiquetaNombreConyuge.Enabled = True
@@ -144,13 +144,13 @@ Partial Friend Class MEmpleado
             Next Numero
             DiseñoDocumentoConyuge.Enabled = True
 			TextoNombreConyuge.Enabled = True
-			TextoNombreConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+			TextoNombreConyuge.BackColor = System.Drawing.SystemColors.Window
 			TextoNacimientoConyuge.Enabled = True
-			TextoNacimientoConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+			TextoNacimientoConyuge.BackColor = System.Drawing.SystemColors.Window
 			TextoNumeroConyuge.Enabled = True
-			TextoNumeroConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+			TextoNumeroConyuge.BackColor = System.Drawing.SystemColors.Window
             TextoNacionalidadConyuge.Enabled = True
-            TextoNacionalidadConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            TextoNacionalidadConyuge.BackColor = System.Drawing.SystemColors.Window
         Else
             EtiquetaNombreConyuge.Enabled = False
 			EtiquetaNacimientoConyuge.Enabled = False
@@ -163,13 +163,13 @@ Partial Friend Class MEmpleado
             Next Numero
 			DiseñoDocumentoConyuge.Enabled = False
 			TextoNombreConyuge.Enabled = False
-			TextoNombreConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			TextoNombreConyuge.BackColor = System.Drawing.SystemColors.Control
 			TextoNacimientoConyuge.Enabled = False
-			TextoNacimientoConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			TextoNacimientoConyuge.BackColor = System.Drawing.SystemColors.Control
 			TextoNumeroConyuge.Enabled = False
-			TextoNumeroConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			TextoNumeroConyuge.BackColor = System.Drawing.SystemColors.Control
             TextoNacionalidadConyuge.Enabled = False
-            TextoNacionalidadConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            TextoNacionalidadConyuge.BackColor = System.Drawing.SystemColors.Control
         End If
 		
 	End Sub
@@ -302,13 +302,13 @@ Partial Friend Class MEmpleado
                 Next Numero
                 DiseñoDocumentoConyuge.Enabled = True
                 TextoNombreConyuge.Enabled = True
-                TextoNombreConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                TextoNombreConyuge.BackColor = System.Drawing.SystemColors.Window
                 TextoNacimientoConyuge.Enabled = True
-                TextoNacimientoConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                TextoNacimientoConyuge.BackColor = System.Drawing.SystemColors.Window
                 TextoNumeroConyuge.Enabled = True
-                TextoNumeroConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                TextoNumeroConyuge.BackColor = System.Drawing.SystemColors.Window
                 TextoNacionalidadConyuge.Enabled = True
-                TextoNacionalidadConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                TextoNacionalidadConyuge.BackColor = System.Drawing.SystemColors.Window
             Else
                 EtiquetaNombreConyuge.Enabled = False
                 EtiquetaNacimientoConyuge.Enabled = False
@@ -321,13 +321,13 @@ Partial Friend Class MEmpleado
                 Next Numero
                 DiseñoDocumentoConyuge.Enabled = False
                 TextoNombreConyuge.Enabled = False
-                TextoNombreConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                TextoNombreConyuge.BackColor = System.Drawing.SystemColors.Control
                 TextoNacimientoConyuge.Enabled = False
-                TextoNacimientoConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                TextoNacimientoConyuge.BackColor = System.Drawing.SystemColors.Control
                 TextoNumeroConyuge.Enabled = False
-                TextoNumeroConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                TextoNumeroConyuge.BackColor = System.Drawing.SystemColors.Control
                 TextoNacionalidadConyuge.Enabled = False
-                TextoNacionalidadConyuge.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+                TextoNacionalidadConyuge.BackColor = System.Drawing.SystemColors.Control
             End If
             TextoNacimiento.Text = FormatDateTime(CDate(.Item("Nacimiento").ToString), DateFormat.ShortDate)
             TextoNumero.Text = .Item("Numero").ToString

@@ -450,9 +450,9 @@ Partial Friend Class MEmpleado
 	Private Sub OpcionEstado_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OpcionEstado.CheckedChanged
 		If eventSender.Checked Then
 			DatosNoGuardados = True
-			' &H8000000F is an OLE system colour with the high bit set, the button face colour. It
+			' Control is the system button face colour. It
 			' greys the pension-fund field while it is off, and the field is emptied.
-			TextoAFJP.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+			TextoAFJP.BackColor = System.Drawing.SystemColors.Control
 			TextoAFJP.Enabled = False
 			TextoAFJP.Text = ""
 			EtiquetaAFJP.Enabled = False
@@ -541,8 +541,8 @@ Partial Friend Class MEmpleado
 	Private Sub OpcionPrivada_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OpcionPrivada.CheckedChanged
 		If eventSender.Checked Then
 			DatosNoGuardados = True
-			' &H80000005 is the system window background, restoring the field as editable.
-			TextoAFJP.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+			' Window is the system window background, restoring the field as editable.
+			TextoAFJP.BackColor = System.Drawing.SystemColors.Window
 			TextoAFJP.Enabled = True
 			EtiquetaAFJP.Enabled = True
 			DatosNoGuardados = True

@@ -221,9 +221,9 @@ Siguiente:
 			
 			'se cambia el color del texto
 			With Me.TextoAFJP
-				' &H8000000F is the system button-face colour, used to show the pension-fund box
+				' Control is the system button-face colour, used to show the pension-fund box
 				' as unavailable when the state scheme (EST) is chosen.
-				.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+				.BackColor = System.Drawing.SystemColors.Control
 				.Enabled = False
 				Me.EtiquetaAFJP.Enabled = False
 			End With
@@ -267,9 +267,9 @@ Siguiente:
 			
 			'se cambia el color del texto
 			With Me.TextoAFJP
-				' &H80000005 is the system window colour, used to restore the pension-fund box as
+				' Window is the system window colour, used to restore the pension-fund box as
 				' editable when the private scheme (PRI) is chosen.
-				.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				.BackColor = System.Drawing.SystemColors.Window
 				.Enabled = True
 				Me.EtiquetaAFJP.Enabled = True
 			End With

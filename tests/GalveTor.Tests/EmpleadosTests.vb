@@ -95,6 +95,15 @@ Public Class EmpleadosTests
                      F.BotonValidar.PerformClick()
                      F.BotonCategoriaRapido.PerformClick()
                      F.BotonCentroCostoRapido.PerformClick()
+                     ' Los datos del cónyuge y la AFJP habilitados se ven blancos, deshabilitados grises.
+                     F.CombinadaCivil.SelectedItem = "Casado/a"
+                     Assert.Equal(Drawing.SystemColors.Window, F.TextoNacionalidadConyuge.BackColor)
+                     F.CombinadaCivil.SelectedItem = "Soltero/a"
+                     Assert.Equal(Drawing.SystemColors.Control, F.TextoNacionalidadConyuge.BackColor)
+                     F.OpcionEstado.Checked = True
+                     Assert.Equal(Drawing.SystemColors.Control, F.TextoAFJP.BackColor)
+                     F.OpcionPrivada.Checked = True
+                     Assert.Equal(Drawing.SystemColors.Window, F.TextoAFJP.BackColor)
                  End Sub)
         Assert.Equal({"Disculpe, en estado Demo no está permitida esta operación.", "El C.U.I.L es correcto.", "El C.U.I.L no es correcto."}, Mensajes)
         Assert.Empty(Consultar("director.mdb", "SELECT Legajo FROM SEmpleados WHERE Legajo = 4").Rows)
@@ -127,6 +136,7 @@ Public Class EmpleadosTests
                      F.CombinadaEmpleado.SelectedIndex = 0
                      Assert.Equal({"Gómez", "15/07/1976", "27-25123456-1", "Administrativo", "Sueldo básico"}, {F.TextoApellido.Text, F.TextoNacimiento.Text, F.TextoCUIL.Text, F.CombinadaCategoria.Text, F.CombinadaRemuneracionAsignada.Text})
                      Assert.Equal({6, 2, 1}, {F.TablaConceptoActual.Items.Count, F.TablaHijo.Items.Count, F.TablaCampo.Items.Count})
+                     Assert.Equal(Drawing.SystemColors.Window, F.TextoNombreConyuge.BackColor)
                      F.BotonRegistrar.PerformClick()
                      F.BotonEliminar.PerformClick()
                      F.OrejaEmpleado.SelectedIndex = 5
@@ -165,6 +175,7 @@ Public Class EmpleadosTests
         Mensajes.Clear()
         Ejecutar(Sub()
                      F.CombinadaEmpleado.SelectedIndex = 2
+                     Assert.Equal(Drawing.SystemColors.Control, F.TextoNombreConyuge.BackColor)
                      F.OrejaEmpleado.SelectedIndex = 4
                      Elegir(F.TablaConceptoDisponible, "Jornal")
                      F.BotonRegistrarConcepto.PerformClick()
