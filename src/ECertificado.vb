@@ -223,6 +223,7 @@ Public Class ECertificado
                     ' Next skips this assignment and the dialog still opens.
                     .Icon = New Icon(Application.StartupPath & "\TelteRix.ico")
                     .ShowDialog()
+                    .Document.PrintController = New System.Drawing.Printing.StandardPrintController
                 End With
 
                 If Err.Number <> Nothing Then
@@ -252,6 +253,20 @@ Public Class ECertificado
 
         On Error GoTo 0
         LanbeRen.DefInstance.Cursor = Cursors.Default
+    End Sub
+    Private Sub BotonCImpresion_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BotonCImpresion.Click
+        Try
+            Dim VentanaImpresora As New PageSetupDialog
+            With VentanaImpresora
+                .Document = Me.PrintDocumento
+                .PageSettings = Me.PrintDocumento.DefaultPageSettings
+            End With
+            If VentanaImpresora.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+                PrintDocumento.DefaultPageSettings = VentanaImpresora.PageSettings
+            End If
+        Catch ex As Exception
+            MessageBox.Show("ATENCION: Ocurrió un error al intentar mostrar la Configuración de impresión." & ControlChars.CrLf & " Error : " & ex.Message, "Configuración de impresión", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 #End Region
 

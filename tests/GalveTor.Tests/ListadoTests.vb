@@ -2,15 +2,15 @@ Imports System.Drawing.Printing
 Imports System.Windows.Forms
 
 ' Listado de sueldos (LSueldos) y Emitir certificado de trabajo (ECertificado), abiertos desde el
-' menú Administración tras la clave de acceso (1234), sobre la liquidación modelo '1º ENERO 2006'.
+' menú Administración tras la clave de acceso (1111), sobre la liquidación modelo '1º ENERO 2006'.
 Public Class ListadoTests
     Private Const Sueldo As String = "1º ENERO 2006"
 
-    ' Abre el elemento del menú Administración y responde la clave de acceso con 1234.
+    ' Abre el elemento del menú Administración y responde la clave de acceso con 1111.
     Private Shared Sub Abrir(ByVal Elemento As Integer)
         Responder(New Action(Of Form)(Sub(f)
                                           Dim Clave = CType(f, IClave)
-                                          For Each Numero As Short In {1, 2, 3, 4}
+                                          For Each Numero As Short In {1, 1, 1, 1}
                                               Clave.BotonNumero(Numero).PerformClick()
                                           Next
                                           Clave.BotonAceptar.PerformClick()
@@ -20,11 +20,6 @@ Public Class ListadoTests
                      Esperar()
                  End Sub)
     End Sub
-
-    ' Corre la acción, que abre la vista previa del documento, y la cierra cuando se generó;
-    ' devuelve las páginas que dibujó PrintPage. Sin impresora instalada, Mono no genera la vista
-    ' previa y lo avisa.
-
 
     Private Shared Function Texto(ByVal Ventana As Form) As String
         Return CStr(Ventana.GetType().GetField("InformacionImpresion", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Ventana))
@@ -156,13 +151,21 @@ Public Class ListadoTests
         Dim C = LanbeRen.DefInstance.MdiChildren.OfType(Of ECertificado).Single()
         Ejecutar(Sub() C.BotonListado.PerformClick())
         Assert.Equal({"Faltan datos requeridos."}, Mensajes.Skip(1))
+        ' Config. Imp.: la hoja apaisada elegida es la de la vista previa.
+        Responder(New Action(Of Form)(Sub(d)
+                                          CType(d.Controls.Find("radio_landscape", True)(0), RadioButton).Checked = True
+                                          CType(d.Controls.Find("button_ok", True)(0), Button).PerformClick()
+                                      End Sub))
+        Ejecutar(Sub() C.BotonCImpresion.PerformClick())
+        Dim Apaisadas = 0
+        AddHandler C.PrintDocumento.PrintPage, Sub(s, e) If e.PageSettings.Landscape Then Apaisadas += 1
         Dim Paginas = VerPaginas(C.PrintDocumento, Sub()
                                                           C.ListaEmpleado.SelectedIndex = 1
                                                           C.ListaSueldo.SelectedIndex = 0
                                                           C.CheckPrevisualizar.Checked = True
                                                           C.BotonListado.PerformClick()
                                                       End Sub)
-        If Paginas > 0 Then Assert.Equal(2, Paginas)
+        Assert.Equal({2, 2}, {Paginas, Apaisadas})
         Dim Copia = "Por medio del presente se certifica que Fernández Jorge Alberto Domiciliado en Mitre 950, de la localidad de Avellaneda, trabajó en relación de dependencia para nuestra firma, desde el día 04/08/2003 hasta la actualidad, habiéndose desempeñado en  el cargo de Operario de depósito, siendo su última remuneración de $ 1386,34 mensual/jornal."
         Dim Certificado = Texto(C)
         Assert.Equal(2, (Certificado.Length - Certificado.Replace(Copia, "").Length) \ Copia.Length)
