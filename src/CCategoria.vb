@@ -64,6 +64,7 @@ Friend Class CCategoria
                     .Text = "TelteRix LanbeRen 2010"
                     .Icon = New System.Drawing.Icon(System.Windows.Forms.Application.StartupPath & "\TelteRix.ico")
                     .ShowDialog()
+                    .Document.PrintController = New System.Drawing.Printing.StandardPrintController
                 End With
                 If Err.Number Then
                     MessageBox.Show("ATENCION: Ocurrió un error al intentar mostrar la Previsualización de impresión." & ControlChars.CrLf & "Error : " & Err.Description, "ATENCION: Ocurrió un error al intentar mostrar la Configuración de impresión.", MessageBoxButtons.OK, MessageBoxIcon.Error)

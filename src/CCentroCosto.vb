@@ -133,6 +133,7 @@ Public Class CCentroCosto
                     .Text = "TelteRix LanbeRen 2010"
                     .Icon = New System.Drawing.Icon(Application.StartupPath & "\TelteRix.ico")
                     .ShowDialog()
+                    .Document.PrintController = New System.Drawing.Printing.StandardPrintController
                 End With
                 If Err.Number Then
                     MessageBox.Show("ATENCION: Ocurrió un error al intentar mostrar la Previsualización de impresión." & Chr(13) & Chr(10) & "Error : " & Err.Description, "ATENCION: Ocurrió un error al intentar mostrar la Configuración de impresión.", MessageBoxButtons.OK, MessageBoxIcon.Error)

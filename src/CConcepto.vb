@@ -96,6 +96,7 @@ Friend Class CConcepto
                     .Text = "TelteRix LanbeRen 2010"
                     .Icon = New System.Drawing.Icon(Application.StartupPath & "\TelteRix.ico")
                     .ShowDialog()
+                    .Document.PrintController = New System.Drawing.Printing.StandardPrintController
                 End With
                 ' Under Resume Next, this check is how a failure in the preview dialog or the icon
                 ' load gets reported.

@@ -365,6 +365,7 @@ Partial Friend Class CEmpleado
                     .Text = "TelteRix LanbeRen 2010"
                     .Icon = New System.Drawing.Icon(System.Windows.Forms.Application.StartupPath & "\TelteRix.ico")
                     .ShowDialog()
+                    .Document.PrintController = New System.Drawing.Printing.StandardPrintController
                 End With
                 ' Resume Next is active, so dialog failures appear only through Err here.
                 If Err.Number Then MessageBox.Show(System.String.Concat("ATENCION: Ocurrió un error al intentar mostrar la Previsualización de impresión." & Chr(13) & Chr(10), "Error : " & Err.Description), "ATENCION: Ocurrió un error al intentar mostrar la Configuración de impresión.", MessageBoxButtons.OK, MessageBoxIcon.Error)

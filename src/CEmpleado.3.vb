@@ -59,6 +59,7 @@ Partial Friend Class CEmpleado
 					.Text = "TelteRix LanbeRen 2010"
 					.Icon = New System.Drawing.Icon(System.Windows.Forms.Application.StartupPath & "\TelteRix.ico")
 					.ShowDialog()
+					.Document.PrintController = New System.Drawing.Printing.StandardPrintController
 				End With
 				FPrevisualizar = Nothing
 				' Err.Number keeps any error raised since On Error Resume Next, including ones
@@ -207,6 +208,7 @@ Partial Friend Class CEmpleado
 					.Text = "TelteRix LanbeRen 2010"
 					.Icon = New System.Drawing.Icon(System.Windows.Forms.Application.StartupPath & "\TelteRix.ico")
 					.ShowDialog()
+					.Document.PrintController = New System.Drawing.Printing.StandardPrintController
 				End With
 				FPrevisualizar = Nothing
 				If Err.Number Then

@@ -106,6 +106,7 @@ Friend Class EDatosSIJP
                     .Text = "TelteRix LanbeRen 2010"
                     .Icon = New System.Drawing.Icon(System.Windows.Forms.Application.StartupPath & "\TelteRix.ico")
                     .ShowDialog()
+                    .Document.PrintController = New System.Drawing.Printing.StandardPrintController
                 End With
                 If Err.Number Then
                     System.Windows.Forms.MessageBox.Show("ATENCION: Ocurrió un error al intentar mostrar la Previsualización de impresión." & vbCrLf & _

@@ -256,6 +256,7 @@ Public Class ILibro
                         .Text = "TelteRix LanbeRen 2010"
                         .Icon = New Icon(Application.StartupPath & "\" & "TelteRix.ico")
                         .ShowDialog()
+                        .Document.PrintController = New System.Drawing.Printing.StandardPrintController
                     End With
                     If Err.Number <> 0 Then
                         MessageBox.Show("ATENCION: Ocurrió un error al intentar mostrar la Previsualización de impresión." & vbNewLine & "Error : " & Err.Description, LeyendaConfiguracionImpresionError, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -495,6 +496,7 @@ Public Class ILibro
                 .Text = "TelteRix LanbeRen 2010"
                 .Icon = New Icon(Application.StartupPath & "\" & "TelteRix.ico")
                 .ShowDialog()
+                .Document.PrintController = New System.Drawing.Printing.StandardPrintController
             End With
             If Err.Number <> 0 Then
                 MessageBox.Show("ATENCION: Ocurrió un error al intentar mostrar la Previsualización de impresión." & vbNewLine & "Error : " & Err.Description, LeyendaConfiguracionImpresionError, MessageBoxButtons.OK, MessageBoxIcon.Error)

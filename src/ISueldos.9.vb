@@ -245,6 +245,7 @@ Partial Friend Class ISueldos
                         ' after the preview is closed.
                         .Icon = New Drawing.Icon(Application.StartupPath & "\TelteRix.ico")
                         .ShowDialog()
+                        .Document.PrintController = New System.Drawing.Printing.StandardPrintController
 
                     End With
 

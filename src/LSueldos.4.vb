@@ -492,6 +492,7 @@ Siguiente6:
 					' the error message appears after the preview closes.
 					.Icon = New System.Drawing.Icon(Application.StartupPath & "\TelteRix.ico")
 					.ShowDialog()
+					.Document.PrintController = New System.Drawing.Printing.StandardPrintController
 				End With
 				If Err.Number <> 0 Then System.Windows.Forms.MessageBox.Show("ATENCION: Ocurrió un error al intentar mostrar la Previsualización de impresión." & vbCrLf & "Error : " & Err.Description, "ATENCION: Ocurrió un error al intentar mostrar la Configuración de impresión.", MessageBoxButtons.OK, MessageBoxIcon.Error)
 			Else

@@ -201,6 +201,7 @@ Friend Class MAConcepto
         ' preview opens.
         Previsualizacion.Document = PrintDocumento
         Previsualizacion.ShowDialog()
+        Previsualizacion.Document.PrintController = New System.Drawing.Printing.StandardPrintController
     End Sub
 
     'informa cuando el puntero del mouse se sitúa sobre el botón

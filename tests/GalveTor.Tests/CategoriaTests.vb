@@ -32,6 +32,17 @@ Public Class CategoriaTests
                                          C.CheckPrevisualizar.Checked = True
                                          C.BotonListado.PerformClick()
                                      End Sub)
+        ' Tras la vista previa, Listados sin previsualizar manda el listado a la impresora.
+        If Not SinImpresora() Then
+            Dim Trabajos = Function() Process.Start(New ProcessStartInfo("lpstat", "-W all -o") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
+            Dim Antes = Trabajos()
+            Responder(DialogResult.OK)
+            Ejecutar(Sub()
+                         C.CheckPrevisualizar.Checked = False
+                         C.BotonListado.PerformClick()
+                     End Sub)
+            Assert.NotEqual(Antes, Trabajos())
+        End If
 
         Mensajes.Clear()
         Ejecutar(Sub()
