@@ -1,5 +1,4 @@
 Imports System.Windows.Forms
-Imports System.Reflection
 
 Public Class ConceptosTests
     ''' <summary>Datos > Conceptos de liquidación: 0 Consultar, 1 Nuevo, 2 Modificar/Eliminar.</summary>
@@ -148,7 +147,7 @@ Public Class ConceptosTests
     Private Shared Sub Teclear(ByVal Caja As TextBox, ByVal Texto As String)
         For Each Letra In Texto
             Dim Tecla As New KeyPressEventArgs(Letra)
-            GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Caja, {Tecla})
+            Elevar(Caja, "KeyPress", Tecla)
             If Not Tecla.Handled Then Caja.SelectedText = Letra
         Next
     End Sub
@@ -156,6 +155,6 @@ Public Class ConceptosTests
     ''' <summary>Doble clic sobre un elemento de la lista.</summary>
     Private Shared Sub DobleClic(ByVal Lista As ListBox, ByVal Elemento As String)
         Lista.SelectedItem = Elemento
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Lista, {EventArgs.Empty})
+        Elevar(Lista, "DoubleClick", EventArgs.Empty)
     End Sub
 End Class

@@ -61,16 +61,6 @@ Public Class ConsultaTests
         Return Consultar("sueldos.mdb", Sql).Rows(0)
     End Function
 
-    ''' <summary>Eleva un evento de un control como lo hace el usuario (OnDoubleClick, OnKeyUp...).</summary>
-    Private Shared Sub Elevar(ByVal Control As Control, ByVal Evento As String, ByVal Argumentos As EventArgs)
-        Control.GetType().GetMethod("On" & Evento, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {Argumentos.GetType()}, Nothing).Invoke(Control, {Argumentos})
-    End Sub
-
-    ''' <summary>El texto que la ventana armó para imprimir.</summary>
-    Private Shared Function Impreso(ByVal Ventana As Form) As String
-        Return CStr(Ventana.GetType().GetField("InformacionImpresion", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Ventana))
-    End Function
-
     Private Shared Function Columnas(ByVal Item As ListViewItem) As String()
         Return Item.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray()
     End Function

@@ -1,5 +1,4 @@
 Imports System.Windows.Forms
-Imports System.Reflection
 
 ''' <summary>Datos > Documentación, Cambiar clave de acceso, Compactar base de datos y Activación.</summary>
 Public Class DatosTests
@@ -43,7 +42,7 @@ Public Class DatosTests
         Assert.Equal({"Faltan datos requeridos.", "La clave anterior no es correcta.", "Las claves nuevas ingresadas no son coincidentes, por favor reingrese las claves."}, Mensajes)
         Assert.StartsWith("13 Error : ", Barra)
         Dim Tecla As New KeyPressEventArgs("a"c)
-        Ejecutar(Sub() GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.TextoClaveActual, {Tecla}))
+        Ejecutar(Sub() Elevar(F.TextoClaveActual, "KeyPress", Tecla))
         Assert.True(Tecla.Handled)
         Assert.Equal("Recuerde que los caracteres permitidos son solo numéricos.", Mensajes.Last())
         Ejecutar(Sub()
@@ -107,7 +106,7 @@ Public Class DatosTests
         Assert.Equal({"Faltan datos requeridos."}, Mensajes)
         Ejecutar(Sub()
                      F.CombinadaEmpleador.SelectedIndex = 0
-                     GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.EtiquetaEmail, {EventArgs.Empty})
+                     Elevar(F.EtiquetaEmail, "Click", EventArgs.Empty)
                  End Sub)
         Assert.Equal("Empresa raíz", F.TextoRaiz.Text)
         Assert.NotEqual("", F.TextoCodigo.Text)

@@ -6,11 +6,10 @@ Public Class EmpleadosTests
 
     ' Escribe en la caja tecla por tecla: cada carácter entra al texto y se suelta la tecla (KeyUp).
     Private Shared Sub Teclear(ByVal Caja As TextBox, ByVal Texto As String)
-        Dim AlSoltar = GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         For Each Letra In Texto
             Caja.Text &= Letra
             Caja.SelectionStart = Caja.Text.Length
-            AlSoltar.Invoke(Caja, {New KeyEventArgs(CType(AscW(Char.ToUpper(Letra)), Keys))})
+            Elevar(Caja, "KeyUp", New KeyEventArgs(CType(AscW(Char.ToUpper(Letra)), Keys)))
         Next
     End Sub
 
@@ -63,10 +62,10 @@ Public Class EmpleadosTests
         Previsualizar(F.PrintDocumentoF, F.BotonListadoF)
         Previsualizar(F.PrintDocumentoE, F.BotonListadoE)
         Ejecutar(Sub() F.BotonCImpresion.PerformClick())
-        Assert.Equal(If(PrinterSettings.InstalledPrinters.Count = 0, "No printers are installed.", "Page Setup"), Mensajes.Last())
+        Assert.Equal(If(SinImpresora(), "No printers are installed.", "Page Setup"), Mensajes.Last())
         ' La etiqueta del correo llama a ShellExecuteA (el stand-in solo informa), sin mensaje de error.
         Mensajes.Clear()
-        Ejecutar(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.EtiquetaEmailURL, {EventArgs.Empty}))
+        Ejecutar(Sub() Elevar(F.EtiquetaEmailURL, "Click", EventArgs.Empty))
         Assert.Empty(Mensajes)
     End Sub
 

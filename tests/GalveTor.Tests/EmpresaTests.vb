@@ -1,5 +1,4 @@
 Imports System.Windows.Forms
-Imports System.Reflection
 
 Public Class EmpresaTests
     <Fact>
@@ -70,7 +69,7 @@ Public Class EmpresaTests
                      F.TextoBancoDeposito.Text = "Banco Galicia"
                      F.TextoFechaDeposito.Text = "10"
                      F.TextoFechaDeposito.SelectionStart = 2
-                     GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.TextoFechaDeposito, {New KeyEventArgs(Keys.D0)})
+                     Elevar(F.TextoFechaDeposito, "KeyUp", New KeyEventArgs(Keys.D0))
                  End Sub)
         Assert.Equal("10/", F.TextoFechaDeposito.Text)
         Ejecutar(Sub()

@@ -34,15 +34,10 @@ Public Class GSueldosTests
                  End Sub)
     End Sub
 
-    ''' <summary>Llama a un On... protegido del control, como lo hace el teclado o el ratón.</summary>
-    Private Shared Sub Evento(ByVal Control As Control, ByVal Nombre As String, ByVal Argumento As EventArgs)
-        GetType(Control).GetMethod(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Control, {Argumento})
-    End Sub
-
     Private Shared Sub Teclear(ByVal Caja As TextBox, ByVal Texto As String)
         For Each Letra In Texto
             Dim Tecla As New KeyPressEventArgs(Letra)
-            Evento(Caja, "OnKeyPress", Tecla)
+            Elevar(Caja, "KeyPress", Tecla)
             If Not Tecla.Handled And Letra <> ChrW(13) Then Caja.AppendText(Letra)
         Next
     End Sub
@@ -93,7 +88,7 @@ Public Class GSueldosTests
         Ejecutar(Sub()
                      Teclear(F.TextoNombre, " A#|""b")
                      F.TextoFecha.Text = "05" : F.TextoFecha.SelectionStart = 2
-                     Evento(F.TextoFecha, "OnKeyUp", New KeyEventArgs(Keys.D5))
+                     Elevar(F.TextoFecha, "KeyUp", New KeyEventArgs(Keys.D5))
                  End Sub)
         Assert.Equal("Ab", F.TextoNombre.Text)
         Assert.Equal("05/", F.TextoFecha.Text)
@@ -138,9 +133,9 @@ Public Class GSueldosTests
         Assert.Equal(0, Filas("Valores", "Febrero 2024"))
         Ejecutar(Sub()
                      F.TablaConcepto.Items(0).Selected = True
-                     Evento(F.TablaConcepto, "OnDoubleClick", EventArgs.Empty)
+                     Elevar(F.TablaConcepto, "DoubleClick", EventArgs.Empty)
                      F.TablaConcepto.Items(2).Selected = True
-                     Evento(F.TablaConcepto, "OnDoubleClick", EventArgs.Empty)
+                     Elevar(F.TablaConcepto, "DoubleClick", EventArgs.Empty)
                  End Sub)
         Assert.Equal("No", F.TablaConcepto.Items(0).SubItems(3).Text)
         Assert.True(F.TextoValorMulti.Enabled And F.EtiquetaCorreccion.Visible)

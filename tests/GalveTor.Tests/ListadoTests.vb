@@ -21,10 +21,6 @@ Public Class ListadoTests
                  End Sub)
     End Sub
 
-    Private Shared Function Texto(ByVal Ventana As Form) As String
-        Return CStr(Ventana.GetType().GetField("InformacionImpresion", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Ventana))
-    End Function
-
     ' Cambia filas de un archivo de la carpeta de datos por el mismo adaptador que usa el programa.
     Private Shared Sub Cambiar(ByVal Archivo As String, ByVal Sql As String, ByVal Cambio As Action(Of DataTable))
         Dim Adaptador As New OleDb.OleDbDataAdapter(Sql, "Data Source=" & IO.Path.Combine(Carpeta, Archivo))
@@ -77,11 +73,11 @@ Public Class ListadoTests
                                                 L.CheckPrevisualizar.Checked = True
                                                 L.BotonImprimirLista.PerformClick()
                                             End Sub)
-            Assert.Contains(Diseno.Item3, Texto(L))
+            Assert.Contains(Diseno.Item3, Impreso(L))
         Next
         Mensajes.Clear()
         Ejecutar(Sub() L.BotonCImpresion.PerformClick())
-        Assert.Equal({If(PrinterSettings.InstalledPrinters.Count = 0, "No printers are installed.", "Page Setup")}, Mensajes)
+        Assert.Equal({If(SinImpresora(), "No printers are installed.", "Page Setup")}, Mensajes)
     End Sub
 
     ' Las filas del listado de Totales pasan por TablaExportacion a Excel, cuyo sustituto escribe la
@@ -167,13 +163,13 @@ Public Class ListadoTests
                                                       End Sub)
         Assert.Equal({2, 2}, {Paginas, Apaisadas})
         Dim Copia = "Por medio del presente se certifica que Fernández Jorge Alberto Domiciliado en Mitre 950, de la localidad de Avellaneda, trabajó en relación de dependencia para nuestra firma, desde el día 04/08/2003 hasta la actualidad, habiéndose desempeñado en  el cargo de Operario de depósito, siendo su última remuneración de $ 1386,34 mensual/jornal."
-        Dim Certificado = Texto(C)
+        Dim Certificado = Impreso(C)
         Assert.Equal(2, (Certificado.Length - Certificado.Replace(Copia, "").Length) \ Copia.Length)
         Assert.Contains("En la ciudad de Av. Belgrano 1234, C.A.B.A., a los " & Today.Day & " días del mes de ", Certificado)
 
         Ejecutar(Sub()
                      C.ListaSueldo.SelectedIndex = 0
-                     GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C.ListaSueldo, {EventArgs.Empty})
+                     Elevar(C.ListaSueldo, "DoubleClick", EventArgs.Empty)
                      Esperar()
                  End Sub)
         Assert.Equal(Sueldo, GlbLiquidacionAbrir)
@@ -196,6 +192,6 @@ Public Class ListadoTests
                      C.BotonListado.PerformClick()
                  End Sub)
         Assert.StartsWith("El empleado no existe, y/o la liquidación de sueldos seleccionada no existe o no posee liquidación del empleado seleccionado.", Mensajes(1))
-        Assert.Equal("", Texto(C))
+        Assert.Equal("", Impreso(C))
     End Sub
 End Class

@@ -8,11 +8,6 @@ Public Class MenuProgramaTests
         End Get
     End Property
 
-    ' Un click del usuario sobre una etiqueta o una casilla (no tienen PerformClick).
-    Private Shared Sub Pulsar(ByVal Control As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Control, {EventArgs.Empty})
-    End Sub
-
     ' Cada botón abre su ventana como el elemento del menú (Consulta/Impresión y Listados tras la
     ' clave de acceso) y deshabilita el mismo elemento; el correo pasa por ShellExecuteA sin error;
     ' cerrar el Maestro vuelve a habilitar su elemento.
@@ -26,7 +21,7 @@ Public Class MenuProgramaTests
         Dim M = Hija(Of Maestro)()
         Assert.True(M.EtiquetaNota.Visible And M.EtiquetaEmail.Visible)
         Assert.StartsWith("Registre gratis", M.EtiquetaDiasPrueba.Text)
-        Ejecutar(Sub() Pulsar(M.EtiquetaEmail))
+        Ejecutar(Sub() Elevar(M.EtiquetaEmail, "Click", EventArgs.Empty))
         Assert.Empty(Mensajes)
         Dim Clave = New Action(Of Form)(Sub(f)
                                             CType(f, IClave).TextoClave.Text = "1111"
@@ -70,7 +65,7 @@ Public Class MenuProgramaTests
         Ejecutar(Sub() Menu(0).MenuItems(1).PerformClick())
         Assert.False(Menu(0).MenuItems(1).Enabled)
         Assert.Equal(Antes, Casillas().Select(Function(c) c.Checked))
-        Ejecutar(Sub() Array.ForEach(Casillas(), AddressOf Pulsar))
+        Ejecutar(Sub() Array.ForEach(Casillas(), Sub(c) Elevar(c, "Click", EventArgs.Empty)))
         Dim Despues = Antes.Select(Function(v) Not v).ToArray()
         Assert.Equal(Despues, Consultar("director.mdb", Columnas).Rows(0).ItemArray.Select(Function(v) CBool(v)))
         Assert.Equal({Despues(2), Despues(4), Despues(5)}, {BorrarDatoNuevoRegistro, Mayuscula, CambiarPunto})
@@ -90,7 +85,7 @@ Public Class MenuProgramaTests
         Responder(New Action(Of Form)(Sub(f)
                                           Dim V = CType(f, version)
                                           Etiquetas = {V.EtiquetaPrograma.Text, V.EtiquetaEstado.Text, V.EtiquetaVersion.Text}
-                                          Array.ForEach({V._EtiquetaEmail_0, V._EtiquetaEmail_1, V.EtiquetaURL, V.EtiquetaURLVentaTec}, AddressOf Pulsar)
+                                          Array.ForEach({V._EtiquetaEmail_0, V._EtiquetaEmail_1, V.EtiquetaURL, V.EtiquetaURLVentaTec}, Sub(c) Elevar(c, "Click", EventArgs.Empty))
                                           V.aceptar.PerformClick()
                                       End Sub))
         Ejecutar(Sub() Menu(0).MenuItems(6).PerformClick())

@@ -188,6 +188,16 @@ Public Module Programa
         Return Paginas
     End Function
 
+    ''' <summary>Lo que el usuario hace sin método público: el On&lt;Evento&gt; protegido del control.</summary>
+    Public Sub Elevar(ByVal Control As Control, ByVal Evento As String, ByVal Argumentos As EventArgs)
+        Control.GetType().GetMethod("On" & Evento, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {Argumentos.GetType()}, Nothing).Invoke(Control, {Argumentos})
+    End Sub
+
+    ''' <summary>El texto que la ventana armó para imprimir.</summary>
+    Public Function Impreso(ByVal Ventana As Form) As String
+        Return CStr(Ventana.GetType().GetField("InformacionImpresion", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Ventana))
+    End Function
+
     ''' <summary>Respuesta que cierra la vista previa cuando tuvo tiempo de generarse (o de avisar
     ''' que no hay impresora).</summary>
     Public ReadOnly CerrarLuego As New Action(Of Form)(Sub(f)

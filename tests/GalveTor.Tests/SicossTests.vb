@@ -1,12 +1,7 @@
 Imports System.Windows.Forms
-Imports System.Reflection
 
 Public Class SicossTests
     Private Shared ReadOnly Menu As Func(Of Integer, MenuItem) = Function(i) LanbeRen.DefInstance.MainMenu1.MenuItems(2).MenuItems(9).MenuItems(i)
-
-    Private Shared Sub Evento(ByVal Control As Control, ByVal Metodo As String, ByVal Argumento As EventArgs)
-        GetType(Control).GetMethod(Metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control, {Argumento})
-    End Sub
 
     ''' <summary>
     ''' Acción sobre el editor de fórmulas ya abierto, fuera del turno que lo encontró (así se
@@ -134,7 +129,7 @@ Public Class SicossTests
                      N = NCampoSIJP.DefInstance
                      N.TextoNombre.Text = "Adicional"
                      N.OpcionNumerico.Checked = True
-                     Evento(N.TextoValorNumerico, "OnKeyPress", New KeyPressEventArgs("5"c))
+                     Elevar(N.TextoValorNumerico, "KeyPress", New KeyPressEventArgs("5"c))
                  End Sub)
         Assert.Equal({"Para modificar este valor, presione el botón correspondiente para editar la ecuación."}, Mensajes)
 
@@ -142,12 +137,12 @@ Public Class SicossTests
         EnEditor(Sub(E)
                      Lista = E.ListaConcepto.Items.Cast(Of String).ToArray()
                      E.ListaFuncion.SelectedItem = "#SI[  ;  ;  ]"
-                     Evento(E.ListaFuncion, "OnDoubleClick", EventArgs.Empty)
+                     Elevar(E.ListaFuncion, "DoubleClick", EventArgs.Empty)
                      E.TextoExpresionFormula.SelectionStart = 4
                      E.ListaConcepto.SelectedItem = "FFijo:Sueldo básico"
-                     Evento(E.ListaConcepto, "OnDoubleClick", EventArgs.Empty)
+                     Elevar(E.ListaConcepto, "DoubleClick", EventArgs.Empty)
                      Insertado = E.TextoExpresionFormula.Text
-                     Evento(E.TextoExpresionFormula, "OnKeyPress", New KeyPressEventArgs("x"c))
+                     Elevar(E.TextoExpresionFormula, "KeyPress", New KeyPressEventArgs("x"c))
                      E.TextoExpresionFormula.Text &= ">1000;10;5]"
                      E.BotonAceptar.PerformClick()
                  End Sub)
