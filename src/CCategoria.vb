@@ -48,8 +48,8 @@ Friend Class CCategoria
                 If FilaCategoria("Categoria").ToString <> "Sin Categoría" Then
                     ' Pads the name to 23 characters so the remarks line up in the monospaced
                     ' print font. For example, "Peon" gets 19 spaces and its remarks start at
-                    ' column 24. Every line after the first begins with the trailing tab.
-                    InformacionImpresion = InformacionImpresion & FilaCategoria("Categoria").ToString & Space(23 - Len(FilaCategoria("Categoria").ToString)) & FilaCategoria("Observacion").ToString & ControlChars.NewLine & ControlChars.Tab
+                    ' column 24.
+                    InformacionImpresion = InformacionImpresion & FilaCategoria("Categoria").ToString & Space(23 - Len(FilaCategoria("Categoria").ToString)) & FilaCategoria("Observacion").ToString & ControlChars.NewLine
                 End If
             Next
 
@@ -161,13 +161,15 @@ Friend Class CCategoria
                     e.Graphics.DrawString("Categoría                   Observación", fuente, Brushes.Black, 35, 145)
                 End If
                 On Error GoTo 0
-                ' At most 8000 characters are passed per page.
-                e.Graphics.DrawString(Mid(Me.InformacionImpresion, CaracteresQuepasaron + 1, 8000), fuente, Brushes.Black, rectImprimible, portar)
+                e.Graphics.DrawString(Mid(Me.InformacionImpresion, CaracteresQuepasaron + 1), fuente, Brushes.Black, rectImprimible, portar)
                 CaracteresQuepasaron = CaracteresQuepasaron + lngCaracteresPorLinea
                 Exit While
             End If
             CaracteresQuepasaron = CaracteresQuepasaron + lngCaracteresPorLinea
         End While
+        fuente.Dispose()
+        fuente_titulo.Dispose()
+        portar.Dispose()
 
         ' With a page range set, printing stops after ToPage or at the end of the text, whichever
         ' comes first.
