@@ -253,9 +253,9 @@ Public Class CCentroCosto
                         e.Graphics.DrawLine(Pens.Red, 35, 130, 800, 130)
                     End If
                     On Error GoTo 0
-                    ' The draw is capped at 8000 characters, but the position advances by the
-                    ' measured count.
-                    e.Graphics.DrawString(Mid(InformacionImpresion, PosicionCaracterImpresion + 1, 8000), _
+                    ' The draw uses the same text as the measure, and the position advances by
+                    ' the measured count.
+                    e.Graphics.DrawString(Mid(InformacionImpresion, PosicionCaracterImpresion + 1), _
                          TamañoFuenteDato, Brushes.Black, areaImpresionTexto, fmt)
                     ' Avanzar un paso las entradas de la imprenta...
                     PosicionCaracterImpresion += CantidadCaracterePagina
@@ -304,5 +304,7 @@ Public Class CCentroCosto
                 End If
             End If
         End With
+        TamañoFuenteDato.Dispose()
+        TamañoFuenteTitulo.Dispose()
     End Sub
 End Class
