@@ -91,16 +91,19 @@ Friend Class CConcepto
         If Respuesta Then
             If CheckPrevisualizar.Checked Then
                 Dim PreviewDialog1 As New System.Windows.Forms.PrintPreviewDialog
+                Dim IconoPrevisualizar As System.Drawing.Icon = New System.Drawing.Icon(Application.StartupPath & "\TelteRix.ico")
                 With PreviewDialog1
                     .Document = PrintDocumento
                     .Text = "TelteRix LanbeRen 2010"
-                    .Icon = New System.Drawing.Icon(Application.StartupPath & "\TelteRix.ico")
+                    .Icon = IconoPrevisualizar
                     .ShowDialog()
                     .Document.PrintController = New System.Drawing.Printing.StandardPrintController
                 End With
                 ' Under Resume Next, this check is how a failure in the preview dialog or the icon
                 ' load gets reported.
                 If Err.Number Then MessageBox.Show("ATENCION: Ocurrió un error al intentar mostrar la Previsualización de impresión." & vbCrLf & "Error : " & Err.Description, "ATENCION: Ocurrió un error al intentar mostrar la Configuración de impresión.", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                PreviewDialog1.Dispose()
+                If IconoPrevisualizar IsNot Nothing Then IconoPrevisualizar.Dispose()
             Else
                 Dim PrinterDialog1 As New System.Windows.Forms.PrintDialog
                 With PrinterDialog1
@@ -446,9 +449,9 @@ Friend Class CConcepto
                     e.Graphics.DrawLine(Pens.Red, 35, 130, 800, 130)
                 End If
                 On Error GoTo 0
-                ' Draws at most 8000 characters from the current offset. The offset then advances
-                ' only by the characters MeasureString reported as fitting.
-                e.Graphics.DrawString(Mid(InformacionImpresion, ContadorCaracteres + 1, 8000), FuenteImpresion, _
+                ' Draws from the current offset. The offset then advances only by the characters
+                ' MeasureString reported as fitting.
+                e.Graphics.DrawString(Mid(InformacionImpresion, ContadorCaracteres + 1), FuenteImpresion, _
                                                          Brushes.Black, AreaImprimible, EstiloFormato)
                 ContadorCaracteres = ContadorCaracteres + CorreJuste
                 ' One page per PrintPage call. Skipped pages are consumed inside this loop before
@@ -480,6 +483,9 @@ Friend Class CConcepto
                 Me.Cursor = Cursors.Default
             End If
         End If
+        EstiloFormato.Dispose()
+        FuenteImpresion.Dispose()
+        FuenteCabecera.Dispose()
     End Sub
     Private Sub BotonCImpresion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotonCImpresion.Click
         Try
