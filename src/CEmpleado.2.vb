@@ -360,15 +360,18 @@ Partial Friend Class CEmpleado
         If Resultado Then
             If CheckPrevisualizarP.Checked Then 'Se selecciONa previsualizar la impresión
                 Dim FormPrevisual As PrintPreviewDialog = New PrintPreviewDialog
+                Dim IconoPrevisual As System.Drawing.Icon = New System.Drawing.Icon(System.Windows.Forms.Application.StartupPath & "\TelteRix.ico")
                 With FormPrevisual
                     .Document = PrintDocumento
                     .Text = "TelteRix LanbeRen 2010"
-                    .Icon = New System.Drawing.Icon(System.Windows.Forms.Application.StartupPath & "\TelteRix.ico")
+                    .Icon = IconoPrevisual
                     .ShowDialog()
                     .Document.PrintController = New System.Drawing.Printing.StandardPrintController
                 End With
                 ' Resume Next is active, so dialog failures appear only through Err here.
                 If Err.Number Then MessageBox.Show(System.String.Concat("ATENCION: Ocurrió un error al intentar mostrar la Previsualización de impresión." & Chr(13) & Chr(10), "Error : " & Err.Description), "ATENCION: Ocurrió un error al intentar mostrar la Configuración de impresión.", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                FormPrevisual.Dispose()
+                If IconoPrevisual IsNot Nothing Then IconoPrevisual.Dispose()
             Else 'SelecciONa mostrar la ventana de configuración de impresión
                 Dim DlgXX As PrintDialog = New PrintDialog
                 With DlgXX
@@ -381,6 +384,7 @@ Partial Friend Class CEmpleado
                     End If
                     If Err.Number Then MessageBox.Show(System.String.Concat("ATENCION: Ocurrió un error al intentar mostrar la Configuración de impresión.", Err.Description), "ATENCION: Ocurrió un error al intentar mostrar la Configuración de impresión.", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End With
+                DlgXX.Dispose()
             End If
         End If
         On Error GoTo 0
@@ -454,7 +458,7 @@ Partial Friend Class CEmpleado
                 End If
                 On Error GoTo 0
                 'imprime la página
-                e.Graphics.DrawString(Mid(InformacionImpresion, w + 1, 8000), FuenteTexto, Brushes.Black, AreaTexto, FormatoTexto)
+                e.Graphics.DrawString(Mid(InformacionImpresion, w + 1), FuenteTexto, Brushes.Black, AreaTexto, FormatoTexto)
                 w = w + CaracEnPag
                 Exit Do 'Sale porque ya encontró Toda la información a Imprimir.
             End If
@@ -482,6 +486,8 @@ Partial Friend Class CEmpleado
                 Cursor = Cursors.Default
             End If
         End If
+        FuenteTexto.Dispose()
+        FuenteTitulo.Dispose()
     End Sub
 
 End Class
