@@ -41,9 +41,9 @@ Partial Friend Class CEmpleado
                     InformacionImpresion += "          __________________________________________________________________________________________           " & Chr(13) & Chr(10) & Chr(9)
                     ' Fixed-width columns line up under the header drawn in Courier New: name in
                     ' 37 characters, document type in 8, number in 14. A 20-character name gets 17
-                    ' spaces, so the type starts at column 38. A value longer than its width makes
-                    ' Space raise an error, and On Error Resume Next then skips this whole line.
-                    InformacionImpresion += Fila2("ApellidoNombreHijo").ToString() & Space(37 - Len(Fila2("ApellidoNombreHijo").ToString())) & Fila2("DocumentoHijo").ToString() & Space(8 - Len(Fila2("DocumentoHijo").ToString())) & Fila2("NumeroHijo").ToString() & Space(14 - Len(Fila2("NumeroHijo").ToString())) & Fila2("NacimientoHijo").ToString() & Chr(13) & Chr(10) & Chr(9)
+                    ' spaces, so the type starts at column 38. A value longer than its width gets no
+                    ' padding.
+                    InformacionImpresion += Fila2("ApellidoNombreHijo").ToString() & Space(Math.Max(0, 37 - Len(Fila2("ApellidoNombreHijo").ToString()))) & Fila2("DocumentoHijo").ToString() & Space(Math.Max(0, 8 - Len(Fila2("DocumentoHijo").ToString()))) & Fila2("NumeroHijo").ToString() & Space(Math.Max(0, 14 - Len(Fila2("NumeroHijo").ToString()))) & Fila2("NacimientoHijo").ToString() & Chr(13) & Chr(10) & Chr(9)
                 Next Posicion
             Next Ciclo
 		Else
@@ -90,8 +90,8 @@ Partial Friend Class CEmpleado
         Dim Output As System.Drawing.RectangleF
 		Dim sf As System.Drawing.StringFormat
 		Dim Fila3 As System.Data.DataRow
-		' Size, margins and the page range all come from PrintDocumento, the document
-		' BotonCImpresion configures, not from PrintDocumentoF. Left, right and top are
+		' Size and margins come from PrintDocumento, the document BotonCImpresion
+		' configures; the page range comes from PrintDocumentoF. Left, right and top are
 		' overwritten on every page, so only paper size, bottom margin and orientation from page
 		' setup take effect. The top of 170 leaves room for the titles drawn at y 60 to 135.
 		With PrintDocumento.DefaultPageSettings
@@ -123,7 +123,7 @@ Partial Friend Class CEmpleado
 			' and is not used after this.
 			e.Graphics.MeasureString(Mid(InformacionImpresion, z + 1), FuenteC, New System.Drawing.SizeF(Width, Height), sf, ch, Car)
 			' And binds tighter than Or, so this reads as (u within FromPage..ToPage) Or AllPages.
-			If u >= PrintDocumento.PrinterSettings.FromPage And u <= PrintDocumento.PrinterSettings.ToPage Or PrintDocumento.PrinterSettings.PrintRange = Drawing.Printing.PrintRange.AllPages Then
+			If u >= PrintDocumentoF.PrinterSettings.FromPage And u <= PrintDocumentoF.PrinterSettings.ToPage Or PrintDocumentoF.PrinterSettings.PrintRange = Drawing.Printing.PrintRange.AllPages Then
 				'Imprimimos los titulos del listado
 				On Error Resume Next
 				SubAbrirTablaBD3("SELECT * FROM SCategoria")
@@ -138,9 +138,8 @@ Partial Friend Class CEmpleado
                     e.Graphics.DrawString("        Nombre hijo               Tipo doc.  Número doc.   Nacimiento", FuenteC, System.Drawing.Brushes.Black, 35, 135)
                 End If
 				On Error GoTo 0
-				' At most 8000 characters are passed for drawing, but z still advances by ch as
-				' measured on the whole remainder.
-				e.Graphics.DrawString(Mid(InformacionImpresion, z + 1, 8000), FuenteC, System.Drawing.Brushes.Black, Output, sf)
+				' The whole remainder is passed for drawing, and z advances by ch as measured on it.
+				e.Graphics.DrawString(Mid(InformacionImpresion, z + 1), FuenteC, System.Drawing.Brushes.Black, Output, sf)
 				z = z + ch
 				Exit Do
 			End If
@@ -148,7 +147,7 @@ Partial Friend Class CEmpleado
 		Loop
 		' With a page range, printing stops once u reaches ToPage, even if text remains. Every
 		' ending path resets z and u so the next job starts from the beginning.
-		If PrintDocumento.PrinterSettings.PrintRange = Drawing.Printing.PrintRange.AllPages Then
+		If PrintDocumentoF.PrinterSettings.PrintRange = Drawing.Printing.PrintRange.AllPages Then
 			If z < InformacionImpresion.Length() Then
 				e.HasMorePages = True
 			Else
@@ -158,7 +157,7 @@ Partial Friend Class CEmpleado
 				Me.Cursor = System.Windows.Forms.Cursors.Default
 			End If
 		Else
-			If z < InformacionImpresion.Length() And u < PrintDocumento.PrinterSettings.ToPage Then
+			If z < InformacionImpresion.Length() And u < PrintDocumentoF.PrinterSettings.ToPage Then
 				e.HasMorePages = True
 			Else
 				e.HasMorePages = False
@@ -167,6 +166,9 @@ Partial Friend Class CEmpleado
 				Me.Cursor = System.Windows.Forms.Cursors.Default
 			End If
 		End If
+		FuenteC.Dispose()
+		FuenteG.Dispose()
+		sf.Dispose()
 	End Sub
 
 
@@ -258,7 +260,7 @@ Partial Friend Class CEmpleado
 		Do While (aa < InformacionImpresion.Length())
 			v += 1
 			e.Graphics.MeasureString(Mid(InformacionImpresion, aa + 1), FuenteC, New System.Drawing.SizeF(Width, Height), sf, ch, Car)
-			If v >= PrintDocumento.PrinterSettings.FromPage And v <= PrintDocumento.PrinterSettings.ToPage Or PrintDocumento.PrinterSettings.PrintRange = Drawing.Printing.PrintRange.AllPages Then
+			If v >= PrintDocumentoE.PrinterSettings.FromPage And v <= PrintDocumentoE.PrinterSettings.ToPage Or PrintDocumentoE.PrinterSettings.PrintRange = Drawing.Printing.PrintRange.AllPages Then
 				'Imprimimos los titulos del listado
 				On Error Resume Next
 				SubAbrirTablaBD3("SELECT * FROM SCategoria")
@@ -270,13 +272,13 @@ Partial Friend Class CEmpleado
                     e.Graphics.DrawLine(System.Drawing.Pens.Red, 35, 130, 800, 130)
                 End If
 				On Error GoTo 0
-				e.Graphics.DrawString(Mid(InformacionImpresion, aa + 1, 8000), FuenteC, System.Drawing.Brushes.Black, Output, sf)
+				e.Graphics.DrawString(Mid(InformacionImpresion, aa + 1), FuenteC, System.Drawing.Brushes.Black, Output, sf)
 				aa = aa + ch
 				Exit Do
 			End If
 			aa = aa + ch
 		Loop
-		If PrintDocumento.PrinterSettings.PrintRange = Drawing.Printing.PrintRange.AllPages Then
+		If PrintDocumentoE.PrinterSettings.PrintRange = Drawing.Printing.PrintRange.AllPages Then
 			If aa < InformacionImpresion.Length() Then
 				e.HasMorePages = True
 			Else
@@ -286,7 +288,7 @@ Partial Friend Class CEmpleado
 				Me.Cursor = System.Windows.Forms.Cursors.Default
 			End If
 		Else
-			If aa < InformacionImpresion.Length() And v < PrintDocumento.PrinterSettings.ToPage Then
+			If aa < InformacionImpresion.Length() And v < PrintDocumentoE.PrinterSettings.ToPage Then
 				e.HasMorePages = True
 			Else
 				e.HasMorePages = False
