@@ -106,7 +106,11 @@ Friend Class CompactarBD
             Rename((Ruta & EmpresaNueva & "director.mdb"), (Ruta & EmpresaNueva & "director2.mdb"))
             Rename((Ruta & EmpresaNueva & "directorc.mdb"), (Ruta & EmpresaNueva & "director.mdb"))
 
-            MsgBox("Se compactó con éxito la base de datos director.mdb de la empresa " & Empleador, MsgBoxStyle.Information)
+            If Err.Number <> 0 Then
+                MsgBox("No fue posible compactar la base de datos director.mdb de la empresa " & Empleador & ".   Error : " & Err.Description, MsgBoxStyle.Critical)
+            Else
+                MsgBox("Se compactó con éxito la base de datos director.mdb de la empresa " & Empleador, MsgBoxStyle.Information)
+            End If
 
         End If
 
@@ -133,7 +137,11 @@ Friend Class CompactarBD
             Rename((Ruta & EmpresaNueva & "sueldos.mdb"), (Ruta & EmpresaNueva & "sueldos2.mdb"))
             Rename((Ruta & EmpresaNueva & "sueldosc.mdb"), (Ruta & EmpresaNueva & "sueldos.mdb"))
 
-            MsgBox("Se compactó con éxito la base de datos sueldos.mdb de la empresa " & Empleador, MsgBoxStyle.Information)
+            If Err.Number <> 0 Then
+                MsgBox("No fue posible compactar la base de datos sueldos.mdb de la empresa " & Empleador & ".   Error : " & Err.Description, MsgBoxStyle.Critical)
+            Else
+                MsgBox("Se compactó con éxito la base de datos sueldos.mdb de la empresa " & Empleador, MsgBoxStyle.Information)
+            End If
 
         End If
 
@@ -197,6 +205,8 @@ Friend Class CompactarBD
 
         If FunErrorADONET() Then Exit Sub
         On Error GoTo 0
+
+        ListaEmpresa.Items.Clear()
 
         For Ciclo = 0 To TEmpresas.Rows.Count - 1
             RowTemp = TEmpresas.Rows(Ciclo)
