@@ -389,9 +389,10 @@ Friend Class Empresa
         EmpresasFila.Delete()
         BDEmpresas.Update(TEmpresas)
         TEmpresas.AcceptChanges()
+        DatosNoGuardados = False
+        DatosNoGuardadosDeposito = False
         CombinadaEmpleador.Items.RemoveAt(CombinadaEmpleador.SelectedIndex)
         CombinadaEmpleador.Text = VB6.GetItemString(CombinadaEmpleador, 0)
-        DatosNoGuardados = False
     End Sub
 	
 	Private Sub BotonEliminar_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles BotonEliminar.MouseMove
@@ -522,6 +523,7 @@ Friend Class Empresa
                 ' SeleccionEmpleador holds the name of the last company loaded to the end, so the
                 ' combo goes back to it when the user chooses to save first.
                 CombinadaEmpleador.Text = SeleccionEmpleador
+                CancelarCombinada = False
                 Exit Sub
             End If
         End If
@@ -740,6 +742,9 @@ Friend Class Empresa
             ' Dividing by 1.5 gives two thirds of the height, the top of the third band: 474 / 1.5
             ' = 316.
             .FillRectangle(Brush3, New RectangleF(0, (Me.Height - 34) / 1.5, 80, (Me.Height - 34) / 3))
+            Brush1.Dispose()
+            Brush2.Dispose()
+            Brush3.Dispose()
 
             ' Dispose of the Graphic's object  
             .Dispose()
