@@ -102,6 +102,12 @@ Partial Friend Class GSueldos
 							Exit Do
 						Case Is > 0
 							ContEmpleado = ContEmpleado + 1
+							If ContEmpleado > TTabla2.Rows.Count - 1 Then
+								Estado.DefInstance.Close()
+								Me.Enabled = True
+								MsgBox("No es posible realizar los cálculos de valores ya que ningún empleado cumple con todas las condiciones. Es lógico pensar que se produjo un error con anterioridad que no fue detectado.", MsgBoxStyle.Exclamation)
+								Exit Sub
+							End If
 							RegTablaEmpleado = TTabla2.Rows(ContEmpleado)
 							Estado.DefInstance.EtiquetaNombre.Text = RegTablaEmpleado.Item("Legajo").ToString & "  " & RegTablaEmpleado.Item("Apellido").ToString & " " & RegTablaEmpleado.Item("Nombre").ToString
 							Exit Do
@@ -135,6 +141,7 @@ Partial Friend Class GSueldos
 					If Not (CBool(RegTablaConceptos.Item("Alternativo").ToString) And OpcionNoAlternativo.Checked) Then
 						If RegTablaConceptos.Item("Tipo").ToString = "FH" Then
 							' Cleared so the check below sees only errors from this lookup.
+							On Error Resume Next
 							Err.Clear()
 							' Quotes are doubled to keep the text literals intact; Legajo goes in
 							' unquoted and must be numeric.
@@ -149,6 +156,7 @@ Partial Friend Class GSueldos
 								MsgBox("Se produjo un error de datos. No es posible encontrar el registro del valor horario del concepto " & UCase(RegTablaConceptos.Item("Concepto").ToString) & "." & vbCr & vbLf & "Error : " & Err.Description, MsgBoxStyle.Critical)
 								Exit Sub
 							End If
+							On Error GoTo 0
 						ElseIf RegTablaConceptos.Item("Tipo").ToString = "FM" Then
 							' The multiplier formula must run first and be copied, because the
 							' next SubCalculoFormula overwrites ResultadoFormula.
@@ -262,15 +270,22 @@ Partial Friend Class GSueldos
 									Exit Do
 								Case Is > 0
 									ContEmpleado = ContEmpleado + 1
+									If ContEmpleado > TTabla2.Rows.Count - 1 Then
+										AbandonoFor = True
+										Exit Do
+									End If
 									RegTablaEmpleado = TTabla2.Rows(ContEmpleado)
 									Estado.DefInstance.EtiquetaNombre.Text = RegTablaEmpleado.Item("Legajo").ToString & "  " & RegTablaEmpleado.Item("Apellido").ToString & " " & RegTablaEmpleado.Item("Nombre").ToString
 									Exit Do
 								Case Is < 0
 									IndiceEmpleadoAcceso = IndiceEmpleadoAcceso + 1
+									If IndiceEmpleadoAcceso > TTabla4.Rows.Count - 1 Then
+										AbandonoFor = True
+									End If
 							End Select
 						Loop
 					End If
-					If Empleado Then
+					If Empleado Or AbandonoFor Then
 						Exit Do
 					End If
 				Loop
