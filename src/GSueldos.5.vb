@@ -52,6 +52,10 @@ Partial Friend Class GSueldos
 							RConciliacionLinea.Item("Multiplicador") = TextoValorMulti.Text
 							BDTablaSueldo3.Update(TTablaSueldo3)
 							TTablaSueldo3.AcceptChanges()
+							If Err.Number Then
+								MsgBox("No es posible modificar el registro seleccionado.", MsgBoxStyle.Critical)
+								GoTo ContinuaCargandoConcepto
+							End If
 						Else
 							' In evaluation mode the save only happens when FnDiasPrueba gives 1
 							' to 64 for both the entry date and the period. Outside that range the
@@ -67,6 +71,10 @@ Partial Friend Class GSueldos
 								RConciliacionLinea.Item("Multiplicador") = TextoValorMulti.Text
 								BDTablaSueldo3.Update(TTablaSueldo3)
 								TTablaSueldo3.AcceptChanges()
+								If Err.Number Then
+									MsgBox("No es posible modificar el registro seleccionado.", MsgBoxStyle.Critical)
+									GoTo ContinuaCargandoConcepto
+								End If
 							End If
 						End If
 					End If
@@ -250,6 +258,7 @@ Partial Friend Class GSueldos
 											End If
 										Else
 											ConceptoCargado = True
+											RTablaEmpleado = TTabla2.Rows(LineaEmpleado)
 											
 											NumeroFilasTablaConcepto = .Items.Count - 1
 											
@@ -259,13 +268,13 @@ Partial Friend Class GSueldos
 											.Items.Item(NumeroFilasTablaConcepto + 1).SubItems.Add("Sí")
 											FilaGrillaConcepto = FilaGrillaConcepto + 1
 										End If
-										While LineaConcepto < TTabla4.Rows.Count - 1 And ConceptoCargado
+										While LineaConcepto <= TTabla4.Rows.Count - 1 And ConceptoCargado
 											
 											Dim RConceptoSiguiente As DataRow = TTabla4.Rows(LineaConcepto)
 											
 											Dim REmpleadoSiguiente As DataRow = TTabla2.Rows(LineaEmpleado)
 											
-											If REmpleadoSiguiente.Item("Legajo").ToString = RConceptoSiguiente.Item("Legajo").ToString And RConceptoSiguiente.Item("Tipo").ToString = "FH" And (Not CBool(RConceptoSiguiente.Item("Desactivado").ToString) And Not (CBool(RConceptoSiguiente.Item("Alternativo").ToString) And OpcionNoAlternativo.Checked = True)) Then
+											If REmpleadoSiguiente.Item("Legajo").ToString = RConceptoSiguiente.Item("Legajo").ToString And RConceptoSiguiente.Item("Tipo").ToString = "FH" And ((RConceptoSiguiente.Item("Desactivado").ToString = "False" Or RConceptoSiguiente.Item("Desactivado").ToString = "Falso") And Not (CBool(RConceptoSiguiente.Item("Alternativo").ToString) And OpcionNoAlternativo.Checked = True)) Then
 												IngresoSINO = True
 												Exit While
 											ElseIf Val(REmpleadoSiguiente.Item("Legajo").ToString) < Val(RConceptoSiguiente.Item("Legajo").ToString) Then 
@@ -405,6 +414,7 @@ Partial Friend Class GSueldos
 ContinuaCargandoConcepto: 
 		
 		On Error GoTo 0
+		LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.Default
 		' A KeyAscii of 0 means the decimal check rejected the key, and setting Handled discards
 		' it.
 		If KeyAscii = 0 Then
