@@ -31,7 +31,6 @@ Partial Friend Class GSueldos
 			InterpretacionFormulaCondicional(ParteInvalida)
 			
 			If Cancelar Then
-				Cancelar = False
 				Exit Sub
 			End If
 			
@@ -40,12 +39,12 @@ Partial Friend Class GSueldos
 				' The true branch starts after "#SI[", the condition and ";". For "a>b" that is
 				' 3+6=9.
 				PosicionUltimoSI = Len(ParteInvalida) + 6
-				ParteInvalida = Mid(Formula, PosicionUltimoSI, InStr(Len(ParteInvalida) + 6, Formula, ";") - Len(ParteInvalida) - 6)
+				ParteInvalida = Mid(Formula, PosicionUltimoSI, Operacion.FnPuntoComaExterno(Formula, PosicionUltimoSI) - PosicionUltimoSI)
 			Else
 				PosicionUltimoSI = InStr(Formula, ";")
 				' The false branch runs from after the second ";" up to, but not including, the
 				' final "]".
-				ParteInvalida = Mid(Formula, InStr(PosicionUltimoSI + 1, Formula, ";") + 1, Len(Formula) - InStr(PosicionUltimoSI + 1, Formula, ";") - 1)
+				ParteInvalida = Mid(Formula, Operacion.FnPuntoComaExterno(Formula, PosicionUltimoSI + 1) + 1, Len(Formula) - Operacion.FnPuntoComaExterno(Formula, PosicionUltimoSI + 1) - 1)
 			End If
 			
 			
