@@ -30,10 +30,10 @@ Partial Friend Class GSueldos
                 PosicionInicialVariable = InStr(Formula, "#")
                 On Error Resume Next
                 ' The token runs from # through the closing ]"], so the length adds 3 for those
-                ' characters. If ]"] is absent the length goes negative and Mid raises, which the
-                ' handler below reports as bad syntax.
+                ' characters. If ]"] is absent, or Mid raises, the check below reports it as bad
+                ' syntax.
                 VariableFuncion = Mid(Formula, PosicionInicialVariable, InStr(Formula, "]""]") - PosicionInicialVariable + 3)
-                If Err.Number<>0 Then
+                If Err.Number<>0 OrElse InStr(Formula, "]""]") = 0 Then
                     MsgBox("No es válida la sintaxis de :   " & Formula, 16)
                     Cancelar = true
                     On Error GoTo 0
