@@ -79,14 +79,15 @@ Partial Friend Class IAConcepto
             ' Up to three digits are left-padded to a three-character group: 45 gives "045". A
             ' total below 1 gives "000", which adds no words.
             CadenaNeto = New String("0"c, 3 - Len(VB.Right((Str(Fix(TotalNeto))), Len(Str(Fix(TotalNeto))) - 1))) & Microsoft.VisualBasic.Right((Str(Fix(TotalNeto))), Len(Str(Fix(TotalNeto))) - 1)
-        ElseIf NumeroCalculoNeto > 3 Then
+        ElseIf NumeroCalculoNeto <= 6 Then
             ' With more than three digits, the number is left-padded to six and the first three
             ' are taken as the thousands group: 1234 gives "001234", then "001". ComparaMil makes
             ' the loop run a second pass for the remaining digits.
             CadenaNeto = VB.Left(New String("0"c, 6 - Len(Trim(Str(Fix(TotalNeto))))) & Trim(Str(Fix(TotalNeto))), 3)
             ComparaMil = True
-        ElseIf Err.Number Then
+        Else
             MsgBox("El Total Neto del empleado supera el valor 1.000.000.-. Por favor, comuníquese con el proveedor del programa.   Error : " & Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
         End If
         ' Each pass writes one three-digit group as hundreds, tens and units. The loop runs at
         ' most twice. For example, 1234 writes "un mil doscientos treinta y cuatro ".
@@ -287,9 +288,9 @@ Partial Friend Class IAConcepto
         LanbeRen.DefInstance.BarraEstado.Panels(0).Text = "Haciendo click derecho registra el concepto activo"
     End Sub
     Private Sub TablaConceptoDisponible_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TablaConceptoDisponible.MouseDown
-        ' Right-click runs the accept handler directly, whatever the Enabled state of
-        ' BotonAceptar.
-        If e.Button = System.Windows.Forms.MouseButtons.Right Then
+        ' Right-click runs the accept handler directly when BotonAceptar is enabled and a row is
+        ' selected.
+        If e.Button = System.Windows.Forms.MouseButtons.Right AndAlso BotonAceptar.Enabled AndAlso TablaConceptoDisponible.SelectedItems.Count > 0 Then
             Call BotonAceptar_Click(BotonAceptar, New System.EventArgs())
         End If
     End Sub
@@ -456,7 +457,7 @@ Partial Friend Class IAConcepto
                 Dim FilaNuevaCopiaTabla As DataRow
                 FilaNuevaCopiaTabla = TTablaSueldo.NewRow()
                 Dim FilaNuevaActualizaTablaTTabla As DataRow
-                FilaNuevaActualizaTablaTTabla = TTablaSueldo.Rows(0)
+                If TTablaSueldo.Rows.Count > 0 Then FilaNuevaActualizaTablaTTabla = TTablaSueldo.Rows(0)
                 FilaNuevaCopiaTabla.Item("NombreSueldo") = .ListaSueldo.Text
                 ' The list text is taken to start with the Legajo and a space; Nombre is whatever
                 ' follows the first space at or after position 6.
