@@ -164,9 +164,10 @@ Partial Friend Class ISueldos
                             On Error Resume Next
                             SubAbrirTablaBDSueldo3("SELECT NombreSueldo, Legajo, Valor, NombreCampo FROM EmpleadoCampo WHERE NombreSueldo = '" & Replace(ListaSueldo.Text, "'", "''") & "' AND NombreCampo = '" & Replace(.Item("NombreCampo").ToString, "'", "''") & "' AND Legajo = " & TTablaSueldo.Rows(ContadorEmpleado).Item("Legajo").ToString)
                             If Err.Number <> 0 Then GoTo MsgErrorBuscando
-                            On Error GoTo 0
                             ' Only the first matching EmpleadoCampo row is used.
                             FilaValor = TTablaSueldo3.Rows(0)
+                            If Err.Number <> 0 Then GoTo MsgErrorBuscando
+                            On Error GoTo 0
 
                             ' Expresion "N" means Valor holds a formula. It is evaluated into
                             ' ResultadoFormula rather than copied.
@@ -189,6 +190,7 @@ Partial Friend Class ISueldos
                                 ' not start cancelled.
                                 If Cancelar = True Then
                                     Cancelar = False
+                                    FileClose(1)
                                     LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.Default
                                     Exit Sub
                                 End If
@@ -249,9 +251,9 @@ Partial Friend Class ISueldos
                                     Else
                                         ' Counts are zero-padded. For example, Str(3) = " 3" has
                                         ' length 2, and with Largo 2 it gets 2-2+1 = 1 zero,
-                                        ' making "03". When Largo is not larger than that length,
-                                        ' the rightmost Largo characters are kept.
-                                        If Len(Str(TTablaSueldo6.Rows.Count)) >= CDbl(.Item("Largo").ToString) Then
+                                        ' making "03". When Largo is not larger than the number of
+                                        ' digits, the rightmost Largo characters are kept.
+                                        If Len(Str(TTablaSueldo6.Rows.Count)) - 1 >= CDbl(.Item("Largo").ToString) Then
                                             LineaExportacion = LineaExportacion & Microsoft.VisualBasic.Right(Str(TTablaSueldo6.Rows.Count), CInt(.Item("Largo").ToString))
                                         Else
                                             LineaExportacion = LineaExportacion _

@@ -358,7 +358,7 @@ Public Class ConsultaTests
         Assert.Equal("El archivo de exportación ha sido generado con éxito.", Mensajes.Last())
         Dim Lineas = IO.File.ReadAllLines(Archivo)
         Assert.Equal(3, Lineas.Length)
-        Assert.Equal("27251234561" & "Gómez María Laura".PadRight(30) & "T" & " 2" & "01" & "01" & "049" & "00" & "008" & "126205", Lineas(0))
+        Assert.Equal("27251234561" & "Gómez María Laura".PadRight(30) & "T" & "02" & "01" & "01" & "049" & "00" & "008" & "126205", Lineas(0))
         Assert.Equal("Rodríguez Ana".PadRight(30) & "F 0", Lineas(2).Substring(11, 33))
         Dim Adaptador As New OleDb.OleDbDataAdapter("SELECT * FROM CampoSIJP WHERE NombreCampo = 'Cónyuge'", "Data Source=" & IO.Path.Combine(Carpeta, "sueldos.mdb"))
         Adaptador.UpdateCommand = New OleDb.OleDbCommandBuilder(Adaptador).GetUpdateCommand()
