@@ -101,11 +101,11 @@ Partial Friend Class ISueldos
 	''' hides the form's TTablaSueldo, so callers may pass any of the tables.
 	''' </summary>
 	Private Sub SubGranTotal(ByRef TTablaSueldo As DataTable)
-		Dim FAdicional As Single
-		Dim FBruto As Single
-		Dim FDeduccion As Single
-		Dim FNeto As Single
-		Dim FInvisible As Single
+		Dim FAdicional As Double
+		Dim FBruto As Double
+		Dim FDeduccion As Double
+		Dim FNeto As Double
+		Dim FInvisible As Double
 		On Error Resume Next
 		On Error GoTo 0
 		Dim tempForVar As Integer
@@ -226,6 +226,12 @@ Partial Friend Class ISueldos
 			Call SubCalculoFormula(FormulaValor, NombreConcepto)
 			If Cancelar Then
 				Cancelar = False
+				LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.Default
+				On Error GoTo 0
+				Exit Sub
+			End If
+			If Err.Number <> 0 Then
+				MsgBox("No es posible calcular el concepto " & NombreConcepto & ". El cálculo no puede ser finalizado. Error : " & Err.Description, MsgBoxStyle.Critical)
 				LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.Default
 				On Error GoTo 0
 				Exit Sub
@@ -378,24 +384,21 @@ Partial Friend Class ISueldos
 		If InStr(Formula, "#SI[") <> 0 Then
 			' The condition is expected as "#SI[condition;then;else]" from the first character.
 			' The condition runs from position 5 to the first ';'. The then part starts at
-			' Len(condition) + 6 and ends at the next ';'. The else part runs from the second ';'
-			' to the end, minus the last character. For "#SI[A>1;B;C]" this gives "A>1", "B" and
+			' Len(condition) + 6 and ends at the next ';' outside brackets. The else part runs from
+			' that ';' to the end, minus the last character. For "#SI[A>1;B;C]" this gives "A>1", "B" and
 			' "C".
 			SubFormula = Mid(Formula, 5, InStr(Formula, ";") - 5)
 			Call InterpretacionFormulaCondicional(SubFormula, NombreConcepto)
 			If Cancelar Then
-				Cancelar = False
 				Exit Sub
 			End If
 			If ResultadoFormulaCondicional Then
 				inSubFormula2 = CShort(Len(SubFormula) + 6)
-				SubFormula = Mid(Formula, inSubFormula2, InStr(Len(SubFormula) + 6, Formula, ";") - Len(SubFormula) - 6)
+				SubFormula = Mid(Formula, inSubFormula2, Operacion.FnPuntoComaExterno(Formula, Len(SubFormula) + 6) - Len(SubFormula) - 6)
 			Else
 				inSubFormula2 = CShort(InStr(Formula, ";"))
-				SubFormula = Mid(Formula, InStr(inSubFormula2 + 1, Formula, ";") + 1, Len(Formula) - InStr(inSubFormula2 + 1, Formula, ";") - 1)
+				SubFormula = Mid(Formula, Operacion.FnPuntoComaExterno(Formula, inSubFormula2 + 1) + 1, Len(Formula) - Operacion.FnPuntoComaExterno(Formula, inSubFormula2 + 1) - 1)
 			End If
-			' A nested condition stays whole only in the else part, because the then part stops at
-			' the first ';' after the condition.
 			If InStr(SubFormula, "#SI[") <> 0 Then
 				On Error Resume Next
 				Call SubCalculoFormula(SubFormula, NombreConcepto)
