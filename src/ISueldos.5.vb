@@ -91,7 +91,7 @@ Partial Friend Class ISueldos
     Private Sub BotonEliminarConcepto_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BotonEliminarConcepto.Click
         'Este procedimiento elimina un concepto para el empleado seleccionado en la página de Concepto
 
-        Dim LiquidoBruto, LiquidoNeto, LiquidoAdicional, LiquidoDeduccion, LiquidoInvisible As Single
+        Dim LiquidoBruto, LiquidoNeto, LiquidoAdicional, LiquidoDeduccion, LiquidoInvisible As Double
         Dim FilaEmpleado, FilaResultado As DataRow
         Dim EtiquetaTotal As New VB6.FixedLengthString(200)
 
@@ -198,11 +198,11 @@ Partial Friend Class ISueldos
                     LiquidoNeto = LiquidoNeto + CDbl(FilaResultado.Item("Neto").ToString)
                     LiquidoInvisible = LiquidoInvisible + CDbl(FilaResultado.Item("Invisible").ToString)
                 Next Ciclo
-                TextoLiqBruto.Text = CInt(LiquidoBruto * 100) / 100
-                TextoLiqAdicional.Text = CInt(LiquidoAdicional * 100) / 100
-                TextoLiqDeduccion.Text = CInt(LiquidoDeduccion * 100) / 100
-                TextoLiqNeto.Text = CInt(LiquidoNeto * 100) / 100
-                TextoLiqInvisible.Text = CInt(LiquidoInvisible * 100) / 100
+                TextoLiqBruto.Text = CLng(LiquidoBruto * 100) / 100
+                TextoLiqAdicional.Text = CLng(LiquidoAdicional * 100) / 100
+                TextoLiqDeduccion.Text = CLng(LiquidoDeduccion * 100) / 100
+                TextoLiqNeto.Text = CLng(LiquidoNeto * 100) / 100
+                TextoLiqInvisible.Text = CLng(LiquidoInvisible * 100) / 100
                 ' The full recalculation runs only if no error occurred anywhere in this
                 ' procedure.
                 If Err.Number <> 0 Then
