@@ -32,8 +32,13 @@ Partial Friend Class ISueldos
 			TextoNeto.Text = ""
 			Exit Sub
 		End If
-		' With several result rows the last one is shown. With none, the boxes keep the previously
-		' selected employee's values.
+		' With several result rows the last one is shown. With none, the boxes are left blank.
+		TextoHistorico.Text = ""
+		TextoBruto.Text = ""
+		TextoAdicional.Text = ""
+		TextoDeduccion.Text = ""
+		TextoInvisible.Text = ""
+		TextoNeto.Text = ""
 		For Ciclo = 0 To TTablaSueldo.Rows.Count - 1
 			x = TTablaSueldo.Rows(Ciclo)
 			If CBool(x.Item("Historico").ToString) Then
