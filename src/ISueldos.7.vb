@@ -45,10 +45,10 @@ Partial Friend Class ISueldos
 				PosicionComilla2 = InStr(Formula, "#")
 				On Error Resume Next
 				' A '#' token runs from the '#' through the next three-character sequence ]"] and
-				' the +3 includes it. If that sequence is missing, InStr gives 0, the length turns
-				' negative and Mid raises, which is caught below.
+				' the +3 includes it. If that sequence is missing, or Mid raises, the check below
+				' reports it.
 				CorchetesFormato = Mid(Formula, PosicionComilla2, InStr(Formula, "]""]") - PosicionComilla2 + 3)
-				If Err.Number Then
+				If Err.Number OrElse InStr(Formula, "]""]") = 0 Then
 					MsgBox("No es válida la sintaxis de :   " & Formula, MsgBoxStyle.Critical)
 					Variable.Cancelar = True
 					On Error GoTo 0
@@ -94,7 +94,7 @@ Partial Friend Class ISueldos
 				End If
 			ElseIf VB.Left(CorchetesFormato, 7) = "#MENOR[" Then 
 				If CalculoCampo Then
-					Formula = VB.Left(Formula, PosicionComilla2 - 1) & Trim(Str(Operacion.FnMayorMenor(Mid(CorchetesFormato, 8, Len(CorchetesFormato) - 1), False, ConceptoDato.Item("Legajo").ToString, ConceptoDato.Item("Apellido").ToString, ConceptoDato.Item("Nombre").ToString, ListaSueldo.Text, TextoFechaPeriodo.Text, TextoFecha.Text))) & ")" & VB.Right(Formula, Len(Formula) - InStr(Formula, "]""]") - 2)
+					Formula = VB.Left(Formula, PosicionComilla2 - 1) & Trim(Str(Operacion.FnMayorMenor(Mid(CorchetesFormato, 8, Len(CorchetesFormato) - 1), False, ConceptoDato.Item("Legajo").ToString, ConceptoDato.Item("Apellido").ToString, ConceptoDato.Item("Nombre").ToString, ListaSueldo.Text, TextoFechaPeriodo.Text, TextoFecha.Text))) & VB.Right(Formula, Len(Formula) - InStr(Formula, "]""]") - 2)
 				Else
 					Formula = VB.Left(Formula, PosicionComilla2 - 1) & Trim(Str(Operacion.FnMayorMenor(Mid(CorchetesFormato, 8, Len(CorchetesFormato) - 1), False, Microsoft.VisualBasic.Left(ListaEmpleado.Text, InStr(ListaEmpleado.Text, "  ")), Trim(VB.Right(VB.Left(ListaEmpleado.Text, InStr(ListaEmpleado.Text, "   ")), Len(VB.Left(ListaEmpleado.Text, InStr(ListaEmpleado.Text, "   "))) - InStr(ListaEmpleado.Text, "  "))), Trim(VB.Right(ListaEmpleado.Text, Len(ListaEmpleado.Text) - InStr(ListaEmpleado.Text, "   "))), ListaSueldo.Text, TextoFechaPeriodo.Text, TextoFecha.Text))) & VB.Right(Formula, Len(Formula) - InStr(Formula, "]""]") - 2)
 				End If
