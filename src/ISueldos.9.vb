@@ -25,6 +25,7 @@ Partial Friend Class ISueldos
         Dim TxRow3 As DataRow
         Dim Cancela As PrintDialog
         Dim CancelaX As PrintPreviewDialog
+        Dim IconoX As Drawing.Icon
 
         ' Demo mode always prints the fixed demo run, whatever is chosen in ListaSueldo.
         If EstadoPrograma = "Demo" Then
@@ -130,6 +131,7 @@ Partial Friend Class ISueldos
                             ' Básico. If it is empty, or that item has no row, the label is
                             ' printed with no amount.
                             If TxRow("RemuneracionAsignada").ToString <> "" Then
+                                Err.Clear()
                                 TxRow5 = TTablaSueldo5.Rows(0)
                                 ' An empty TTablaSueldo5 makes Rows(0) raise. The error is cleared
                                 ' here so it is not reported later by the dialog checks.
@@ -158,6 +160,7 @@ Partial Friend Class ISueldos
                             InformacionImpresion = InformacionImpresion & "_________________________________________________________________________________________" & vbCrLf + vbTab
                             ' The Resultado row holds the totals, the neto and the amount in words
                             ' for this employee.
+                            TxRow4 = Nothing
                             TxRow4 = TTablaSueldo4.Rows(0) 'Fila del TotalOperativo
                             For J = 0 To TTablaSueldo3.Rows.Count - 1
                                 TxRow3 = TTablaSueldo3.Rows(J)
@@ -175,7 +178,7 @@ Partial Friend Class ISueldos
                                     Case "FF"
                                         InformacionImpresion = InformacionImpresion & TxRow3("Concepto").ToString & Space(47 - Len(TxRow3("Concepto").ToString) - Len(Trim(FormatNumber(TxRow3("Resultado").ToString, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)))) & FormatNumber(TxRow3("Resultado").ToString, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & vbCrLf + vbTab
                                     Case "FM", "FH"
-                                        InformacionImpresion = InformacionImpresion & TxRow3("Concepto").ToString & Space(34 - Len(TxRow3("Concepto").ToString) - Len(Trim(FormatNumber(TxRow3("Multiplicador").ToString, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)))) & FormatNumber(TxRow3("Multiplicador").ToString, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & Space(13 - Len(Trim(FormatNumber(TxRow3("Resultado").ToString, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)))) & FormatNumber(TxRow3("Resultado").ToString, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & vbCrLf + vbTab
+                                        InformacionImpresion = InformacionImpresion & TxRow3("Concepto").ToString & Space(34 - Len(TxRow3("Concepto").ToString) - Len(Trim(FormatNumber(TxRow3("Multiplicador").ToString, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)))) & FormatNumber(TxRow3("Multiplicador").ToString, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & Space(13 - Len(Trim(FormatNumber(TxRow3("Resultado").ToString, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)))) & FormatNumber(TxRow3("Resultado").ToString, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & vbCrLf + vbTab
                                     Case "FD"
                                         InformacionImpresion = InformacionImpresion & TxRow3("Concepto").ToString & Space(71 - Len(TxRow3("Concepto").ToString) - Len(Trim(FormatNumber(TxRow3("Resultado").ToString, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)))) & FormatNumber(TxRow3("Resultado").ToString, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & vbCrLf + vbTab
                                 End Select
@@ -218,6 +221,7 @@ Partial Friend Class ISueldos
 
             ' The wait cursor is restored before any dialog opens, on every path.
             LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.Default
+            Err.Clear()
             If OK Then
 
                 ' The document must match the Check2Recibos setting used above, because the item
@@ -243,7 +247,8 @@ Partial Friend Class ISueldos
                         ' If the icon file is missing from the startup folder, this statement is
                         ' skipped and the preview still opens. The error message then appears
                         ' after the preview is closed.
-                        .Icon = New Drawing.Icon(Application.StartupPath & "\TelteRix.ico")
+                        IconoX = New Drawing.Icon(Application.StartupPath & "\TelteRix.ico")
+                        .Icon = IconoX
                         .ShowDialog()
                         .Document.PrintController = New System.Drawing.Printing.StandardPrintController
 
@@ -253,6 +258,8 @@ Partial Friend Class ISueldos
                     If Err.Number <> 0 Then
                         MessageBox.Show("ATENCION: Ocurrió un error al intentar mostrar la Previsualización de impresión." & vbCrLf & "Error : " & Err.Description, "ATENCION: Ocurrió un error al intentar mostrar la Configuración de impresión.", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
+                    CancelaX.Dispose()
+                    If IconoX IsNot Nothing Then IconoX.Dispose()
                 Else
 
                     Cancela = New PrintDialog
@@ -285,6 +292,7 @@ Partial Friend Class ISueldos
                     If Err.Number <> 0 Then
                         MessageBox.Show("ATENCION: Ocurrió un error al intentar mostrar la Configuración de impresión." & Err.Description, "ATENCION: Ocurrió un error al intentar mostrar la Configuración de impresión.", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
+                    Cancela.Dispose()
 
                 End If
 
