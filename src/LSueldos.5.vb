@@ -12,7 +12,7 @@ Partial Friend Class LSueldos
 	''' FD print nothing and add nothing. When the centre argument is omitted, the ByRef default is
 	''' a local copy, so that addition is discarded.
 	''' </summary>
-	Private Sub SubImpresionConcepto(ByRef SumaEmpleadoMultiplicador As Single, ByRef SumaSueldoMultiplicador As Single, ByRef SumaTotalMultiplicador As Single, Optional ByRef SumaCentroMultiplicador As Single = 0)
+	Private Sub SubImpresionConcepto(ByRef SumaEmpleadoMultiplicador As Decimal, ByRef SumaSueldoMultiplicador As Decimal, ByRef SumaTotalMultiplicador As Decimal, Optional ByRef SumaCentroMultiplicador As Decimal = 0)
 		
         With TTablaSueldo.Rows(Ciclo)
             Select Case .Item("Tipo").ToString
@@ -45,7 +45,7 @@ Partial Friend Class LSueldos
 	''' Looks at the next row to decide whether the current row is the employee's last. On a change,
 	''' it prints the employee total and resets the employee sums through ByRef.
 	''' </summary>
-	Private Sub SubUltimaLineaEmpleado(ByRef SumaEmpleadoMultiplicador As Single, ByRef SumaEmpleadoResultado As Single, ByVal SueldoActual As String, ByVal EmpleadoActual As String, ByRef SumaSueldoMultiplicador As Single, ByRef SumaSueldoResultado As Single)
+	Private Sub SubUltimaLineaEmpleado(ByRef SumaEmpleadoMultiplicador As Decimal, ByRef SumaEmpleadoResultado As Decimal, ByVal SueldoActual As String, ByVal EmpleadoActual As String, ByRef SumaSueldoMultiplicador As Decimal, ByRef SumaSueldoResultado As Decimal)
 		
         With TTablaSueldo.Rows(Ciclo + 1)
             ' With a nonzero Err.Number, nothing is printed and no sum is reset.
@@ -61,9 +61,9 @@ Partial Friend Class LSueldos
                         ' The legajo is taken from the text before the three-space separator: "125
                         ' Perez" gives Left 4 = "125 ", and Val gives 125. Without the separator,
                         ' InStr is 0, the prefix is empty and the query asks for Legajo = 0.
-                        SubAbrirTablaBDSueldo3("SELECT NombreSueldo, Legajo, Nombre, Apellido, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE Legajo = " & Val(Microsoft.VisualBasic.Left(EmpleadoActual, InStr(EmpleadoActual, "   "))))
-                        ' Only the first returned row is printed. The query does not filter by
-                        ' payroll name.
+                        SubAbrirTablaBDSueldo3("SELECT NombreSueldo, Legajo, Nombre, Apellido, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE Legajo = " & Val(Microsoft.VisualBasic.Left(EmpleadoActual, InStr(EmpleadoActual, "   "))) & " AND NombreSueldo = '" & Replace(SueldoActual, "'", "''") & "'")
+                        ' Only the first returned row is printed. The query is limited to the
+                        ' current payroll name.
                         With TTablaSueldo3.Rows(0)
                             InformacionImpresion = InformacionImpresion & "           ____________________________________________________________________________" & vbCrLf & vbTab
                             InformacionImpresion = InformacionImpresion & "  Total Bruto : " & FormatNumber(.Item("Bruto").ToString, 2, -2, -2, -2) & "        Total Adicional : " & FormatNumber(.Item("Adicional").ToString, 2, -2, -2, -2) & "         Total Deducción : " & FormatNumber(.Item("Deduccion").ToString, 2, -2, -2, -2) & vbCrLf & vbTab
@@ -94,7 +94,7 @@ Partial Friend Class LSueldos
                     InformacionImpresion = InformacionImpresion & "Total del Empleado " & EmpleadoActual & Space(52 - Len(EmpleadoActual) - Len(FormatNumber(SumaEmpleadoMultiplicador, 2, -2, -2, -2))) & FormatNumber(SumaEmpleadoMultiplicador, 2, -2, -2, -2) & Space(12 - Len(FormatNumber(SumaEmpleadoResultado, 2, -2, -2, -2))) & FormatNumber(SumaEmpleadoResultado, 2, -2, -2, -2) & vbCrLf & vbTab
 					
                     If CheckTotal.Checked Then
-                        SubAbrirTablaBDSueldo3("SELECT NombreSueldo, Legajo, Nombre, Apellido, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE Legajo = " & Val(Microsoft.VisualBasic.Left(EmpleadoActual, InStr(EmpleadoActual, "   "))))
+                        SubAbrirTablaBDSueldo3("SELECT NombreSueldo, Legajo, Nombre, Apellido, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE Legajo = " & Val(Microsoft.VisualBasic.Left(EmpleadoActual, InStr(EmpleadoActual, "   "))) & " AND NombreSueldo = '" & Replace(SueldoActual, "'", "''") & "'")
                         With TTablaSueldo3.Rows(0)
                             InformacionImpresion = InformacionImpresion & "           ____________________________________________________________________________" & vbCrLf & vbTab
                             InformacionImpresion = InformacionImpresion & "Total Bruto : " & FormatNumber(.Item("Bruto").ToString, 2, -2, -2, -2) & "        Total Adicional : " & FormatNumber(.Item("Adicional").ToString, 2, -2, -2, -2) & "         Total Deducción : " & FormatNumber(.Item("Deduccion").ToString, 2, -2, -2, -2) & vbCrLf & vbTab
@@ -116,7 +116,7 @@ Partial Friend Class LSueldos
 	''' payroll sums for the next group. Both layouts do the same thing and differ only in
 	''' indentation and width.
 	''' </summary>
-	Private Sub SubUltimaLineaSueldo(ByRef SumaSueldoMultiplicador As Single, ByRef SumaSueldoResultado As Single, ByVal SueldoActual As String)
+	Private Sub SubUltimaLineaSueldo(ByRef SumaSueldoMultiplicador As Decimal, ByRef SumaSueldoResultado As Decimal, ByVal SueldoActual As String)
 		
         With TTablaSueldo.Rows(Ciclo + 1)
             ' With a nonzero Err.Number, nothing is printed and no sum is reset.
@@ -146,7 +146,7 @@ Partial Friend Class LSueldos
 	''' Prints the cost-centre total when the next row has a different centre. Unlike the employee
 	''' and payroll totals, this does not depend on OpcionSueldo.
 	''' </summary>
-	Private Sub SubUltimaLineaCentro(ByRef SumaCentroMultiplicador As Single, ByRef SumaCentroResultado As Single, ByVal CentroActual As String)
+	Private Sub SubUltimaLineaCentro(ByRef SumaCentroMultiplicador As Decimal, ByRef SumaCentroResultado As Decimal, ByVal CentroActual As String)
 		
         With TTablaSueldo.Rows(Ciclo + 1)
             If Not Err.Number Then
