@@ -504,7 +504,13 @@ Partial Friend Class LSueldos
 				Call SubAbrirTablaBDSueldo3("SELECT * FROM Descripcion")
 				R = TTablaSueldo3.Rows(0)
 				
-				If FunErrorADONET() = True Then Exit Sub
+				If FunErrorADONET() = True Then
+					Punto = 0
+					Pagina = 0
+					FuenteDefault.Dispose()
+					FuenteTitulo.Dispose()
+					Exit Sub
+				End If
 				
 				On Error GoTo 0
 				
@@ -564,6 +570,8 @@ Partial Friend Class LSueldos
 				LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.Default
 			End If
 		End If
+		FuenteDefault.Dispose()
+		FuenteTitulo.Dispose()
 		
 	End Sub
 	
