@@ -15,9 +15,9 @@ Partial Friend Class LSueldos
         VariableNombreBase = ""
         Dim Centro As String
         Dim NombreSueldo As String
-        ' In the matrix mode Contador counts the selected employees. As a Byte it holds 0 to 255,
-        ' and the increment past 255 raises an overflow.
-        Dim Contador As Byte
+        ' In the matrix mode Contador counts the selected employees. As an Integer it covers
+        ' any number of them.
+        Dim Contador As Integer
         Dim Fila As Integer
 
         Dim Columnas As Integer
@@ -26,12 +26,11 @@ Partial Friend Class LSueldos
         Centro = ""
         NombreSueldo = ""
 
-        ' Single keeps about seven significant digits. Near 200000.00, neighbouring values are
-        ' 0.015625 apart, so sums that large may not hold exact cents.
-        Dim TotalCantidadCentro, TotalBrutoCentro, TotalAdicionalCentro, TotalDeduccionCentro, TotalNetoCentro, TotalInvisibleCentro As Single
-        Dim TotalCantidadTotalSueldo, TotalBrutoTotalSueldo, TotalAdicionalTotalSueldo, TotalDeduccionTotalSueldo, TotalNetoTotalSueldo, TotalInvisibleTotalSueldo As Single
-        Dim TotalCantidadGeneral, TotalBrutoGeneral, TotalAdicionalGeneral, TotalDeduccionGeneral, TotalNetoGeneral, TotalInvisibleGeneral As Single
-        Dim TotalConceptoCantidad1, TotalConceptoResultado1, TotalConceptoCantidad2, TotalConceptoResultado2, TotalConceptoCantidad3, TotalConceptoResultado3, TotalConceptoCantidad4, TotalConceptoResultado4, TotalConceptoCantidad5, TotalConceptoResultado5, TotalConceptoCantidad6, TotalConceptoResultado6 As Single
+        ' Totals are Decimal, so large totals still hold exact cents.
+        Dim TotalCantidadCentro, TotalBrutoCentro, TotalAdicionalCentro, TotalDeduccionCentro, TotalNetoCentro, TotalInvisibleCentro As Decimal
+        Dim TotalCantidadTotalSueldo, TotalBrutoTotalSueldo, TotalAdicionalTotalSueldo, TotalDeduccionTotalSueldo, TotalNetoTotalSueldo, TotalInvisibleTotalSueldo As Decimal
+        Dim TotalCantidadGeneral, TotalBrutoGeneral, TotalAdicionalGeneral, TotalDeduccionGeneral, TotalNetoGeneral, TotalInvisibleGeneral As Decimal
+        Dim TotalConceptoCantidad1, TotalConceptoResultado1, TotalConceptoCantidad2, TotalConceptoResultado2, TotalConceptoCantidad3, TotalConceptoResultado3, TotalConceptoCantidad4, TotalConceptoResultado4, TotalConceptoCantidad5, TotalConceptoResultado5, TotalConceptoCantidad6, TotalConceptoResultado6 As Decimal
 
         TotalCantidadCentro = 0
         TotalBrutoCentro = 0
@@ -319,7 +318,7 @@ Partial Friend Class LSueldos
                         .Items.Item(Fila + 1).SubItems.Add("")
                         If CheckTotal.Checked Then
                             'Datos del sueldo del empleado
-                            SubAbrirTablaBDSueldo2("SELECT * FROM Resultado WHERE Legajo = " & VariableNombreBase.Substring(0, InStr(VariableNombreBase, "   ")))
+                            SubAbrirTablaBDSueldo2("SELECT * FROM Resultado WHERE Legajo = " & VariableNombreBase.Substring(0, InStr(VariableNombreBase, "   ")) & " AND NombreSueldo = '" & Replace(NombreSueldo, "'", "''") & "'")
                             FilaTotalSueldo = TTablaSueldo2.Rows(0)
                             SubImpresionLineaExcel(TablaExportacion)
                             Fila = .Items.Count - 1
@@ -375,6 +374,7 @@ Partial Friend Class LSueldos
                                 ' CentroCosto, NombreSueldo requires.
                                 If Centro <> FilaTotalCentro.Item("CentroCosto").ToString Then
                                     Centro = FilaTotalCentro.Item("CentroCosto").ToString
+                                    NombreSueldo = ""
 
                                     SubImpresionLineaExcel(TablaExportacion)
                                     'Titulo del centro de costo
@@ -446,7 +446,7 @@ Partial Friend Class LSueldos
 
                                 ' The payroll subtotal is checked before the centre subtotal. A
                                 ' change of centre therefore shows the inner total first.
-                                If NombreSueldo <> FilaTotalSueldo.Item("NombreSueldo").ToString Then
+                                If NombreSueldo <> FilaTotalSueldo.Item("NombreSueldo").ToString Or Centro <> FilaTotalSueldo.Item("CentroCosto").ToString Then
                                     SubImpresionEspacioExcel(TablaExportacion)
 
                                     Fila = .Items.Count - 1
@@ -625,7 +625,7 @@ Partial Friend Class LSueldos
                         .Items.Item(Fila + 1).SubItems.Add("")
                         If CheckTotal.Checked Then
                             'Datos del sueldo del empleado
-                            SubAbrirTablaBDSueldo2("SELECT * FROM Resultado WHERE Legajo = " & VariableNombreBase.Substring(0, InStr(VariableNombreBase, "   ")))
+                            SubAbrirTablaBDSueldo2("SELECT * FROM Resultado WHERE Legajo = " & VariableNombreBase.Substring(0, InStr(VariableNombreBase, "   ")) & " AND NombreSueldo = '" & Replace(NombreSueldo, "'", "''") & "'")
                             FilaTotalSueldo = TTablaSueldo2.Rows(0)
                             SubImpresionLineaExcel(TablaExportacion)
                             Fila = .Items.Count - 1
@@ -891,10 +891,9 @@ Partial Friend Class LSueldos
             End If
         End With
 
-        ' FnExportarExcel runs in every mode, even when a query check failed. In that case
-        ' TablaExportacion holds only the rows added before the failure. VerificarExportacion is
+        ' FnExportarExcel runs in every mode, unless a query check failed. VerificarExportacion is
         ' reused to hold its result.
-        VerificarExportacion = FnExportarExcel(TablaExportacion, ProgressBar, 1)
+        If ExportarBien Then VerificarExportacion = FnExportarExcel(TablaExportacion, ProgressBar, 1)
         ' In the first two modes Resume Next is still active until here, so errors inside
         ' FnExportarExcel are skipped there.
         On Error GoTo 0
