@@ -433,7 +433,7 @@ Partial Friend Class LSueldos
 	''' temporary and is lost. Only FM and FH add to the sums. Tipos other than FA, FF, FM, FH and
 	''' FD write no row.
 	''' </summary>
-	Private Sub SubImpresionConceptoExcel(ByRef SumaEmpleadoMultiplicador As Single, ByRef SumaSueldoMultiplicador As Single, ByRef SumaTotalMultiplicador As Single, Optional ByRef SumaCentroMultiplicador As Single = 0)
+	Private Sub SubImpresionConceptoExcel(ByRef SumaEmpleadoMultiplicador As Decimal, ByRef SumaSueldoMultiplicador As Decimal, ByRef SumaTotalMultiplicador As Decimal, Optional ByRef SumaCentroMultiplicador As Decimal = 0)
 		Dim Antecesor As Integer
 		Dim FilaTSueldo As DataRow = TTablaSueldo.Rows(Ciclo)
 		Dim Tipo As String

@@ -9,7 +9,7 @@ Partial Friend Class LSueldos
     ''' must build EmpleadoActual as Legajo, three spaces, Apellido, in exactly the form compared
     ''' below. The sums are ByRef so the reset here reaches the caller.
     ''' </summary>
-    Private Sub SubUltimaLineaEmpleadoExcel(ByRef SumaEmpleadoMultiplicador As Single, ByRef SumaEmpleadoResultado As Single, ByVal SueldoActual As String, ByVal EmpleadoActual As String, ByRef SumaSueldoMultiplicador As Single, ByRef SumaSueldoResultado As Single)
+    Private Sub SubUltimaLineaEmpleadoExcel(ByRef SumaEmpleadoMultiplicador As Decimal, ByRef SumaEmpleadoResultado As Decimal, ByVal SueldoActual As String, ByVal EmpleadoActual As String, ByRef SumaSueldoMultiplicador As Decimal, ByRef SumaSueldoResultado As Decimal)
 
         Dim ControlFila As Integer
         Dim TablaSueldo3 As DataRow
@@ -69,7 +69,7 @@ Partial Friend Class LSueldos
                         If CheckTotal.Checked Then
 
                             'IMPRIMO TOTALES POR EMPLEADOS
-                            Operacion.SubAbrirTablaBDSueldo3("SELECT NombreSueldo, Legajo, Nombre, Apellido, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE Legajo = " & Microsoft.VisualBasic.Left(EmpleadoActual, InStr(EmpleadoActual, "   ")))
+                            Operacion.SubAbrirTablaBDSueldo3("SELECT NombreSueldo, Legajo, Nombre, Apellido, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE Legajo = " & Microsoft.VisualBasic.Left(EmpleadoActual, InStr(EmpleadoActual, "   ")) & " AND NombreSueldo = '" & Replace(SueldoActual, "'", "''") & "'")
                             ' Only the first row of the result is used, so the query must return
                             ' at least one row for this employee.
                             TablaSueldo3 = Variable.TTablaSueldo3.Rows(0)
@@ -153,7 +153,7 @@ Partial Friend Class LSueldos
                         If CheckTotal.Checked Then
 
                             'IMPRIMO TOTALES POR EMPLEADOS
-                            Operacion.SubAbrirTablaBDSueldo3("SELECT NombreSueldo, Legajo, Nombre, Apellido, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE Legajo = " & Microsoft.VisualBasic.Left(EmpleadoActual, InStr(EmpleadoActual, "   ")))
+                            Operacion.SubAbrirTablaBDSueldo3("SELECT NombreSueldo, Legajo, Nombre, Apellido, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE Legajo = " & Microsoft.VisualBasic.Left(EmpleadoActual, InStr(EmpleadoActual, "   ")) & " AND NombreSueldo = '" & Replace(SueldoActual, "'", "''") & "'")
                             TablaSueldo3 = Variable.TTablaSueldo3.Rows(0)
                             SubImpresionLineaExcel(TablaExportacion)
                             ControlFila = TablaExportacion.Items.Count - 1
@@ -190,7 +190,7 @@ Partial Friend Class LSueldos
     ''' Writes the salary-run total when the next row has a different NombreSueldo. The ByRef sums
     ''' are cleared so the next run starts from zero.
     ''' </summary>
-    Private Sub SubUltimaLineaSueldoExcel(ByRef SumaSueldoMultiplicador As Single, ByRef SumaSueldoResultado As Single, ByVal SueldoActual As String)
+    Private Sub SubUltimaLineaSueldoExcel(ByRef SumaSueldoMultiplicador As Decimal, ByRef SumaSueldoResultado As Decimal, ByVal SueldoActual As String)
 
         Dim ControlFila As Integer
         Dim TablaSueldo As DataRow = Variable.TTablaSueldo.Rows(Variable.Ciclo + 1)
@@ -281,7 +281,7 @@ Partial Friend Class LSueldos
     ''' Closes a cost-centre group by comparing with the next row and clears the ByRef centre sums
     ''' after writing them.
     ''' </summary>
-    Private Sub SubUltimaLineaCentroExcel(ByRef SumaCentroMultiplicador As Single, ByRef SumaCentroResultado As Single, ByVal CentroActual As String)
+    Private Sub SubUltimaLineaCentroExcel(ByRef SumaCentroMultiplicador As Decimal, ByRef SumaCentroResultado As Decimal, ByVal CentroActual As String)
         Dim ControlFila As Integer
         Dim TablaSueldo As DataRow = Variable.TTablaSueldo.Rows(Variable.Ciclo + 1)
         If Not Err.Number Then
@@ -365,6 +365,8 @@ CtrlError:
         ' bar was passed in.
         On Error Resume Next
         'cerramos los objetos
+        Libro.Close(False)
+        exApp.Quit()
         Libro = Nothing
         exApp = Nothing
         Progressbar.Value = 0
