@@ -184,7 +184,7 @@ Partial Friend Class NEmpleado
 				
 				VBBuscado3 = TTabla3.Rows(Ciclo)
 				VBNuevoCampo = TTabla4.NewRow
-				VBBuscado4 = TTabla4.Rows(0)
+				If TTabla4.Rows.Count > 0 Then VBBuscado4 = TTabla4.Rows(0)
 				VBNuevoCampo.Item("Empleador") = VBBuscado3.Item("Empleador").ToString
 				VBNuevoCampo.Item("Legajo") = Val(TextoLegajo.Text)
 				VBNuevoCampo.Item("Apellido") = TextoApellido.Text
@@ -249,7 +249,7 @@ Partial Friend Class NEmpleado
 		
 		' A concept needs a value and a Legajo. The Legajo must also exist in SEmpleados, which is
 		' checked after the tables open.
-		If TextoValor.Text = "" Or TextoLegajo.Text = "" Then
+		If TextoValor.Text = "" Or TextoLegajo.Text = "" Or TablaConceptoDisponible.SelectedItems.Count = 0 Then
 			MsgBox("Debe existir un Empleado activo, y/o debe seleccionar un Concepto.", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly)
 			Exit Sub
 		End If
@@ -283,7 +283,7 @@ Partial Friend Class NEmpleado
 		Dim VBNuevoRegistro As DataRow
 		Dim VBBuscado2, VBBuscado3 As DataRow
 		VBNuevoRegistro = TTabla2.NewRow
-		VBBuscado2 = TTabla2.Rows(0)
+		If TTabla2.Rows.Count > 0 Then VBBuscado2 = TTabla2.Rows(0)
 		VBBuscado3 = TTabla3.Rows(0)
 		VBNuevoRegistro.Item("Empleador") = VBBuscado3.Item("Empleador").ToString
 		VBNuevoRegistro.Item("Legajo") = TextoLegajo.Text
@@ -394,7 +394,7 @@ Partial Friend Class NEmpleado
 		Dim VBNuevoRegistro As DataRow
 		Dim VBBuscado3 As DataRow
 		VBNuevoRegistro = TTabla.NewRow
-		VBBuscado = TTabla.Rows(0)
+		If TTabla.Rows.Count > 0 Then VBBuscado = TTabla.Rows(0)
 		VBBuscado3 = TTabla3.Rows(0)
 		VBNuevoRegistro.Item("Empleador") = VBBuscado3.Item("Empleador").ToString
 		VBNuevoRegistro.Item("Legajo") = TextoLegajo.Text
