@@ -10,6 +10,9 @@ Friend Class MAConcepto
     'dimensiona variable para almacenar datos si fueron o no guardados
     Dim DatosNoGuardados As Boolean
 
+    'indica que se están cargando los datos del concepto seleccionado
+    Dim CargandoSeleccion As Boolean
+
     Dim InformacionImpresion As String  'dimensiona variable que almacenará la información a imprimir
 
     Dim lvwColumnSorter As ListViewColumnSorter
@@ -64,7 +67,7 @@ Friend Class MAConcepto
 
     'desenlaza del empleado el/los concepto/s seleccionados en la lista
     Private Sub BotonEliminar_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BotonEliminar.Click
-        If TextoValor.Text = "" Then
+        If TextoValor.Text = "" Or TablaConcepto.SelectedItems.Count = 0 Then
             MsgBox("Antes debe seleccionar un concepto.", MsgBoxStyle.Critical)
         Else
             Dim CicloSeleccion As Integer
@@ -221,6 +224,7 @@ Friend Class MAConcepto
             LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.WaitCursor
             On Error Resume Next
             Dim Fila As Integer
+            Dim HuboError As Boolean
             Dim UnaTabla As System.Data.DataRow
             If CombinadaCambioCategoria.Text = "" Then
                 ' Everything after the first colon is the concept name. For example,
@@ -239,6 +243,7 @@ Friend Class MAConcepto
                 Exit Sub
             End If
             For Ciclo = 0 To TTabla.Rows.Count - 1
+                Err.Clear()
                 UnaTabla = TTabla.Rows(Ciclo)
                 ' The multiplier is overwritten only when a formula was entered and its box is
                 ' checked. Desactivado and Alternativo are always overwritten with the check
@@ -253,6 +258,8 @@ Friend Class MAConcepto
                 UnaTabla.Item("Alternativo") = CheckAlternativoCambiar.CheckState
                 If Err.Number Then
                     MsgBox("Los datos no son correctos.   Error : " & Err.Description, MsgBoxStyle.Critical)
+                    UnaTabla.RejectChanges()
+                    HuboError = True
                 Else
                     ' Each row is saved to the database as soon as it is edited. A failure stops
                     ' the loop, but rows already saved stay saved.
@@ -298,7 +305,7 @@ Friend Class MAConcepto
             ' changed.
             TablaConcepto_SelectedIndexChanged(TablaConcepto, New System.EventArgs())
             ' After a For loop runs to completion, Ciclo is one past the last index.
-            If Ciclo > TTabla.Rows.Count - 1 Then
+            If Ciclo > TTabla.Rows.Count - 1 And Not HuboError Then
                 MsgBox("La Macro-Modificación ha sido finalizada con éxito.", MsgBoxStyle.Information)
             End If
             On Error GoTo 0
@@ -407,13 +414,15 @@ Friend Class MAConcepto
     'registra automáticamente el cambio de Alternativo
     Private Sub CheckAlternativo_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CheckAlternativo.CheckStateChanged
         ' This also fires when TablaConcepto_SelectedIndexChanged sets the box from a newly
-        ' selected row. In that case the row is saved again with the values just loaded.
+        ' selected row. In that case nothing is saved.
+        If CargandoSeleccion Then Exit Sub
         DatosNoGuardados = True
         BotonRegistrar_Click(BotonRegistrar, New System.EventArgs())
     End Sub
 
     'registra automáticamente el cambio de Desactivado
     Private Sub CheckDesactivado_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CheckDesactivado.CheckStateChanged
+        If CargandoSeleccion Then Exit Sub
         DatosNoGuardados = True
         BotonRegistrar_Click(BotonRegistrar, New System.EventArgs())
     End Sub
@@ -849,7 +858,12 @@ Friend Class MAConcepto
         ' query runs once per printed page.
         SubAbrirTablaBD("SELECT * FROM SEmpleadosConceptos")
         UnaTabla = TTabla.Rows(0)
-        If FunErrorADONET() Then Exit Sub
+        If FunErrorADONET() Then
+            FuenteUsada.Dispose()
+            FuenteUsada2.Dispose()
+            fmt.Dispose()
+            Exit Sub
+        End If
         On Error GoTo 0
         '''''''''''''''''''''''''''''
 
@@ -860,7 +874,7 @@ Friend Class MAConcepto
         e.Graphics.DrawString(Today & "  Empleador : " & UnaTabla.Item("Empleador").ToString, FuenteUsada, Brushes.Black, 35, 112) ' imprime datos
         e.Graphics.DrawLine(Pens.Red, 35, 130, 800, 130) 'imprime una línea
         ' Mid is 1-based, so CharHecho + 1 is the first character not yet printed.
-        e.Graphics.DrawString(Mid(InformacionImpresion, CharHecho + 1, 8000), FuenteUsada, Brushes.Black, rect, fmt)
+        e.Graphics.DrawString(Mid(InformacionImpresion, CharHecho + 1), FuenteUsada, Brushes.Black, rect, fmt)
         ' The advance uses the count that MeasureString fitted into the rectangle with LineLimit,
         ' so a page ends on a whole line.
         CharHecho = CharHecho + CharsFirstPage
@@ -872,6 +886,9 @@ Friend Class MAConcepto
             CharHecho = 0
             LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.Default
         End If
+        FuenteUsada.Dispose()
+        FuenteUsada2.Dispose()
+        fmt.Dispose()
     End Sub
 
     'configura la impresión del documento
@@ -928,14 +945,14 @@ Friend Class MAConcepto
         With TablaConcepto
             If .SelectedItems.Count > 0 Then
                 ' The text boxes are filled before the check boxes. Setting a check box fires
-                ' CheckStateChanged, which saves at once and reads Legajo, Concepto, Orden, Valor
-                ' and Multiplicador from these boxes.
+                ' CheckStateChanged, which does not save while CargandoSeleccion is set.
                 TextoEmpleado.Text = .SelectedItems(0).SubItems(0).Text & " " & .SelectedItems(0).SubItems(1).Text
                 TextoOrden.Text = .SelectedItems(0).SubItems(2).Text
                 TextoConcepto.Text = .SelectedItems(0).SubItems(3).Text
                 TextoMulti.Text = .SelectedItems(0).SubItems(5).Text
                 TextoValor.Text = .SelectedItems(0).SubItems(6).Text
 
+                CargandoSeleccion = True
                 If .SelectedItems(0).SubItems(7).Text = "Sí" Then
                     CheckAlternativo.CheckState = System.Windows.Forms.CheckState.Checked
                 Else
@@ -947,6 +964,7 @@ Friend Class MAConcepto
                 Else
                     CheckDesactivado.CheckState = System.Windows.Forms.CheckState.Unchecked
                 End If
+                CargandoSeleccion = False
 
                 If .SelectedItems(0).SubItems(4).Text = "FMHorario" Then
                     BotonFormula.Item(2).Enabled = True
