@@ -130,6 +130,8 @@ Friend Partial Class MCategoria
                 ' SeleccionCategoria still holds the previous category here because it is only
                 ' updated at the end, so the save goes to the row being left.
                 BotonRegistrar_Click(BotonRegistrar, New System.EventArgs())
+            Else
+                DatosNoGuardados = False
             End If
         End If
         SubLimpiarTexto()
@@ -167,6 +169,10 @@ Friend Partial Class MCategoria
         Dim TRegistro As System.Data.DataRow
 
         SubVerEstadoVentana(Me)
+        ' Pending notes are kept as typed, so the list is not reloaded until they are saved.
+        If DatosNoGuardados = True Then
+            Exit Sub
+        End If
         On Error Resume Next
         ' Sorting by Categoria keeps the combo list in alphabetical order.
         SubAbrirTablaBD("SELECT * FROM SCategoria ORDER BY Categoria")
