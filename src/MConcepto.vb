@@ -87,6 +87,7 @@ Friend Class MConcepto
 		
 		If Err.Number <> 0 Then
 			MsgBox("El registro no puede ser modificado ya que no existe.", MsgBoxStyle.Critical)
+			LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.Default
 		Else
 			Registro.Delete()
 			BDTabla.Update(TTabla)
@@ -532,7 +533,7 @@ Friend Class MConcepto
 			End If
 		Else
 			If TextoMultiFormula.Enabled = True Then
-				If TextoExpresionFormula.Text = """ProporcionalSAC[   ]""" Then
+				If TextoMultiFormula.Text = """ProporcionalSAC[   ]""" Then
 					TextoMultiFormula.Text = VB.Left(TextoMultiFormula.Text, TextoMultiFormula.SelectionStart) & ListaConcepto.Text & VB.Right(TextoMultiFormula.Text, Len(TextoMultiFormula.Text) - TextoMultiFormula.SelectionStart)
 				Else
 					TextoMultiFormula.Text = VB.Left(TextoMultiFormula.Text, TextoMultiFormula.SelectionStart) & Chr(34) & ListaConcepto.Text & Chr(34) & VB.Right(TextoMultiFormula.Text, Len(TextoMultiFormula.Text) - TextoMultiFormula.SelectionStart)
