@@ -49,7 +49,7 @@ Partial Friend Class MEmpleado
 		' that legajo.
 		If Err.Number <> 0 Then 'No existe el registro.
 			MsgBox("El registro no puede ser modificado ya que no existe.", 16)
-			Exit Sub
+			GoTo Salir
 		End If
 		TFila.Delete()
 		BDTabla.Update(TTabla) 'Actualiza la Base de Datos.
