@@ -275,7 +275,7 @@ Partial Friend Class MEmpleado
 		' The first pay item in the catalogue fills the detail fields.
 		TablaConcepto = TTabla2.Rows(0)
 		
-		If Not Err.Number Then
+		If Err.Number = 0 Then
 			TextoOrdenConcepto.Text = TablaConcepto.Item("Orden").ToString
 			TextoValor.Text = TablaConcepto.Item("Valor").ToString
 			TextoMulti.Text = "" & TablaConcepto.Item("Multiplicador").ToString
