@@ -432,6 +432,9 @@ Partial Friend Class MEmpleado
                 If FunErrorADONET() = True Then
                     Exit Sub
                 End If
+                If TTabla.Rows.Count = 0 Then
+                    Exit Sub
+                End If
                 ' Takes the first matching row; if FunErrorADONET reported an error, the handler
                 ' has already returned.
                 Fila = TTabla.Rows.Item(0)
