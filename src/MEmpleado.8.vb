@@ -15,7 +15,7 @@ Partial Friend Class MEmpleado
             SubAbrirTablaBD("SELECT * FROM SHijos WHERE Legajo = " & Val(Strings.Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " "))) & " AND ApellidoNombreHijo = '" & Replace(TextoNombreHijo.Text, "'", "''") & "' ORDER BY ApellidoNombreHijo")
             If FunErrorADONET() = False Then
                 Dim RegialtoHijo As DataRow = TTabla.Rows(0)
-                If Not Err.Number Then    'aca se decide si borrar o no
+                If Err.Number = 0 Then    'aca se decide si borrar o no
                     RegialtoHijo.Delete()
                     BDTabla.Update(TTabla)
                     TTabla.AcceptChanges()
