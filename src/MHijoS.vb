@@ -86,7 +86,7 @@ Partial Friend Class MHijoS
         SeleccionHijo = TextoNombreHijo.Text
 
         ' 36 is Yes/No buttons with the question icon, and 16 shows the critical icon.
-        If MsgBox("¿Desea eliminar el hijo " & StrConv(TablaHijo.SelectedItems.Item(0).SubItems(0).Text, vbProperCase) & " del empleado " & StrConv(SeleccionEmpleado, vbProperCase) & " en forma permanente?", 36) = vbYes Then
+        If MsgBox("¿Desea eliminar el hijo " & StrConv(SeleccionHijo, vbProperCase) & " del empleado " & StrConv(SeleccionEmpleado, vbProperCase) & " en forma permanente?", 36) = vbYes Then
             LanbeRen.DefInstance.Cursor = Cursors.WaitCursor
             On Error Resume Next
 
@@ -307,7 +307,11 @@ Partial Friend Class MHijoS
                 .Items(Fila + 1).SubItems.Add("" & DataRow1.Item("NumeroHijo").ToString)
                 ' Format 2 is the short date in the current culture, which is what the date column
                 ' sort and the save read back.
-                .Items(Fila + 1).SubItems.Add("" & VB.FormatDateTime(CDate(DataRow1.Item("NacimientoHijo").ToString), 2))
+                If IsDBNull(DataRow1.Item("NacimientoHijo")) Then
+                    .Items(Fila + 1).SubItems.Add("")
+                Else
+                    .Items(Fila + 1).SubItems.Add("" & VB.FormatDateTime(CDate(DataRow1.Item("NacimientoHijo").ToString), 2))
+                End If
                 GrillaHijoFila = GrillaHijoFila + 1
             Next
 
