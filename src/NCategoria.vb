@@ -58,7 +58,7 @@ Friend Class NCategoria
 	Dim DatosNoGuardados As Boolean
 	
 	Private Sub BotonRegistrar_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BotonRegistrar.Click
-		If TextoNombre.Text = "" Then
+		If Trim(TextoNombre.Text) = "" Then
 			MsgBox("Faltan datos requeridos.", MsgBoxStyle.Critical)
 		Else
 			' Any failing step below, such as an empty Empresa table at Rows(0), falls through to
