@@ -41,7 +41,7 @@ Partial Public Class NCentroCosto
     End Sub
 
     Private Sub BotonRegistrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotonRegistrar.Click
-        If TextoNombre.Text = "" Then
+        If Trim(TextoNombre.Text) = "" Then
             MsgBox("Faltan datos requeridos.", 16)
         Else
             LanbeRen.DefInstance.Cursor = Cursors.WaitCursor
@@ -75,6 +75,8 @@ Partial Public Class NCentroCosto
                         ' triggers the prompt on close.
                         DatosNoGuardados = False
                     End If
+                Else
+                    MsgBox("Los datos no pueden ser registrados.   Error : " & Err.Description, 16)
                 End If
             End If
             On Error GoTo 0
