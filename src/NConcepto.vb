@@ -193,6 +193,12 @@ Friend Class NConcepto
                             CheckAlternativo.CheckState, CShort(Me.TextoOrden.Text))
                     End If
 
+                    If Err.Number <> 0 Then
+                        MsgBox("El concepto automático no pudo ser registrado.   " & "Error : " & Err.Description, MsgBoxStyle.Critical)
+                        LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.Default
+                        Exit Sub
+                    End If
+
                 End If
 
                 ' Refreshes the concept list so the new concept can be used at once in later
@@ -338,7 +344,7 @@ Friend Class NConcepto
             If TextoMultiFormula.Enabled Then
                 ' Si la expresión a reemplazar es ProporcionalSAC, la reemplaza sin "".
                 ' si no lo es lo hace con las "".
-                If TextoExpresionFormula.Text = """ProporcionalSAC[   ]""" Then
+                If TextoMultiFormula.Text = """ProporcionalSAC[   ]""" Then
                     TextoMultiFormula.Text = Microsoft.VisualBasic.Left(TextoMultiFormula.Text, TextoMultiFormula.SelectionStart) & ListaConcepto.Text & Microsoft.VisualBasic.Right(TextoMultiFormula.Text, Len(TextoMultiFormula.Text) - TextoMultiFormula.SelectionStart)
                 Else
                     TextoMultiFormula.Text = Microsoft.VisualBasic.Left(TextoMultiFormula.Text, TextoMultiFormula.SelectionStart) & """" & ListaConcepto.Text & """" & Microsoft.VisualBasic.Right(TextoMultiFormula.Text, Len(TextoMultiFormula.Text) - TextoMultiFormula.SelectionStart)
