@@ -13,6 +13,7 @@ Partial Friend Class NEmpleado
 		
 		Dim NumFila As Integer
 		Dim Posicion As Integer = 1
+		Dim AuxDatosNoGuardados As Boolean = DatosNoGuardados
 		
 		' Errors from the four queries are only collected here. FunErrorADONET decides whether to
 		' stop, and the next statement restores normal error handling.
@@ -100,15 +101,16 @@ Siguiente:
 			Me.CombinadaCategoria.Text = NombreCombinadaCategoria
 			On Error GoTo 0
 			' Setting the combo text can raise the change handlers that mark the form as unsaved.
-			' Restoring the earlier choice is not a user edit, so the flag is cleared.
-			DatosNoGuardados = False
+			' Restoring the earlier choice is not a user edit, so the flag goes back to its value
+			' from before the reload.
+			DatosNoGuardados = AuxDatosNoGuardados
 		End If
 		
 		If AuxTexto1 <> "" Then
 			On Error Resume Next
 			Me.CombinadaCentroCosto.Text = AuxTexto1
 			On Error GoTo 0
-			DatosNoGuardados = False
+			DatosNoGuardados = AuxDatosNoGuardados
 		End If
 		
 	End Sub
