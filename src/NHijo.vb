@@ -79,7 +79,7 @@ Friend Class NHijo
             Else
                 Dim Fila As DataRow
                 Fila = TTabla.NewRow()
-                With TTabla.Rows(0)
+                With TTabla
                     With TTabla3.Rows(0)
                         Fila("Empleador") = .Item("Empleador").ToString
                     End With
@@ -111,16 +111,18 @@ Friend Class NHijo
                         Dim Ultimo As Integer
                         With TablaHijo
                             Ultimo = .Items.Count - 1
-                            .Items.Add(TextoNombreHijo.Text, Ultimo)
+                            Dim Elemento As New ListViewItem(TextoNombreHijo.Text, Ultimo)
                             For Numero = 0 To 3
                                 If OpcionHijo(Numero).Checked Then
-                                    .Items.Item(Ultimo + 1).SubItems.Add(OpcionHijo(Numero).Text)
+                                    Elemento.SubItems.Add(OpcionHijo(Numero).Text)
                                     Exit For
                                 End If
                             Next Numero
-                            .Items.Item(Ultimo + 1).SubItems.Add("" & TextoNumeroHijo.Text)
-                            .Items.Item(Ultimo + 1).SubItems.Add("" & TextoNacimientoHijo.Text)
-                            .Items.Item(Ultimo + 1).SubItems.Add("" & TextoObservacionHijo.Text)
+                            If Numero > 3 Then Elemento.SubItems.Add("")
+                            Elemento.SubItems.Add("" & TextoNumeroHijo.Text)
+                            Elemento.SubItems.Add("" & TextoNacimientoHijo.Text)
+                            Elemento.SubItems.Add("" & TextoObservacionHijo.Text)
+                            .Items.Add(Elemento)
                         End With
                         DatosNoGuardados = False
                         If BorrarDatoNuevoRegistro Then SubLimpiarTexto()
@@ -167,6 +169,7 @@ Friend Class NHijo
             End With
         Next Numero
         Dim Pasado As String
+        Dim PendientePasado As Boolean = DatosNoGuardados
         Pasado = CombinadaEmpleado.Text
         ' Activated fires every time the window regains focus, so the employee list and the
         ' recent-entries list are rebuilt each time.
@@ -180,6 +183,8 @@ Friend Class NHijo
                 End With
             Next Ciclo
         End With
+        CombinadaEmpleado.Text = Pasado
+        DatosNoGuardados = PendientePasado
         TablaHijo.Items.Clear()
     End Sub
 
