@@ -71,7 +71,7 @@ Partial Friend Class NHijoS
                 MsgBox("El empleado seleccionado no puede ser encontrado.", 16)
             Else
                 TRegistroSueldo = TTablaSueldo.NewRow
-                TRegistroSueldo2 = TTablaSueldo.Rows(0)
+                TRegistroSueldo2 = TTablaSueldo2.Rows(0)
                 TRegistroSueldo3 = TTablaSueldo3.Rows(0)
                 TRegistroSueldo("NombreSueldo") = ISueldos.DefInstance.ListaSueldo.Text
                 TRegistroSueldo("Legajo") = Val(Microsoft.VisualBasic.Left(MHijoS.DefInstance.CombinadaEmpleado.Text, InStr(2, MHijoS.DefInstance.CombinadaEmpleado.Text, " ")))
