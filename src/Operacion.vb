@@ -360,6 +360,7 @@ Module Operacion
                 ' second comma is refused. The same form allows one "." when CambiarPunto is off.
                 ' When CambiarPunto is on, a "." is allowed only while the text has no comma.
                 Case 44 And InStr(ControlTexto.Text, ",") = 0, 46 And (InStr(ControlTexto.Text, ".") = 0 And Not CambiarPunto Or InStr(ControlTexto.Text, ",") = 0 And CambiarPunto)
+                    Call SubCambioPuntoPorComa(CodigoTecla)
 
                 Case 48 To 57, 13, 8, 27
                     Call SubCambioPuntoPorComa(CodigoTecla)
@@ -464,10 +465,10 @@ Module Operacion
                     NumeroLetra = InStr(FormulaValor, "#")
 
                     On Error Resume Next
-                    ' A "#" function ends at the first ']"]'. Without one, InStr returns 0, the
-                    ' length goes negative and Mid raises, which is reported as bad syntax.
+                    ' A "#" function ends at the first ']"]'. Without one, or when Mid raises, it is
+                    ' reported as bad syntax.
                     NombreComilla = Mid(FormulaValor, NumeroLetra, InStr(FormulaValor, "]""]") - NumeroLetra + 3)
-                    If Err.Number <> 0 Then
+                    If Err.Number <> 0 OrElse InStr(FormulaValor, "]""]") = 0 Then
                         MsgBox("No es válida la sintaxis de :   " & FormulaValor, 16)
                         Cancelar = True
                         On Error GoTo 0 : Exit Sub
@@ -690,9 +691,9 @@ Module Operacion
 
     ''' <summary>
     ''' Handles "#SI[condicion;verdadero;falso]". The condition runs from after "#SI[" to the first
-    ''' ";". The true branch runs to the next ";", and the false branch is the rest except the final
-    ''' "]". Example: "#SI[a&lt;1;2;3]" gives "a&lt;1", "2" and "3". Either branch may start another
-    ''' #SI and is then handled by a nested call.
+    ''' ";". The true branch runs to the next ";" outside brackets, and the false branch is the
+    ''' rest except the final "]". Example: "#SI[a&lt;1;2;3]" gives "a&lt;1", "2" and "3". Either
+    ''' branch may start another #SI and is then handled by a nested call.
     ''' </summary>
     Private Sub SubRecursivoCondicional(ByRef Formula As String, ByRef ListaConcepto As System.Windows.Forms.ListBox)
 
@@ -719,7 +720,7 @@ Module Operacion
         ConteoCaracteres = Len(Formulapuntoparcial) + 6
 
         On Error Resume Next
-        Formulapuntoparcial = Mid(Formula, ConteoCaracteres, InStr(Len(Formulapuntoparcial) + 6, Formula, ";") - Len(Formulapuntoparcial) - 6)
+        Formulapuntoparcial = Mid(Formula, ConteoCaracteres, FnPuntoComaExterno(Formula, Len(Formulapuntoparcial) + 6) - Len(Formulapuntoparcial) - 6)
 
         If Err.Number <> 0 Then
             Cancelar = True
@@ -760,6 +761,24 @@ Module Operacion
     End Sub
 
     ''' <summary>
+    ''' Position of the first ";" from Inicio that is not inside square brackets, or 0 if none.
+    ''' </summary>
+    Public Function FnPuntoComaExterno(ByVal Texto As String, ByVal Inicio As Integer) As Integer
+        Dim Nivel As Integer = 0
+        For Posicion As Integer = Inicio To Len(Texto)
+            Select Case Mid(Texto, Posicion, 1)
+                Case "["
+                    Nivel = Nivel + 1
+                Case "]"
+                    Nivel = Nivel - 1
+                Case ";"
+                    If Nivel = 0 Then Return Posicion
+            End Select
+        Next
+        Return 0
+    End Function
+
+    ''' <summary>
     ''' Comparison signs are required here. The names in the condition are replaced as in a plain
     ''' formula, and the result of the comparison is not kept.
     ''' </summary>
@@ -795,8 +814,14 @@ Module Operacion
             FilaVacia.Delete()
             If Err.Number <> 0 Then Exit For
         Next
+        Err.Clear()
         BDTablaEliminar.Update(TTablaEliminar)
-        TTablaEliminar.AcceptChanges()
+        If Err.Number <> 0 Then
+            MsgBox("No es posible eliminar los registros de la base de datos.   Error : " & Err.Description, 16)
+            TTablaEliminar.RejectChanges()
+        Else
+            TTablaEliminar.AcceptChanges()
+        End If
 
         On Error GoTo 0
 
@@ -1576,7 +1601,7 @@ Module Operacion
 
         On Error Resume Next
 
-        SubAbrirTablaBDSueldo9("SELECT NombreSueldo, FechaPeriodoDerecho FROM Descripcion WHERE FechaPeriodoDerecho >= #" & CDate(FechaMenor) & "# AND FechaPeriodoDerecho <= #" & CDate(FechaMayor) & "# ORDER BY FechaPeriodoDerecho")
+        SubAbrirTablaBDSueldo9("SELECT NombreSueldo, FechaPeriodoDerecho FROM Descripcion WHERE FechaPeriodoDerecho >= #" & CDate(FechaMenor).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# AND FechaPeriodoDerecho <= #" & CDate(FechaMayor).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# ORDER BY FechaPeriodoDerecho")
         ' Rows(0) raises when no payroll falls in the range, so an empty range is reported as an
         ' error and returns 0.
         FilaVacia = TTablaSueldo9.Rows(0)
@@ -1728,7 +1753,7 @@ Module Operacion
 
         On Error Resume Next
 
-        SubAbrirTablaBDSueldo9("SELECT NombreSueldo, FechaPeriodoDerecho FROM Descripcion WHERE FechaPeriodoDerecho >= #" & CDate(FechaInicial) & "# AND FechaPeriodoDerecho <= #" & CDate(FechaFinal) & "#")
+        SubAbrirTablaBDSueldo9("SELECT NombreSueldo, FechaPeriodoDerecho FROM Descripcion WHERE FechaPeriodoDerecho >= #" & CDate(FechaInicial).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# AND FechaPeriodoDerecho <= #" & CDate(FechaFinal).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#")
 
         If Err.Number <> 0 Then
             MsgBox("No es posible abrir la Tabla de sueldos.   Error : " & Err.Description, 16)
@@ -1775,13 +1800,15 @@ Module Operacion
                 SubAbrirTablaBDSueldo8("SELECT NombreSueldo, Legajo, Apellido, Nombre, Bruto, Adicional, Deduccion, Neto, Invisible FROM Resultado WHERE NombreSueldo = '" & Replace(FilaVaciaTres.Item("NombreSueldo").ToString, "'", "''") & "' AND Legajo = " & Legajo & " AND Apellido = '" & Replace(Apellido, "'", "''") & "' AND Nombre = '" & Replace(Nombre, "'", "''") & "'")
 
                 Dim FilaVaciaCuatro As DataRow
+                On Error Resume Next
                 FilaVaciaCuatro = TTablaSueldo8.Rows(0)
 
-                If Not Err.Number Then
+                If Err.Number = 0 Then
                     ' Variable must be a column of the SELECT above: Bruto, Adicional, Deduccion,
                     ' Neto or Invisible.
                     FnCorchetesFecha = FnCorchetesFecha + FilaVaciaCuatro(Variable).ToString
                 End If
+                On Error GoTo 0
 
             Else
                 CicloSinDatos = False
@@ -1891,7 +1918,7 @@ Module Operacion
         Dim Combinada As String
         On Error Resume Next
         FileOpen(1, System.Windows.Forms.Application.StartupPath & "\" & Archivo & ".txt", OpenMode.Input)
-        If Not Err.Number Then
+        If Err.Number = 0 Then
             Do Until EOF(1)
                 Combinada = LineInput(1)
                 CType(ObjCombinada, System.Windows.Forms.ComboBox).Items.Add(Combinada)
