@@ -90,10 +90,10 @@ Friend Class version
         Dim tmp3 As String = "mailto:" & EtiquetaEmail(Index).Text
         Dim tmp4 As String = vbNullChar
         Dim tmp5 As String = vbNullChar
-        Call ShellExecute(tmp1, tmp2, tmp3, tmp4, tmp5, SW_SHOW)
+        Dim Resultado As Integer = ShellExecute(tmp1, tmp2, tmp3, tmp4, tmp5, SW_SHOW)
         ' Err is read only after the call, so a failure in any earlier step after On Error Resume
         ' Next produces the same message.
-        If Err.Number <> 0 Then
+        If Err.Number <> 0 OrElse Resultado <= 32 Then
             Dato = MsgBox("No es posible realizar el enlace con el correo electrónico.   Error : " & Err.Description, MsgBoxStyle.Critical)
         End If
         On Error GoTo 0
