@@ -19,14 +19,13 @@ Partial Friend Class LSueldos
 		Dim MarcarConcepto As Short
 		Dim SueldoEmpleadoCopia As String = ""
 		Dim Cantidad As Integer
-		' Totals are Single, about seven significant digits. From 524,288 up the gap between
-		' adjacent values is 0.0625, so larger totals cannot hold exact cents.
-		Dim SueldoEmpleadoTotalParcial, TotalSueldoEmpleado, SueldoEmpleadoCentroTotal, TotalCentroResultado As Single
-		Dim GranTotalSueldo, GranTotalSueldoCopia, GranTotalSueldoEmpleado, GranTotalSueldoEmpleado2 As Single
-		Dim SueldoEmpleadoBruto, SueldoEmpleadoAdicional, SueldoEmpleadoDeduccion, SueldoEmpleadoNeto, SueldoEmpleadoInvisible As Single
-		Dim TotalCentroBruto, TotalCentroAdicional, TotalCentroDeduccion, TotalCentroNeto, TotalCentroInvisible As Single
-		Dim GranTotalSueldoBruto, GranTotalSueldoAdicional, GranTotalSueldoDeduccion, GranTotalSueldoNeto, GranTotalSueldoInvisible As Single
-		Dim TotalConceptoLista1, TotalConceptoLista2, TotalConceptoLista3, TotalConceptoLista4, TotalConceptoLista5, TotalConceptoLista6 As Single
+		' Totals are Decimal, so large totals still hold exact cents.
+		Dim SueldoEmpleadoTotalParcial, TotalSueldoEmpleado, SueldoEmpleadoCentroTotal, TotalCentroResultado As Decimal
+		Dim GranTotalSueldo, GranTotalSueldoCopia, GranTotalSueldoEmpleado, GranTotalSueldoEmpleado2 As Decimal
+		Dim SueldoEmpleadoBruto, SueldoEmpleadoAdicional, SueldoEmpleadoDeduccion, SueldoEmpleadoNeto, SueldoEmpleadoInvisible As Decimal
+		Dim TotalCentroBruto, TotalCentroAdicional, TotalCentroDeduccion, TotalCentroNeto, TotalCentroInvisible As Decimal
+		Dim GranTotalSueldoBruto, GranTotalSueldoAdicional, GranTotalSueldoDeduccion, GranTotalSueldoNeto, GranTotalSueldoInvisible As Decimal
+		Dim TotalConceptoLista1, TotalConceptoLista2, TotalConceptoLista3, TotalConceptoLista4, TotalConceptoLista5, TotalConceptoLista6 As Decimal
 		' Validation runs before the wait cursor is set, so an early exit leaves the cursor
 		' untouched.
 		If FnVerificacionDatoCorrecto() = False Then Exit Sub
@@ -159,10 +158,9 @@ Partial Friend Class LSueldos
 					If CheckTotal.Checked = True Then
 						' The legajo is the text before the first triple space, plus one trailing
 						' space: "42   ABCDE" gives InStr 3 and "42 ". Without a triple space
-						' InStr returns 0 and nothing is taken. The filter is on Legajo alone, so
-						' when the employee has rows for several runs Rows(0) is whichever row the
-						' query returns first.
-						SubAbrirTablaBDSueldo2("SELECT NombreSueldo, Legajo, Nombre, Apellido, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE Legajo = " & Strings.Left(LegajoEmpleadoCopia, InStr(LegajoEmpleadoCopia, "   ")))
+						' InStr returns 0 and nothing is taken. The row is the one of the run
+						' just totalled.
+						SubAbrirTablaBDSueldo2("SELECT NombreSueldo, Legajo, Nombre, Apellido, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE Legajo = " & Strings.Left(LegajoEmpleadoCopia, InStr(LegajoEmpleadoCopia, "   ")) & " AND NombreSueldo = '" & Replace(SueldoEmpleadoCopia, "'", "''") & "'")
 						' With no matching row this raises an error, and under On Error Resume
 						' Next each following line that reads Registro2 is skipped.
 						Dim Registro2 As DataRow = TTablaSueldo2.Rows(0)
@@ -187,6 +185,7 @@ Partial Friend Class LSueldos
 							' ordering by CentroCosto, then NombreSueldo.
 							If Not CentroCostoCopia = Registro.Item("CentroCosto").ToString Then
 								CentroCostoCopia = Registro.Item("CentroCosto").ToString
+								SueldoEmpleadoCopia = ""
 								InformacionImpresion &= "_______________________________________________________________________________________________________________" & vbCrLf & Chr(9)
 								InformacionImpresion &= "Centro de costos : " & Registro.Item("CentroCosto").ToString & vbCrLf & Chr(9)
 								InformacionImpresion &= vbCrLf & Chr(9)
@@ -222,9 +221,9 @@ Partial Friend Class LSueldos
 							If Ciclo + 1 > (TTablaSueldo.Rows.Count - 1) Then Exit For
 							Dim Registro2 As DataRow = TTablaSueldo.Rows(Ciclo + 1)
 							' The run subtotal closes before the center subtotal so the inner
-							' group ends first. It resets only when the run name changes, so a new
-							' center starting with the same run name carries the run subtotal on.
-							If Not SueldoEmpleadoCopia = Registro2.Item("NombreSueldo").ToString Then
+							' group ends first. It also closes when the center changes under the
+							' same run name.
+							If Not SueldoEmpleadoCopia = Registro2.Item("NombreSueldo").ToString Or Not CentroCostoCopia = Registro2.Item("CentroCosto").ToString Then
 								InformacionImpresion &= vbCrLf & Chr(9)
 								InformacionImpresion &= "Totales del Sueldo :      " & Space(15 - Len(FormatNumber(SueldoEmpleadoBruto, 2))) & FormatNumber(SueldoEmpleadoBruto, 2) & Space(14 - Len(FormatNumber(SueldoEmpleadoAdicional, 2))) & FormatNumber(SueldoEmpleadoAdicional, 2) & Space(14 - Len(FormatNumber(SueldoEmpleadoDeduccion, 2))) & FormatNumber(SueldoEmpleadoDeduccion, 2) & Space(14 - Len(FormatNumber(SueldoEmpleadoNeto, 2))) & FormatNumber(SueldoEmpleadoNeto, 2) & Space(14 - Len(FormatNumber(SueldoEmpleadoInvisible, 2))) & FormatNumber(SueldoEmpleadoInvisible, 2) & vbCrLf & Chr(9)
 								SueldoEmpleadoBruto = 0
@@ -302,7 +301,7 @@ Partial Friend Class LSueldos
 					InformacionImpresion &= "_________________________________________________________________________________________________" & vbCrLf & Chr(9)
 					InformacionImpresion &= "Total del Empleado " & LegajoEmpleadoCopia & Space(52 - Len(LegajoEmpleadoCopia) - Len(FormatNumber(SueldoEmpleadoTotalParcial, 2))) & FormatNumber(SueldoEmpleadoTotalParcial, 2) & Space(12 - Len(FormatNumber(TotalSueldoEmpleado, 2))) & FormatNumber(TotalSueldoEmpleado, 2) & vbCrLf & Chr(9)
 					If CheckTotal.Checked = True Then
-						SubAbrirTablaBDSueldo2("SELECT NombreSueldo, Legajo, Nombre, Apellido, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE Legajo = " & Strings.Left(LegajoEmpleadoCopia, InStr(LegajoEmpleadoCopia, "   ")))
+						SubAbrirTablaBDSueldo2("SELECT NombreSueldo, Legajo, Nombre, Apellido, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE Legajo = " & Strings.Left(LegajoEmpleadoCopia, InStr(LegajoEmpleadoCopia, "   ")) & " AND NombreSueldo = '" & Replace(SueldoEmpleadoCopia, "'", "''") & "'")
 						Dim Registro2 As DataRow = TTablaSueldo2.Rows(0)
 						InformacionImpresion &= "           ____________________________________________________________________________" & vbCrLf & Chr(9)
 						InformacionImpresion &= "Total Bruto : " & FormatNumber(Registro2.Item("Bruto").ToString, 2) & "        Total Adicional : " & FormatNumber(Registro2.Item("Adicional").ToString, 2) & "         Total Deducción : " & FormatNumber(Registro2.Item("Deduccion").ToString, 2) & vbCrLf & Chr(9)
