@@ -200,8 +200,8 @@ Partial Friend Class CEmpleado
 	
 	Private Sub EtiquetaEmailURL_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EtiquetaEmailURL.Click
         On Error Resume Next
-        Call ShellExecute(Me.Handle.ToInt32, "open", "mailto:" & EtiquetaEmailURL.Text, "", "", 5)
-        If Err.Number <> 0 Then
+        Dim Resultado As Integer = ShellExecute(Me.Handle.ToInt32, "open", "mailto:" & EtiquetaEmailURL.Text, "", "", 5)
+        If Err.Number <> 0 OrElse Resultado <= 32 Then
             MsgBox("No es posible realizar el enlace con el correo electrónico.   Error : " & Err.Description, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
         End If
         On Error GoTo 0

@@ -380,10 +380,10 @@ Partial Friend Class Maestro
 
 
         ' hwnd is in parentheses, so it is passed as a copied value.
-        ShellExecute((hwnd), op, archivo, parameters, directory, SW_SHOW)
+        Dim Resultado As Integer = ShellExecute((hwnd), op, archivo, parameters, directory, SW_SHOW)
         ' Under On Error Resume Next a runtime error from the call does not stop the handler; it
-        ' is reported here.
-        If Err.Number <> 0 Then MsgBox("No es posible realizar el enlace con el correo electrónico.   Error : " & Err.Description, MsgBoxStyle.Exclamation)
+        ' is reported here, as is a result of 32 or less, which is how the shell reports failure.
+        If Err.Number <> 0 OrElse Resultado <= 32 Then MsgBox("No es posible realizar el enlace con el correo electrónico.   Error : " & Err.Description, MsgBoxStyle.Exclamation)
         ' Restores normal error handling for the rest of the handler.
         On Error GoTo 0
 

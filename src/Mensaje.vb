@@ -25,8 +25,8 @@ Public Class Mensaje
 
         ' The "mailto:" prefix makes the shell open the default mail client addressed to the
         ' label's text, so changing EtiquetaEmail.Text changes the recipient.
-        ShellExecute(Me.Handle.ToInt32, "open", "mailto:" & EtiquetaEmail.Text, Nothing, vbNullString, SW_SHOW)
-        If Err.Number <> 0 Then MsgBox("No es posible realizar el enlace con el correo electrónico.   Error : " & Err.Description, vbCritical)
+        Dim Resultado As Integer = ShellExecute(Me.Handle.ToInt32, "open", "mailto:" & EtiquetaEmail.Text, Nothing, vbNullString, SW_SHOW)
+        If Err.Number <> 0 OrElse Resultado <= 32 Then MsgBox("No es posible realizar el enlace con el correo electrónico.   Error : " & Err.Description, vbCritical)
 
         On Error GoTo 0
 
