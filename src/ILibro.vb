@@ -400,7 +400,7 @@ Public Class ILibro
                 ' the number to the right of the period on that shared line.
                 e.Graphics.DrawString(Space(3) + "Período : " + Tbl.Item("NombreSueldo").ToString, FuenteFichas, Brushes.Black, 15, 86)
                 ' Only whole lines are drawn, matching the LineLimit measure above.
-                e.Graphics.DrawString(Mid(InformacionImpresion, Marcador + 1, 8000), FuenteFichas, Brushes.Black, Area, LineaFormat)
+                e.Graphics.DrawString(Mid(InformacionImpresion, Marcador + 1), FuenteFichas, Brushes.Black, Area, LineaFormat)
                 Marcador = Marcador + Largo
                 Exit Do
             End If
