@@ -118,7 +118,6 @@ Friend Class NHijo
                                     Exit For
                                 End If
                             Next Numero
-                            If Numero > 3 Then Elemento.SubItems.Add("")
                             Elemento.SubItems.Add("" & TextoNumeroHijo.Text)
                             Elemento.SubItems.Add("" & TextoNacimientoHijo.Text)
                             Elemento.SubItems.Add("" & TextoObservacionHijo.Text)
