@@ -124,6 +124,11 @@ Public Class ConsultaTests
         Assert.Equal("ochocientos noventa", R("Letra").ToString.Trim)
         Assert.Equal({1000.0, 1000.0, 110.0, 110.0}, {Fila("SELECT Resultado FROM Parcial WHERE Concepto = 'Sueldo'")(0), Fila("SELECT Retencion FROM Parcial WHERE Concepto = 'Sueldo'")(0),
                                                      Fila("SELECT Resultado FROM Parcial WHERE Legajo = 12345 AND Tipo = 'FD'")(0), Fila("SELECT Descuento FROM Parcial WHERE Legajo = 12345 AND Tipo = 'FD'")(0)})
+        ' Una condición anidada en la rama verdadera se toma entera.
+        Cambiar("sueldos.mdb", "SELECT * FROM Parcial WHERE Concepto = 'Sueldo'", Sub(t) t.Rows(0)("FormulaValor") = "#SI[1>0;#SI[2>1;2000;5];7]")
+        Ejecutar(Sub() F.BotonCalculo.PerformClick())
+        Assert.Empty(Mensajes.Skip(1))
+        Assert.Equal({"2.000,00", "220,00", "1.780,00"}, {F.TextoBruto.Text, F.TextoDeduccion.Text, F.TextoNeto.Text})
     End Sub
     ' Adicionar (IAConcepto), modificar con doble click (IMFConcepto) y eliminar un concepto cambian
     ' Parcial, y Valores en un concepto horario, y recalculan al empleado.

@@ -256,6 +256,23 @@ Public Class EmpleadosTests
         Responder(DialogResult.Yes)
         Ejecutar(Sub() M.BotonEliminar.PerformClick())
         Assert.Empty(Consultar("director.mdb", "SELECT Legajo FROM SHijos WHERE Legajo = 3").Rows)
+        ' El primer hijo de una tabla vacía se registra, y cada hijo nuevo queda con sus datos en su
+        ' propia fila de la lista ordenada.
+        Cambiar("director.mdb", "SELECT * FROM SHijos", Sub(t) t.Select().ToList().ForEach(Sub(h) h.Delete()))
+        Mensajes.Clear()
+        Ejecutar(Sub()
+                     Menu.MenuItems(1).PerformClick()
+                     N = NHijo.DefInstance
+                     N.CombinadaEmpleado.SelectedIndex = 2
+                     N.TextoNombreHijo.Text = "Rodríguez Pablo"
+                     N.TextoNumeroHijo.Text = "501"
+                     N.BotonRegistrarHijo.PerformClick()
+                     N.TextoNombreHijo.Text = "Rodríguez Ana"
+                     N.TextoNumeroHijo.Text = "502"
+                     N.BotonRegistrarHijo.PerformClick()
+                 End Sub)
+        Assert.Empty(Mensajes)
+        Assert.Equal({"Rodríguez Ana DNI 502  ", "Rodríguez Pablo DNI 501  "}, N.TablaHijo.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" ", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))).OrderBy(Function(s) s))
     End Sub
 
     ' Un hijo registrado sin fecha de nacimiento queda con NULL; las ventanas que listan los hijos

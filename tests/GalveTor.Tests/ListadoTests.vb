@@ -21,18 +21,6 @@ Public Class ListadoTests
                  End Sub)
     End Sub
 
-    ' Cambia filas de un archivo de la carpeta de datos por el mismo adaptador que usa el programa.
-    Private Shared Sub Cambiar(ByVal Archivo As String, ByVal Sql As String, ByVal Cambio As Action(Of DataTable))
-        Dim Adaptador As New OleDb.OleDbDataAdapter(Sql, "Data Source=" & IO.Path.Combine(Carpeta, Archivo))
-        Dim Constructor As New OleDb.OleDbCommandBuilder(Adaptador)
-        Adaptador.InsertCommand = Constructor.GetInsertCommand
-        Adaptador.DeleteCommand = Constructor.GetDeleteCommand
-        Dim Tabla As New DataTable
-        Adaptador.Fill(Tabla)
-        Cambio(Tabla)
-        Adaptador.Update(Tabla)
-    End Sub
-
     ' Elige la liquidación, todos los empleados y todos los conceptos listados.
     Private Shared Sub Elegir(ByVal L As LSueldos)
         L.ListaSueldo.SetSelected(0, True)
@@ -78,6 +66,37 @@ Public Class ListadoTests
         Mensajes.Clear()
         Ejecutar(Sub() L.BotonCImpresion.PerformClick())
         Assert.Equal({If(SinImpresora(), "No printers are installed.", "Page Setup")}, Mensajes)
+    End Sub
+
+    ' Con las mismas filas en dos liquidaciones, los totales de cada empleado son los de su
+    ' liquidación, también los del último empleado.
+    <Fact>
+    Public Sub TotalesDeCadaLiquidacion()
+        Programa.Iniciar()
+        For Each Tabla In {"Descripcion", "Empleado", "Parcial", "Resultado"}
+            Cambiar("sueldos.mdb", "SELECT * FROM " & Tabla, Sub(t)
+                                                                  For Each Fila In t.Select()
+                                                                      Dim Valores = Fila.ItemArray
+                                                                      Valores(t.Columns("NombreSueldo").Ordinal) = "2º FEBRERO 2006"
+                                                                      If Tabla = "Resultado" Then Valores(t.Columns("Bruto").Ordinal) = 9999
+                                                                      t.Rows.Add(Valores)
+                                                                  Next
+                                                              End Sub)
+        Next
+        Abrir(2)
+        Dim L = LSueldos.DefInstance
+        VerPaginas(L.PrintDocumento, Sub()
+                                         L.OpcionSueldo.Checked = True
+                                         L.CheckTotal.Checked = True
+                                         L.ListaSueldo.SetSelected(1, True)
+                                         Elegir(L)
+                                         L.CheckPrevisualizar.Checked = True
+                                         L.BotonImprimirLista.PerformClick()
+                                     End Sub)
+        Dim Texto = Impreso(L)
+        Assert.Contains("Total Bruto : 1.598,00", Texto)
+        Assert.Contains("Total Bruto : 9.999,00", Texto)
+        Assert.Contains("Total Bruto : 9999", Texto)
     End Sub
 
     ' Las filas del listado de Totales pasan por TablaExportacion a Excel, cuyo sustituto escribe la

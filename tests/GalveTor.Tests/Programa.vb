@@ -225,4 +225,17 @@ Public Module Programa
         Adaptador.Fill(Tabla)
         Return Tabla
     End Function
+
+    ''' <summary>Cambia filas de un archivo de la carpeta de datos por el mismo adaptador que usa el programa.</summary>
+    Public Sub Cambiar(ByVal Archivo As String, ByVal Sql As String, ByVal Cambio As Action(Of DataTable))
+        Dim Adaptador As New OleDb.OleDbDataAdapter(Sql, "Data Source=" & IO.Path.Combine(Carpeta, Archivo))
+        Dim Constructor As New OleDb.OleDbCommandBuilder(Adaptador)
+        Adaptador.InsertCommand = Constructor.GetInsertCommand
+        Adaptador.UpdateCommand = Constructor.GetUpdateCommand
+        Adaptador.DeleteCommand = Constructor.GetDeleteCommand
+        Dim Tabla As New DataTable
+        Adaptador.Fill(Tabla)
+        Cambio(Tabla)
+        Adaptador.Update(Tabla)
+    End Sub
 End Module
