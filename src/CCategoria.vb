@@ -96,7 +96,7 @@ Friend Class CCategoria
     End Sub
 
     Private Sub PrintDocumento_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocumento.PrintPage
-        Dim portar As System.Drawing.StringFormat
+        Dim FormatoTexto As System.Drawing.StringFormat
         Dim fuente As New System.Drawing.Font("Courier New", 8)
         Dim fuente_titulo As New System.Drawing.Font("Times New Roman", 25, FontStyle.Bold)
         Dim lngLineasPag, lngCaracteresPorLinea As Integer
@@ -136,7 +136,7 @@ Friend Class CCategoria
         rectImprimible = New System.Drawing.RectangleF(izquierdaImprimible, arribaImprimible, anchoImprimible, altoImprimible)
         ' LineLimit keeps partly visible lines off the page, so the fitted character count matches
         ' what is drawn.
-        portar = New StringFormat(StringFormatFlags.LineLimit)
+        FormatoTexto = New StringFormat(StringFormatFlags.LineLimit)
 
         ' Each pass is one page. Pages outside the chosen range are only measured and skipped,
         ' which advances the text position without drawing.
@@ -144,7 +144,7 @@ Friend Class CCategoria
             LineasQuePasaron = LineasQuePasaron + 1
             ' Returns the characters that fit on one page into lngCaracteresPorLinea, which is
             ' then used to advance the position.
-            e.Graphics.MeasureString(Mid(Me.InformacionImpresion, CaracteresQuepasaron + 1), fuente, New SizeF(anchoImprimible, altoImprimible), portar, lngCaracteresPorLinea, lngLineasPag)
+            e.Graphics.MeasureString(Mid(Me.InformacionImpresion, CaracteresQuepasaron + 1), fuente, New SizeF(anchoImprimible, altoImprimible), FormatoTexto, lngCaracteresPorLinea, lngLineasPag)
             ' PrintRange 0 is AllPages, so every page is drawn.
             If (LineasQuePasaron >= PrintDocumento.PrinterSettings.FromPage And LineasQuePasaron <= PrintDocumento.PrinterSettings.ToPage) Or PrintDocumento.PrinterSettings.PrintRange = 0 Then
                 Dim FilaCategoria As DataRow
@@ -161,7 +161,7 @@ Friend Class CCategoria
                     e.Graphics.DrawString("Categoría                   Observación", fuente, Brushes.Black, 35, 145)
                 End If
                 On Error GoTo 0
-                e.Graphics.DrawString(Mid(Me.InformacionImpresion, CaracteresQuepasaron + 1), fuente, Brushes.Black, rectImprimible, portar)
+                e.Graphics.DrawString(Mid(Me.InformacionImpresion, CaracteresQuepasaron + 1), fuente, Brushes.Black, rectImprimible, FormatoTexto)
                 CaracteresQuepasaron = CaracteresQuepasaron + lngCaracteresPorLinea
                 Exit While
             End If
@@ -169,7 +169,7 @@ Friend Class CCategoria
         End While
         fuente.Dispose()
         fuente_titulo.Dispose()
-        portar.Dispose()
+        FormatoTexto.Dispose()
 
         ' With a page range set, printing stops after ToPage or at the end of the text, whichever
         ' comes first.

@@ -373,8 +373,8 @@ Partial Friend Class CEmpleado
                 FormPrevisual.Dispose()
                 If IconoPrevisual IsNot Nothing Then IconoPrevisual.Dispose()
             Else 'SelecciONa mostrar la ventana de configuración de impresión
-                Dim DlgXX As PrintDialog = New PrintDialog
-                With DlgXX
+                Dim VentanaImpresion As PrintDialog = New PrintDialog
+                With VentanaImpresion
                     .Document = PrintDocumento
                     ' Lets the user choose FromPage and ToPage, which PrintPage reads to skip
                     ' pages.
@@ -384,7 +384,7 @@ Partial Friend Class CEmpleado
                     End If
                     If Err.Number Then MessageBox.Show(System.String.Concat("ATENCION: Ocurrió un error al intentar mostrar la Configuración de impresión.", Err.Description), "ATENCION: Ocurrió un error al intentar mostrar la Configuración de impresión.", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End With
-                DlgXX.Dispose()
+                VentanaImpresion.Dispose()
             End If
         End If
         On Error GoTo 0

@@ -74,8 +74,8 @@ Partial Friend Class ISueldos
         Static linea As Integer
         Static contadorPagina As Byte
         Static contador As Integer
-        Dim Pen As New Font("Courier New", 10)
-        Dim PenTitulo As New Font("Times New Roman", 25, FontStyle.Bold)
+        Dim FuenteRecibo As New Font("Courier New", 10)
+        Dim FuenteTitulo As New Font("Times New Roman", 25, FontStyle.Bold)
         contadorPagina = contadorPagina + 1
         With PrintDocumentoR.DefaultPageSettings
             .Margins.Left = 35
@@ -113,9 +113,9 @@ Partial Friend Class ISueldos
                 ' is exactly the marker's end. For example, with linea = 0 and "Firma empleador"
                 ' at p = 200, Mid takes characters 1 to 214.
                 If contadorPagina / 2 = Int(contadorPagina / 2) Then
-                    e.Graphics.MeasureString(Mid(InformacionImpresion, linea + 1, InStr(linea + 2, InformacionImpresion, "Firma empleador") - linea + 14), Pen, New SizeF(paperwidth, paperheight), fmt, NumeroCaracteres, Alto)
+                    e.Graphics.MeasureString(Mid(InformacionImpresion, linea + 1, InStr(linea + 2, InformacionImpresion, "Firma empleador") - linea + 14), FuenteRecibo, New SizeF(paperwidth, paperheight), fmt, NumeroCaracteres, Alto)
                 Else
-                    e.Graphics.MeasureString(Mid(InformacionImpresion, linea + 1, InStr(linea + 2, InformacionImpresion, "Firma empleado") - linea + 13), Pen, New SizeF(paperwidth, paperheight), fmt, NumeroCaracteres, Alto)
+                    e.Graphics.MeasureString(Mid(InformacionImpresion, linea + 1, InStr(linea + 2, InformacionImpresion, "Firma empleado") - linea + 13), FuenteRecibo, New SizeF(paperwidth, paperheight), fmt, NumeroCaracteres, Alto)
                 End If
 
                 ' And binds tighter than Or, so this reads as "inside the range, or all pages".
@@ -184,9 +184,9 @@ Partial Friend Class ISueldos
                     e.Graphics.DrawImage(Image.FromFile(Ruta & Directorio & "LogoRecibo.jpg"), 85, 190, 600, 220)
                     On Error GoTo 0
                     If contadorPagina / 2 = Int(contadorPagina / 2) Then
-                        e.Graphics.DrawString(Mid(InformacionImpresion, linea + 1, InStr(linea + 2, InformacionImpresion, "Firma empleador") - linea + 14), Pen, Brushes.Black, rect, fmt)
+                        e.Graphics.DrawString(Mid(InformacionImpresion, linea + 1, InStr(linea + 2, InformacionImpresion, "Firma empleador") - linea + 14), FuenteRecibo, Brushes.Black, rect, fmt)
                     Else
-                        e.Graphics.DrawString(Mid(InformacionImpresion, linea + 1, InStr(linea + 2, InformacionImpresion, "Firma empleado") - linea + 13), Pen, Brushes.Black, rect, fmt)
+                        e.Graphics.DrawString(Mid(InformacionImpresion, linea + 1, InStr(linea + 2, InformacionImpresion, "Firma empleado") - linea + 13), FuenteRecibo, Brushes.Black, rect, fmt)
                     End If
                     ' This advances by the characters MeasureString reported as fitting, so a
                     ' receipt taller than the page continues on the next page.

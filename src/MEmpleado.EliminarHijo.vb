@@ -14,9 +14,9 @@ Partial Friend Class MEmpleado
             ' Quotes in the child name are doubled for the SQL literal.
             SubAbrirTablaBD("SELECT * FROM SHijos WHERE Legajo = " & Val(Strings.Left(CombinadaEmpleado.Text, InStr(2, CombinadaEmpleado.Text, " "))) & " AND ApellidoNombreHijo = '" & Replace(TextoNombreHijo.Text, "'", "''") & "' ORDER BY ApellidoNombreHijo")
             If FunErrorADONET() = False Then
-                Dim RegialtoHijo As DataRow = TTabla.Rows(0)
+                Dim RegistroHijo As DataRow = TTabla.Rows(0)
                 If Err.Number = 0 Then    'aca se decide si borrar o no
-                    RegialtoHijo.Delete()
+                    RegistroHijo.Delete()
                     BDTabla.Update(TTabla)
                     TTabla.AcceptChanges()
                     ' The list and fields are cleared only when the delete, update and accept all
