@@ -200,7 +200,7 @@ Partial Friend Class CEmpleado
 	
 	Private Sub EtiquetaEmailURL_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EtiquetaEmailURL.Click
         On Error Resume Next
-        Dim Resultado As Integer = ShellExecute(Me.Handle.ToInt32, "open", "mailto:" & EtiquetaEmailURL.Text, "", "", 5)
+        Dim Resultado As Integer = ShellExecute(Me.Handle.ToInt32, "open", "mailto:" & EtiquetaEmailURL.Text, "", "", SW_SHOW)
         If Err.Number <> 0 OrElse Resultado <= 32 Then
             MsgBox("No es posible realizar el enlace con el correo electrónico.   Error : " & Err.Description, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
         End If

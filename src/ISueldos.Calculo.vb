@@ -52,12 +52,10 @@ Partial Friend Class ISueldos
 			Exit Sub
 		End If
 		ListaEmpleado.Items.Clear()
-		Dim tempForVar As Integer
-		Dim tempForVar2 As Integer
-		tempForVar = 0
-		tempForVar2 = TTablaSueldo.Rows.Count - 1
-		Ciclo = tempForVar
-		Do While Ciclo <= tempForVar2
+		Dim UltimaFila As Integer
+		UltimaFila = TTablaSueldo.Rows.Count - 1
+		Ciclo = 0
+		Do While Ciclo <= UltimaFila
 			Dim dr As DataRow
 			dr = TTablaSueldo.Rows(Ciclo)
 			' Each entry starts with the Legajo followed by spaces. Queries take the text up to
@@ -108,12 +106,10 @@ Partial Friend Class ISueldos
 		Dim FInvisible As Double
 		On Error Resume Next
 		On Error GoTo 0
-		Dim tempForVar As Integer
-		Dim tempForVar2 As Integer
-		tempForVar = 0
-		tempForVar2 = TTablaSueldo.Rows.Count - 1
-		Ciclo = tempForVar
-		Do While Ciclo <= tempForVar2
+		Dim UltimaFila As Integer
+		UltimaFila = TTablaSueldo.Rows.Count - 1
+		Ciclo = 0
+		Do While Ciclo <= UltimaFila
 			Dim dr As DataRow
 			dr = TTablaSueldo.Rows(Ciclo)
 			FBruto = FBruto + CDbl(dr.Item("Bruto").ToString)
@@ -183,12 +179,10 @@ Partial Friend Class ISueldos
 				Exit Sub
 			End If
 		End If
-		Dim tempForVar As Short
-		Dim tempForVar2 As Short
-		tempForVar = 0
-		tempForVar2 = TablaConcepto.Items.Count - 1
-		i = tempForVar
-		Do While i <= tempForVar2
+		Dim UltimoConcepto As Short
+		UltimoConcepto = TablaConcepto.Items.Count - 1
+		i = 0
+		Do While i <= UltimoConcepto
 			LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.WaitCursor
 			Call SubAbrirTablaBDSueldo("SELECT NombreSueldo, Legajo, Concepto, Tipo, Resultado, Retencion, Exento, Descuento, Multiplicador, FormulaMulti, FormulaValor FROM Parcial WHERE NombreSueldo = '" & Replace(ListaSueldo.Text, "'", "''") & "' AND Legajo = " & Strings.Left(ListaEmpleado.Text, InStr(ListaEmpleado.Text, " ")) & " AND Concepto = '" & Replace(TablaConcepto.Items.Item(i).SubItems(1).Text, "'", "''") & "'")
 			Dim drS As DataRow

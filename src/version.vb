@@ -83,14 +83,9 @@ Friend Class version
         ' The index comes from SetIndex in the designer: 0 and 1 are the two e-mail labels.
         Dim Index As Short = EtiquetaEmail.GetIndex(eventSender)
         On Error Resume Next
-        Dim tmp1 As Integer = Me.Handle.ToInt32
-        Dim tmp2 As String = "open"
         ' The mailto: prefix makes the shell hand the address to the default mail client, e.g.
         ' "mailto:" plus the label text.
-        Dim tmp3 As String = "mailto:" & EtiquetaEmail(Index).Text
-        Dim tmp4 As String = vbNullChar
-        Dim tmp5 As String = vbNullChar
-        Dim Resultado As Integer = ShellExecute(tmp1, tmp2, tmp3, tmp4, tmp5, SW_SHOW)
+        Dim Resultado As Integer = ShellExecute(Me.Handle.ToInt32, "open", "mailto:" & EtiquetaEmail(Index).Text, vbNullChar, vbNullChar, SW_SHOW)
         ' Err is read only after the call, so a failure in any earlier step after On Error Resume
         ' Next produces the same message.
         If Err.Number <> 0 OrElse Resultado <= 32 Then
