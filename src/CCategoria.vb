@@ -145,8 +145,8 @@ Friend Class CCategoria
             ' Returns the characters that fit on one page into lngCaracteresPorLinea, which is
             ' then used to advance the position.
             e.Graphics.MeasureString(Mid(Me.InformacionImpresion, CaracteresQuepasaron + 1), fuente, New SizeF(anchoImprimible, altoImprimible), FormatoTexto, lngCaracteresPorLinea, lngLineasPag)
-            ' PrintRange 0 is AllPages, so every page is drawn.
-            If (LineasQuePasaron >= PrintDocumento.PrinterSettings.FromPage And LineasQuePasaron <= PrintDocumento.PrinterSettings.ToPage) Or PrintDocumento.PrinterSettings.PrintRange = 0 Then
+            ' With AllPages every page is drawn.
+            If (LineasQuePasaron >= PrintDocumento.PrinterSettings.FromPage And LineasQuePasaron <= PrintDocumento.PrinterSettings.ToPage) Or PrintDocumento.PrinterSettings.PrintRange = Drawing.Printing.PrintRange.AllPages Then
                 Dim FilaCategoria As DataRow
                 On Error Resume Next
                 ' Reloads the table on each page to read the employer from its first row. The
@@ -173,7 +173,7 @@ Friend Class CCategoria
 
         ' With a page range set, printing stops after ToPage or at the end of the text, whichever
         ' comes first.
-        If PrintDocumento.PrinterSettings.PrintRange = 0 Then
+        If PrintDocumento.PrinterSettings.PrintRange = Drawing.Printing.PrintRange.AllPages Then
             If CaracteresQuepasaron < Me.InformacionImpresion.Length Then
                 e.HasMorePages = True
             Else

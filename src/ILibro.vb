@@ -352,9 +352,9 @@ Public Class ILibro
             ' last full line.
             e.Graphics.MeasureString(Mid(InformacionImpresion, Marcador + 1), FuenteFichas, New SizeF(ancho, alto), LineaFormat, Largo, Lineas)
             ' And binds tighter than Or, so a page is drawn when its number lies in
-            ' FromPage..ToPage or when the whole document was chosen (PrintRange 0 is AllPages).
+            ' FromPage..ToPage or when the whole document was chosen (AllPages).
             ' Pages before FromPage are only measured and skipped.
-            If Hoja >= PrintDocumento.PrinterSettings.FromPage And Hoja <= PrintDocumento.PrinterSettings.ToPage Or PrintDocumento.PrinterSettings.PrintRange = 0 Then
+            If Hoja >= PrintDocumento.PrinterSettings.FromPage And Hoja <= PrintDocumento.PrinterSettings.ToPage Or PrintDocumento.PrinterSettings.PrintRange = Drawing.Printing.PrintRange.AllPages Then
 
                 On Error Resume Next
                 If EstadoPrograma = "Demo" Then
@@ -406,7 +406,7 @@ Public Class ILibro
             End If
             Marcador = Marcador + Largo
         Loop
-        If PrintDocumento.PrinterSettings.PrintRange = 0 Then
+        If PrintDocumento.PrinterSettings.PrintRange = Drawing.Printing.PrintRange.AllPages Then
             If Marcador < InformacionImpresion.Length Then
                 e.HasMorePages = True
             Else
