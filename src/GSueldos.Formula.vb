@@ -41,10 +41,10 @@ Partial Friend Class GSueldos
 				PosicionUltimoSI = Len(ParteInvalida) + 6
 				ParteInvalida = Mid(Formula, PosicionUltimoSI, Operacion.FnPuntoComaExterno(Formula, PosicionUltimoSI) - PosicionUltimoSI)
 			Else
-				PosicionUltimoSI = InStr(Formula, ";")
-				' The false branch runs from after the second ";" up to, but not including, the
-				' final "]".
-				ParteInvalida = Mid(Formula, Operacion.FnPuntoComaExterno(Formula, PosicionUltimoSI + 1) + 1, Len(Formula) - Operacion.FnPuntoComaExterno(Formula, PosicionUltimoSI + 1) - 1)
+				' The false branch runs from after the ";" that ends the true branch up to, but not
+				' including, the final "]".
+				PosicionUltimoSI = Operacion.FnPuntoComaExterno(Formula, InStr(Formula, ";") + 1)
+				ParteInvalida = Mid(Formula, PosicionUltimoSI + 1, Len(Formula) - PosicionUltimoSI - 1)
 			End If
 			
 			

@@ -390,8 +390,8 @@ Partial Friend Class ISueldos
 				inSubFormula2 = CShort(Len(SubFormula) + 6)
 				SubFormula = Mid(Formula, inSubFormula2, Operacion.FnPuntoComaExterno(Formula, Len(SubFormula) + 6) - Len(SubFormula) - 6)
 			Else
-				inSubFormula2 = CShort(InStr(Formula, ";"))
-				SubFormula = Mid(Formula, Operacion.FnPuntoComaExterno(Formula, inSubFormula2 + 1) + 1, Len(Formula) - Operacion.FnPuntoComaExterno(Formula, inSubFormula2 + 1) - 1)
+				inSubFormula2 = CShort(Operacion.FnPuntoComaExterno(Formula, InStr(Formula, ";") + 1))
+				SubFormula = Mid(Formula, inSubFormula2 + 1, Len(Formula) - inSubFormula2 - 1)
 			End If
 			If InStr(SubFormula, "#SI[") <> 0 Then
 				On Error Resume Next
