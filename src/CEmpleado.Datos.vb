@@ -128,6 +128,7 @@ Partial Friend Class CEmpleado
         'Se cargan los conceptos actuales
         TablaConceptoActual.Items.Clear()
         With TablaConceptoActual
+            .ListViewItemSorter = Nothing
             Dim y As DataRow
             For Ciclo = 0 To TTabla2.Rows.Count - 1
                 y = TTabla2.Rows(Ciclo)
@@ -171,6 +172,7 @@ Partial Friend Class CEmpleado
                     .Items(Ix + 1).SubItems.Add("No")
                 End If
             Next Ciclo
+            .ListViewItemSorter = lvwColumnSorter
             TextoMultiActual.Enabled = False
             EtiquetaMultiActual.Enabled = False
         End With

@@ -90,11 +90,11 @@ Partial Friend Class CEmpleado
         Dim Output As System.Drawing.RectangleF
 		Dim sf As System.Drawing.StringFormat
 		Dim Fila3 As System.Data.DataRow
-		' Size and margins come from PrintDocumento, the document BotonCImpresion
-		' configures; the page range comes from PrintDocumentoF. Left, right and top are
+		' Size, margins and page range come from PrintDocumentoF, the document BotonConfigF
+		' configures. Left, right and top are
 		' overwritten on every page, so only paper size, bottom margin and orientation from page
 		' setup take effect. The top of 170 leaves room for the titles drawn at y 60 to 135.
-		With PrintDocumento.DefaultPageSettings
+		With PrintDocumentoF.DefaultPageSettings
 			.Margins.Left = 35
 			.Margins.Right = 5
 			.Margins.Top = 170
@@ -105,7 +105,7 @@ Partial Friend Class CEmpleado
 		End With
 		' PaperSize is given in portrait, so for landscape the usable height and width are
 		' swapped, with Car as the temporary.
-		If PrintDocumento.DefaultPageSettings.Landscape = True Then
+		If PrintDocumentoF.DefaultPageSettings.Landscape = True Then
 			Car = Height
 			Height = Width
 			Width = Car
@@ -238,7 +238,7 @@ Partial Friend Class CEmpleado
         Dim Output As System.Drawing.RectangleF
 		Dim sf As System.Drawing.StringFormat
 		Dim Fila3 As System.Data.DataRow
-		With PrintDocumento.DefaultPageSettings
+		With PrintDocumentoE.DefaultPageSettings
 			.Margins.Left = 35
 			.Margins.Right = 5
 			.Margins.Top = 170
@@ -247,7 +247,7 @@ Partial Friend Class CEmpleado
 			leftmargin = .Margins.Left
 			topmargin = .Margins.Top
 		End With
-		If PrintDocumento.DefaultPageSettings.Landscape = True Then
+		If PrintDocumentoE.DefaultPageSettings.Landscape = True Then
 			Car = Height
 			Height = Width
 			Width = Car
@@ -300,7 +300,7 @@ Partial Friend Class CEmpleado
 	End Sub
 
 	''' <summary>
-	''' This edits PrintDocumento, whose settings both PrintPage handlers read for paper size and
+	''' This edits PrintDocumento, whose settings the personal data listing reads for paper size and
 	''' orientation.
 	''' </summary>
 	Private Sub BotonCImpresion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotonCImpresion.Click
@@ -319,8 +319,8 @@ Partial Friend Class CEmpleado
 	End Sub
 
 	''' <summary>
-	''' PrintDocumentoE and PrintDocumentoF settings set here are not read by the PrintPage handlers
-	''' for size or margins.
+	''' PrintDocumentoE and PrintDocumentoF settings set here are read by their own PrintPage handlers
+	''' for paper size and orientation.
 	''' </summary>
 	Private Sub BotonConfigE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotonConfigE.Click
 		Try

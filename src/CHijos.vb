@@ -68,6 +68,7 @@ Friend Class CHijos
         If FunErrorADONET() Then Exit Sub
         With TablaHijo
             .Items.Clear()
+            .ListViewItemSorter = Nothing
             With TTabla
 
                 For Ciclo = 0 To .Rows.Count - 1
@@ -85,6 +86,7 @@ Friend Class CHijos
                     End With
                 Next
             End With
+            .ListViewItemSorter = lvwColumnSorter
             ' The list was just rebuilt with no selection, so the detail fields are emptied.
             TextoNombreHijo.Text = ""
             TextoNacimientoHijo.Text = ""

@@ -119,6 +119,7 @@ Public Class ECertificado
                         "seleccionada no existe o no posee liquidación " & _
                         "del empleado seleccionado." & Chr(13) & Chr(10) & _
                         "Error : ", "TelteRix LanbeRen 2010", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                ErrorADONET = False
             Else
                 Dim EgresoEmpleado As String
                 If FilaEmpleado("Egreso").ToString <> "" Then

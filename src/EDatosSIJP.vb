@@ -235,6 +235,8 @@ Friend Class EDatosSIJP
     Private Sub EDatosSIJP_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 
         Operacion.SubVerEstadoVentana(Me)
+        ' Pending edits stay in the boxes, so the grid is not rebuilt until they are saved.
+        If DatosNoGuardados Then Exit Sub
 
         'Tratamiento de errores. A partir del siguiente comando, en caso
         '   un caso de error no se interumpe el programa
@@ -243,6 +245,9 @@ Friend Class EDatosSIJP
         If Not Comentario.FunErrorADONET() Then
             On Error GoTo 0
             Me.TablaDato.Items.Clear()
+            ' Without the sorter while rows are added, each new row stays last until its cells
+            ' are filled; setting it back sorts by the column the user chose.
+            Me.TablaDato.ListViewItemSorter = Nothing
             'Se realiza un ciclo para incorporar todos los datos del formulario
             For Variable.Ciclo = 0 To TTabla.Rows.Count - 1
                 Dim GrillaDatoFila As Integer
@@ -282,6 +287,7 @@ Friend Class EDatosSIJP
                     End If
                 End With
             Next
+            Me.TablaDato.ListViewItemSorter = lvwColumnSorter
             ' After Items.Clear no row is selected, so this call only empties the text boxes.
             TablaDato_SelectedIndexChanged(TablaDato, New System.EventArgs)
         End If

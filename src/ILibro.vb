@@ -314,8 +314,8 @@ Public Class ILibro
         Dim FuenteFichas As New Font("Courier New", 7.5!)
         Dim Largo, Cuenta, Lineas As Integer
         ' Static so the character offset and the page count survive between PrintPage calls of one
-        ' job. Both go back to 0 when the last page is produced, otherwise the next print or
-        ' preview would start in the middle of the text.
+        ' job. Both go back to 0, and the sheet number to its first value, when the last page is
+        ' produced, otherwise the next print or preview would start in the middle of the text.
         Static Marcador, Hoja As Integer
         Dim Area As RectangleF
         Dim alto, ancho, mar_izq, mar_sup, AuxAncho As Integer
@@ -413,6 +413,7 @@ Public Class ILibro
                 e.HasMorePages = False
                 Marcador = 0
                 Hoja = 0
+                If CheckNumeracion.Checked = True Then NumeroHojaLibro = TextoNumeracion.Text
                 LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.Default
             End If
         Else
@@ -423,6 +424,7 @@ Public Class ILibro
                 e.HasMorePages = False
                 Marcador = 0
                 Hoja = 0
+                If CheckNumeracion.Checked = True Then NumeroHojaLibro = TextoNumeracion.Text
                 LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.Default
             End If
         End If
@@ -483,6 +485,7 @@ Public Class ILibro
 
     Private Sub BotonEncabezado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotonEncabezado.Click
         LanbeRen.DefInstance.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        On Error Resume Next
         If CheckNumeracionEncabezado.Checked = True Then
             NumeroHojaLibro = TextoNumeracionEncabezado.Text
         End If

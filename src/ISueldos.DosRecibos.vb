@@ -23,9 +23,9 @@ Partial Friend Class ISueldos
         If Conceptos(Contador2) > GlbCantidadConceptosTope Then
             ' The parity of this counter chooses the copy: odd pages end at "Firma empleado" and
             ' even ones at "Firma empleador". Contador2 moves to the next receipt only after the
-            ' even copy. It is never reset in this handler, so its parity carries over between
-            ' jobs.
-            Static PaginaImpresa As Byte
+            ' even copy. It goes back to 0 with the other counters, so each job starts with the
+            ' "Firma empleado" copy.
+            Static PaginaImpresa As Integer
             PaginaImpresa += 1
 
             Dim MiFuenteD10 As New Font("Courier New", 10)
@@ -33,7 +33,7 @@ Partial Friend Class ISueldos
 
             ' These assignments change the document's DefaultPageSettings object itself. Setting
             ' the local to Nothing afterwards only drops the reference.
-            Dim ConfiguracionPagina As PageSettings = PrintDocumentoR.DefaultPageSettings
+            Dim ConfiguracionPagina As PageSettings = PrintDocumento2R.DefaultPageSettings
             ConfiguracionPagina.Margins.Left = 35
             ConfiguracionPagina.Margins.Right = 5
             ConfiguracionPagina.Margins.Top = 10
@@ -50,7 +50,7 @@ Partial Friend Class ISueldos
 
             Dim Aux As Integer
             ' PaperSize keeps portrait dimensions, so width and height are swapped for landscape.
-            If PrintDocumentoR.DefaultPageSettings.Landscape Then
+            If PrintDocumento2R.DefaultPageSettings.Landscape Then
                 Aux = AltoPapel
                 AltoPapel = AnchoPapel
                 AnchoPapel = Aux
@@ -86,7 +86,7 @@ Partial Friend Class ISueldos
                 End If
 
                 'preguntamos si el numero de página a imprimir es el mismo que ha pedido
-                If (Contador3 >= PrintDocumentoR.PrinterSettings.FromPage And Contador3 <= PrintDocumentoR.PrinterSettings.ToPage) Or PrintDocumentoR.PrinterSettings.PrintRange = PrintRange.AllPages Then
+                If (Contador3 >= PrintDocumento2R.PrinterSettings.FromPage And Contador3 <= PrintDocumento2R.PrinterSettings.ToPage) Or PrintDocumento2R.PrinterSettings.PrintRange = PrintRange.AllPages Then
 
                     'Remarcados
                     e.Graphics.DrawLine(Pens.LightGreen, 30, 25, 780, 25)
@@ -204,22 +204,26 @@ Partial Friend Class ISueldos
             ' With all pages selected, printing continues while text remains. With a range, it
             ' also stops once Contador3 reaches ToPage. On the last page the counters and cursor
             ' are reset so the next job starts from the beginning of InformacionImpresion.
-            If PrintDocumentoR.PrinterSettings.PrintRange = PrintRange.AllPages Then
+            If PrintDocumento2R.PrinterSettings.PrintRange = PrintRange.AllPages Then
                 If Contador1 + 3 < InformacionImpresion.Length Then
                     e.HasMorePages = True
                 Else
                     e.HasMorePages = False
                     Contador1 = 0
                     Contador3 = 0
+                    Contador2 = 0
+                    PaginaImpresa = 0
                     Me.Cursor = Cursors.Default
                 End If
             Else
-                If (Contador1 + 3 < InformacionImpresion.Length) And (Contador3 < PrintDocumentoR.PrinterSettings.ToPage) Then
+                If (Contador1 + 3 < InformacionImpresion.Length) And (Contador3 < PrintDocumento2R.PrinterSettings.ToPage) Then
                     e.HasMorePages = True
                 Else
                     e.HasMorePages = False
                     Contador1 = 0
                     Contador3 = 0
+                    Contador2 = 0
+                    PaginaImpresa = 0
                     Me.Cursor = Cursors.Default
                 End If
 

@@ -25,6 +25,7 @@ Partial Friend Class ISueldos
 
     Private Sub TextoHistorico_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TextoHistorico.DoubleClick
         If TextoHistorico.Text = "" Then Exit Sub
+        Dim HistoricoMostrado As String = TextoHistorico.Text
         LanbeRen.DefInstance.Cursor = Cursors.WaitCursor
         ' Errors from here to On Error GoTo 0 are skipped silently.
         On Error Resume Next
@@ -46,6 +47,8 @@ Partial Friend Class ISueldos
         ' Update must run before AcceptChanges. AcceptChanges marks the row unchanged, which would
         ' leave the adapter nothing to write.
         BDTablaSueldo.Update(TTablaSueldo)
+        ' A missing row or a failed Update leaves Err set, and the label goes back to what it showed.
+        If FunErrorADONET() Then TextoHistorico.Text = HistoricoMostrado : Exit Sub
         TTablaSueldo.AcceptChanges()
 
         On Error GoTo 0
@@ -69,10 +72,10 @@ Partial Friend Class ISueldos
     End Sub
 
     Private Sub PrintDocumentoR_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocumentoR.PrintPage
-        ' Static locals keep their values between PrintPage calls. linea and contador are reset
-        ' only when the job ends, and contadorPagina is never reset here.
+        ' Static locals keep their values between PrintPage calls. linea, contador and
+        ' contadorPagina are reset only when the job ends.
         Static linea As Integer
-        Static contadorPagina As Byte
+        Static contadorPagina As Integer
         Static contador As Integer
         Dim FuenteRecibo As New Font("Courier New", 10)
         Dim FuenteTitulo As New Font("Times New Roman", 25, FontStyle.Bold)
@@ -207,6 +210,7 @@ Partial Friend Class ISueldos
                 ' Resetting here makes the next print job start from the first receipt.
                 linea = 0
                 contador = 0
+                contadorPagina = 0
                 Me.Cursor = Cursors.Default
             End If
         Else
@@ -217,6 +221,7 @@ Partial Friend Class ISueldos
                 e.HasMorePages = False
                 linea = 0
                 contador = 0
+                contadorPagina = 0
                 Me.Cursor = Cursors.Default
             End If
         End If

@@ -19,11 +19,10 @@ Partial Friend Class LSueldos
                 Case "FA"
                     ' The order number is right-aligned to column 30. Concept and amount together
                     ' fill 45 characters: "Basico" (6) with "1,234.50" (8) gets 31 spaces. A
-                    ' longer concept or amount makes the Space count negative, which raises an
-                    ' error.
-                    InformacionImpresion = InformacionImpresion & Space(30 - Len(.Item("Orden").ToString)) & .Item("Orden").ToString & "   " & .Item("Tipo").ToString & "   " & .Item("Concepto").ToString & Space(45 - Len(.Item("Concepto").ToString) - Len(FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2))) & FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2) & vbCrLf & vbTab
+                    ' longer concept or amount gets no padding.
+                    InformacionImpresion = InformacionImpresion & Space(Math.Max(0, 30 - Len(.Item("Orden").ToString))) & .Item("Orden").ToString & "   " & .Item("Tipo").ToString & "   " & .Item("Concepto").ToString & Space(Math.Max(0, 45 - Len(.Item("Concepto").ToString) - Len(FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2)))) & FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2) & vbCrLf & vbTab
                 Case "FF"
-                    InformacionImpresion = InformacionImpresion & Space(30 - Len(.Item("Orden").ToString)) & .Item("Orden").ToString & "   " & .Item("Tipo").ToString & "   " & .Item("Concepto").ToString & Space(45 - Len(.Item("Concepto").ToString) - Len(FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2))) & FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2) & vbCrLf & vbTab
+                    InformacionImpresion = InformacionImpresion & Space(Math.Max(0, 30 - Len(.Item("Orden").ToString))) & .Item("Orden").ToString & "   " & .Item("Tipo").ToString & "   " & .Item("Concepto").ToString & Space(Math.Max(0, 45 - Len(.Item("Concepto").ToString) - Len(FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2)))) & FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2) & vbCrLf & vbTab
                 ' Only FM and FH rows add to the multiplier totals. The same value goes to the
                 ' employee, centre, payroll and grand totals.
                 Case "FM", "FH"
@@ -33,9 +32,9 @@ Partial Friend Class LSueldos
                     SumaTotalMultiplicador = SumaTotalMultiplicador + CDbl(.Item("Multiplicador").ToString)
                     ' Concept and multiplier fill 33 characters and the result takes 12 more. That
                     ' gives the same 45-character span as the other row types, so amounts line up.
-                    InformacionImpresion = InformacionImpresion & Space(30 - Len(.Item("Orden").ToString)) & .Item("Orden").ToString & "   " & .Item("Tipo").ToString & "   " & .Item("Concepto").ToString & Space(33 - Len(.Item("Concepto").ToString) - Len(FormatNumber(.Item("Multiplicador").ToString, 2, -2, -2, -2))) & FormatNumber(.Item("Multiplicador").ToString, 2, -2, -2, -2) & Space(12 - Len(FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2))) & FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2) & vbCrLf & vbTab
+                    InformacionImpresion = InformacionImpresion & Space(Math.Max(0, 30 - Len(.Item("Orden").ToString))) & .Item("Orden").ToString & "   " & .Item("Tipo").ToString & "   " & .Item("Concepto").ToString & Space(Math.Max(0, 33 - Len(.Item("Concepto").ToString) - Len(FormatNumber(.Item("Multiplicador").ToString, 2, -2, -2, -2)))) & FormatNumber(.Item("Multiplicador").ToString, 2, -2, -2, -2) & Space(Math.Max(0, 12 - Len(FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2)))) & FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2) & vbCrLf & vbTab
                 Case "FD"
-                    InformacionImpresion = InformacionImpresion & Space(30 - Len(.Item("Orden").ToString)) & .Item("Orden").ToString & "   " & .Item("Tipo").ToString & "   " & .Item("Concepto").ToString & Space(45 - Len(.Item("Concepto").ToString) - Len(FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2))) & FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2) & vbCrLf & vbTab
+                    InformacionImpresion = InformacionImpresion & Space(Math.Max(0, 30 - Len(.Item("Orden").ToString))) & .Item("Orden").ToString & "   " & .Item("Tipo").ToString & "   " & .Item("Concepto").ToString & Space(Math.Max(0, 45 - Len(.Item("Concepto").ToString) - Len(FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2)))) & FormatNumber(.Item("Resultado").ToString, 2, -2, -2, -2) & vbCrLf & vbTab
             End Select
         End With
 		
@@ -55,7 +54,7 @@ Partial Friend Class LSueldos
                 ' be built the same way, or every row counts as a change.
                 If EmpleadoActual <> (.Item("Legajo").ToString & "   " & .Item("Apellido").ToString) Then
                     InformacionImpresion = InformacionImpresion & "    _____________________________________________________________________________________________" & vbCrLf & vbTab
-                    InformacionImpresion = InformacionImpresion & "  Total del Empleado " & EmpleadoActual & " del sueldo " & SueldoActual & Space(38 - Len(SueldoActual) - Len(EmpleadoActual) - Len(FormatNumber(SumaEmpleadoMultiplicador, 2, -2, -2, -2))) & FormatNumber(SumaEmpleadoMultiplicador, 2, -2, -2, -2) & Space(12 - Len(FormatNumber(SumaEmpleadoResultado, -1, -2, -2, -2))) & FormatNumber(SumaEmpleadoResultado, 2, -2, -2, -2) & vbCrLf & vbTab
+                    InformacionImpresion = InformacionImpresion & "  Total del Empleado " & EmpleadoActual & " del sueldo " & SueldoActual & Space(Math.Max(0, 38 - Len(SueldoActual) - Len(EmpleadoActual) - Len(FormatNumber(SumaEmpleadoMultiplicador, 2, -2, -2, -2)))) & FormatNumber(SumaEmpleadoMultiplicador, 2, -2, -2, -2) & Space(Math.Max(0, 12 - Len(FormatNumber(SumaEmpleadoResultado, -1, -2, -2, -2)))) & FormatNumber(SumaEmpleadoResultado, 2, -2, -2, -2) & vbCrLf & vbTab
 
                     If CheckTotal.Checked Then
                         ' The legajo is taken from the text before the three-space separator: "125
@@ -85,13 +84,13 @@ Partial Friend Class LSueldos
                     ' covers only the rows since its last reset.
                     If SueldoActual = .Item("NombreSueldo").ToString Then
                         InformacionImpresion = InformacionImpresion & vbCrLf & vbTab
-                        InformacionImpresion = InformacionImpresion & "  Total General sueldo " & SueldoActual & Space(48 - Len(SueldoActual) - Len(FormatNumber(SumaSueldoMultiplicador, -1, -2, -2, -2))) & FormatNumber(SumaSueldoMultiplicador, 2, -2, -2, -2) & Space(12 - Len(FormatNumber(SumaSueldoResultado, -1, -2, -2, -2))) & FormatNumber(SumaSueldoResultado, 2, -2, -2, -2) & vbCrLf & vbTab
+                        InformacionImpresion = InformacionImpresion & "  Total General sueldo " & SueldoActual & Space(Math.Max(0, 48 - Len(SueldoActual) - Len(FormatNumber(SumaSueldoMultiplicador, -1, -2, -2, -2)))) & FormatNumber(SumaSueldoMultiplicador, 2, -2, -2, -2) & Space(Math.Max(0, 12 - Len(FormatNumber(SumaSueldoResultado, -1, -2, -2, -2)))) & FormatNumber(SumaSueldoResultado, 2, -2, -2, -2) & vbCrLf & vbTab
                         SumaSueldoMultiplicador = 0
                         SumaSueldoResultado = 0
                     End If
 					
                     InformacionImpresion = InformacionImpresion & "_________________________________________________________________________________________________" & vbCrLf & vbTab
-                    InformacionImpresion = InformacionImpresion & "Total del Empleado " & EmpleadoActual & Space(52 - Len(EmpleadoActual) - Len(FormatNumber(SumaEmpleadoMultiplicador, 2, -2, -2, -2))) & FormatNumber(SumaEmpleadoMultiplicador, 2, -2, -2, -2) & Space(12 - Len(FormatNumber(SumaEmpleadoResultado, 2, -2, -2, -2))) & FormatNumber(SumaEmpleadoResultado, 2, -2, -2, -2) & vbCrLf & vbTab
+                    InformacionImpresion = InformacionImpresion & "Total del Empleado " & EmpleadoActual & Space(Math.Max(0, 52 - Len(EmpleadoActual) - Len(FormatNumber(SumaEmpleadoMultiplicador, 2, -2, -2, -2)))) & FormatNumber(SumaEmpleadoMultiplicador, 2, -2, -2, -2) & Space(Math.Max(0, 12 - Len(FormatNumber(SumaEmpleadoResultado, 2, -2, -2, -2)))) & FormatNumber(SumaEmpleadoResultado, 2, -2, -2, -2) & vbCrLf & vbTab
 					
                     If CheckTotal.Checked Then
                         SubAbrirTablaBDSueldo3("SELECT NombreSueldo, Legajo, Nombre, Apellido, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE Legajo = " & Val(Microsoft.VisualBasic.Left(EmpleadoActual, InStr(EmpleadoActual, "   "))) & " AND NombreSueldo = '" & Replace(SueldoActual, "'", "''") & "'")
@@ -127,14 +126,14 @@ Partial Friend Class LSueldos
                     InformacionImpresion = InformacionImpresion & vbCrLf & vbTab
                     ' The payroll name and multiplier fill 50 characters after the label, then the
                     ' result is right-aligned in 12.
-                    InformacionImpresion = InformacionImpresion & "Total General sueldo " & SueldoActual & Space(50 - Len(SueldoActual) - Len(FormatNumber(SumaSueldoMultiplicador, 2, -2, -2, -2))) & FormatNumber(SumaSueldoMultiplicador, 2, -2, -2, -2) & Space(12 - Len(FormatNumber(SumaSueldoResultado, 2, -2, -2, -2))) & FormatNumber(SumaSueldoResultado, 2, -2, -2, -2) & vbCrLf & vbTab
+                    InformacionImpresion = InformacionImpresion & "Total General sueldo " & SueldoActual & Space(Math.Max(0, 50 - Len(SueldoActual) - Len(FormatNumber(SumaSueldoMultiplicador, 2, -2, -2, -2)))) & FormatNumber(SumaSueldoMultiplicador, 2, -2, -2, -2) & Space(Math.Max(0, 12 - Len(FormatNumber(SumaSueldoResultado, 2, -2, -2, -2)))) & FormatNumber(SumaSueldoResultado, 2, -2, -2, -2) & vbCrLf & vbTab
                     SumaSueldoMultiplicador = 0
                     SumaSueldoResultado = 0
                 End If
             Else
                 If SueldoActual <> .Item("NombreSueldo").ToString Then
                     InformacionImpresion = InformacionImpresion & vbCrLf & vbTab
-                    InformacionImpresion = InformacionImpresion & "  Total General sueldo " & SueldoActual & Space(48 - Len(SueldoActual) - Len(FormatNumber(SumaSueldoMultiplicador, -1, -2, -2, -2))) & FormatNumber(SumaSueldoMultiplicador, 2, -2, -2, -2) & Space(12 - Len(FormatNumber(SumaSueldoResultado, -1, -2, -2, -2))) & FormatNumber(SumaSueldoResultado, 2, -2, -2, -2) & vbCrLf & vbTab
+                    InformacionImpresion = InformacionImpresion & "  Total General sueldo " & SueldoActual & Space(Math.Max(0, 48 - Len(SueldoActual) - Len(FormatNumber(SumaSueldoMultiplicador, -1, -2, -2, -2)))) & FormatNumber(SumaSueldoMultiplicador, 2, -2, -2, -2) & Space(Math.Max(0, 12 - Len(FormatNumber(SumaSueldoResultado, -1, -2, -2, -2)))) & FormatNumber(SumaSueldoResultado, 2, -2, -2, -2) & vbCrLf & vbTab
                     SumaSueldoMultiplicador = 0
                     SumaSueldoResultado = 0
                 End If
@@ -152,7 +151,7 @@ Partial Friend Class LSueldos
             If Not Err.Number Then
                 If CentroActual <> .Item("CentroCosto").ToString Then
                     InformacionImpresion = InformacionImpresion & vbCrLf & vbTab
-                    InformacionImpresion = InformacionImpresion & "Total General Centro de costo " & CentroActual & Space(41 - Len(CentroActual) - Len(FormatNumber(SumaCentroMultiplicador, 2, -2, -2, -2))) & FormatNumber(SumaCentroMultiplicador, 2, -2, -2, -2) & Space(12 - Len(FormatNumber(SumaCentroResultado, 2, -2, -2, -2))) & FormatNumber(SumaCentroResultado, 2, -2, -2, -2) & vbCrLf & vbTab
+                    InformacionImpresion = InformacionImpresion & "Total General Centro de costo " & CentroActual & Space(Math.Max(0, 41 - Len(CentroActual) - Len(FormatNumber(SumaCentroMultiplicador, 2, -2, -2, -2)))) & FormatNumber(SumaCentroMultiplicador, 2, -2, -2, -2) & Space(Math.Max(0, 12 - Len(FormatNumber(SumaCentroResultado, 2, -2, -2, -2)))) & FormatNumber(SumaCentroResultado, 2, -2, -2, -2) & vbCrLf & vbTab
                     SumaCentroMultiplicador = 0
                     SumaCentroResultado = 0
                 End If

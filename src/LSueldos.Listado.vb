@@ -56,12 +56,11 @@ Partial Friend Class LSueldos
 					' 5 columns, two spaces follow, the surname fills 22 and Bruto fills 12, so
 					' the first amount ends at column 41. For example, where the regional format
 					' groups with commas, Bruto 1234.5 prints as "1,234.50", which is 8 characters
-					' and gets 4 leading spaces. A field wider than its column gives Space a
-					' negative count, which raises an error; under On Error Resume Next the whole
-					' row is then not appended.
-					InformacionImpresion = InformacionImpresion & Space(5 - Len(Registro.Item("Legajo").ToString)) & Registro.Item("Legajo").ToString & "  " & Registro.Item("Apellido").ToString & Space(22 - Len(Registro.Item("Apellido").ToString)) & Space(12 - Len(FormatNumber(Registro.Item("Bruto").ToString, 2))) & FormatNumber(Registro.Item("Bruto").ToString, 2) & Space(14 - Len(FormatNumber(Registro.Item("Adicional").ToString, 2))) & FormatNumber(Registro.Item("Adicional").ToString, 2) & Space(14 - Len(FormatNumber(Registro.Item("Deduccion").ToString, 2))) & FormatNumber(Registro.Item("Deduccion").ToString, 2) & Space(14 - Len(FormatNumber(Registro.Item("Neto").ToString, 2))) & FormatNumber(Registro.Item("Neto").ToString, 2) & Space(14 - Len(FormatNumber(Registro.Item("Invisible").ToString, 2))) & FormatNumber(Registro.Item("Invisible").ToString, 2) & Space(2) & Registro.Item("Historico").ToString & vbCrLf & Chr(9)
+					' and gets 4 leading spaces. A field wider than its column gets no padding and
+					' pushes the rest of the row to the right.
+					InformacionImpresion = InformacionImpresion & Space(Math.Max(0, 5 - Len(Registro.Item("Legajo").ToString))) & Registro.Item("Legajo").ToString & "  " & Registro.Item("Apellido").ToString & Space(Math.Max(0, 22 - Len(Registro.Item("Apellido").ToString))) & Space(Math.Max(0, 12 - Len(FormatNumber(Registro.Item("Bruto").ToString, 2)))) & FormatNumber(Registro.Item("Bruto").ToString, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(Registro.Item("Adicional").ToString, 2)))) & FormatNumber(Registro.Item("Adicional").ToString, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(Registro.Item("Deduccion").ToString, 2)))) & FormatNumber(Registro.Item("Deduccion").ToString, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(Registro.Item("Neto").ToString, 2)))) & FormatNumber(Registro.Item("Neto").ToString, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(Registro.Item("Invisible").ToString, 2)))) & FormatNumber(Registro.Item("Invisible").ToString, 2) & Space(2) & Registro.Item("Historico").ToString & vbCrLf & Chr(9)
 
-					' With Option Strict Off the field text is converted to Single using the
+					' With Option Strict Off the field text is converted to a number using the
 					' regional number format. A value that does not convert raises an error and,
 					' under On Error Resume Next, leaves the total unchanged.
 					SueldoEmpleadoBruto += Registro.Item("Bruto").ToString
@@ -83,7 +82,7 @@ Partial Friend Class LSueldos
 						' The 26-character label plus a 15-column amount also ends at column 41,
 						' so subtotals sit under the row amounts. The other four amounts take 14
 						' columns each, as in the rows.
-						InformacionImpresion &= "Totales del Sueldo :      " & Space(15 - Len(FormatNumber(SueldoEmpleadoBruto, 2))) & FormatNumber(SueldoEmpleadoBruto, 2) & Space(14 - Len(FormatNumber(SueldoEmpleadoAdicional, 2))) & FormatNumber(SueldoEmpleadoAdicional, 2) & Space(14 - Len(FormatNumber(SueldoEmpleadoDeduccion, 2))) & FormatNumber(SueldoEmpleadoDeduccion, 2) & Space(14 - Len(FormatNumber(SueldoEmpleadoNeto, 2))) & FormatNumber(SueldoEmpleadoNeto, 2) & Space(14 - Len(FormatNumber(SueldoEmpleadoInvisible, 2))) & FormatNumber(SueldoEmpleadoInvisible, 2) & vbCrLf & Chr(9)
+						InformacionImpresion &= "Totales del Sueldo :      " & Space(Math.Max(0, 15 - Len(FormatNumber(SueldoEmpleadoBruto, 2)))) & FormatNumber(SueldoEmpleadoBruto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(SueldoEmpleadoAdicional, 2)))) & FormatNumber(SueldoEmpleadoAdicional, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(SueldoEmpleadoDeduccion, 2)))) & FormatNumber(SueldoEmpleadoDeduccion, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(SueldoEmpleadoNeto, 2)))) & FormatNumber(SueldoEmpleadoNeto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(SueldoEmpleadoInvisible, 2)))) & FormatNumber(SueldoEmpleadoInvisible, 2) & vbCrLf & Chr(9)
 
 						SueldoEmpleadoBruto = 0
 						SueldoEmpleadoAdicional = 0
@@ -96,11 +95,11 @@ Partial Friend Class LSueldos
 				' The padding is measured on FormatNumber(..., -1), which uses the regional
 				' default number of decimals, while the value prints with 2. The columns line up
 				' only when the regional default is two decimals.
-				InformacionImpresion &= "Totales del Sueldo :      " & Space(15 - Len(FormatNumber(SueldoEmpleadoBruto, -1))) & FormatNumber(SueldoEmpleadoBruto, 2) & Space(14 - Len(FormatNumber(FormatNumber(SueldoEmpleadoAdicional, -1), -1))) & FormatNumber(SueldoEmpleadoAdicional, 2) & Space(14 - Len(FormatNumber(FormatNumber(SueldoEmpleadoDeduccion, -1), -1))) & FormatNumber(SueldoEmpleadoDeduccion, 2) & Space(14 - Len(FormatNumber(FormatNumber(SueldoEmpleadoNeto, -1), -1))) & FormatNumber(SueldoEmpleadoNeto, 2) & Space(14 - Len(FormatNumber(SueldoEmpleadoInvisible, -1))) & FormatNumber(SueldoEmpleadoInvisible, 2) & vbCrLf & Chr(9)
+				InformacionImpresion &= "Totales del Sueldo :      " & Space(Math.Max(0, 15 - Len(FormatNumber(SueldoEmpleadoBruto, -1)))) & FormatNumber(SueldoEmpleadoBruto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(FormatNumber(SueldoEmpleadoAdicional, -1), -1)))) & FormatNumber(SueldoEmpleadoAdicional, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(FormatNumber(SueldoEmpleadoDeduccion, -1), -1)))) & FormatNumber(SueldoEmpleadoDeduccion, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(FormatNumber(SueldoEmpleadoNeto, -1), -1)))) & FormatNumber(SueldoEmpleadoNeto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(SueldoEmpleadoInvisible, -1)))) & FormatNumber(SueldoEmpleadoInvisible, 2) & vbCrLf & Chr(9)
 
 				InformacionImpresion &= vbCrLf & Chr(9)
 				InformacionImpresion &= "_________________________________________________________________________________________________" & vbCrLf & Chr(9)
-				InformacionImpresion &= "Totales generales :       " & Space(15 - Len(FormatNumber(GranTotalSueldoBruto, -1))) & FormatNumber(GranTotalSueldoBruto, 2) & Space(14 - Len(FormatNumber(GranTotalSueldoAdicional, -1))) & FormatNumber(GranTotalSueldoAdicional, 2) & Space(14 - Len(FormatNumber(GranTotalSueldoDeduccion, -1))) & FormatNumber(GranTotalSueldoDeduccion, 2) & Space(14 - Len(FormatNumber(GranTotalSueldoNeto, -1))) & FormatNumber(GranTotalSueldoNeto, 2) & Space(14 - Len(FormatNumber(GranTotalSueldoInvisible, -1))) & FormatNumber(GranTotalSueldoInvisible, 2) & vbCrLf & Chr(9)
+				InformacionImpresion &= "Totales generales :       " & Space(Math.Max(0, 15 - Len(FormatNumber(GranTotalSueldoBruto, -1)))) & FormatNumber(GranTotalSueldoBruto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(GranTotalSueldoAdicional, -1)))) & FormatNumber(GranTotalSueldoAdicional, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(GranTotalSueldoDeduccion, -1)))) & FormatNumber(GranTotalSueldoDeduccion, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(GranTotalSueldoNeto, -1)))) & FormatNumber(GranTotalSueldoNeto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(GranTotalSueldoInvisible, -1)))) & FormatNumber(GranTotalSueldoInvisible, 2) & vbCrLf & Chr(9)
 			Else
 				' Nothing is previewed or printed when the query reported an error.
 				Bandera = False
@@ -154,7 +153,7 @@ Partial Friend Class LSueldos
 					' and the padding takes 38 minus the legajo, run name and amount. The same sum
 					' holds for "Total General sueldo " (21 + 50) and "Gran Total General " (19 +
 					' 52).
-					InformacionImpresion &= "  Total del Empleado " & LegajoEmpleadoCopia & " del sueldo " & SueldoEmpleadoCopia & Space(38 - Len(SueldoEmpleadoCopia) - Len(LegajoEmpleadoCopia) - Len(FormatNumber(SueldoEmpleadoTotalParcial, -1))) & FormatNumber(SueldoEmpleadoTotalParcial, 2) & Space(12 - Len(FormatNumber(TotalSueldoEmpleado, -1))) & FormatNumber(TotalSueldoEmpleado, 2) & vbCrLf & Chr(9)
+					InformacionImpresion &= "  Total del Empleado " & LegajoEmpleadoCopia & " del sueldo " & SueldoEmpleadoCopia & Space(Math.Max(0, 38 - Len(SueldoEmpleadoCopia) - Len(LegajoEmpleadoCopia) - Len(FormatNumber(SueldoEmpleadoTotalParcial, -1)))) & FormatNumber(SueldoEmpleadoTotalParcial, 2) & Space(Math.Max(0, 12 - Len(FormatNumber(TotalSueldoEmpleado, -1)))) & FormatNumber(TotalSueldoEmpleado, 2) & vbCrLf & Chr(9)
 					If CheckTotal.Checked = True Then
 						' The legajo is the text before the first triple space, plus one trailing
 						' space: "42   ABCDE" gives InStr 3 and "42 ". Without a triple space
@@ -171,11 +170,11 @@ Partial Friend Class LSueldos
 					End If
 
 					InformacionImpresion &= vbCrLf & Chr(9)
-					InformacionImpresion &= "Total General sueldo " & SueldoEmpleadoCopia & Space(50 - Len(SueldoEmpleadoCopia) - Len(FormatNumber(GranTotalSueldo, 2))) & FormatNumber(GranTotalSueldo, 2) & Space(12 - Len(FormatNumber(GranTotalSueldoCopia, 2))) & FormatNumber(GranTotalSueldoCopia, 2) & vbCrLf & Chr(9)
+					InformacionImpresion &= "Total General sueldo " & SueldoEmpleadoCopia & Space(Math.Max(0, 50 - Len(SueldoEmpleadoCopia) - Len(FormatNumber(GranTotalSueldo, 2)))) & FormatNumber(GranTotalSueldo, 2) & Space(Math.Max(0, 12 - Len(FormatNumber(GranTotalSueldoCopia, 2)))) & FormatNumber(GranTotalSueldoCopia, 2) & vbCrLf & Chr(9)
 
 					InformacionImpresion &= vbCrLf & Chr(9)
 					InformacionImpresion &= "_________________________________________________________________________________________________" & vbCrLf & Chr(9)
-					InformacionImpresion &= "Gran Total General " & Space(52 - Len(FormatNumber(GranTotalSueldoEmpleado, -1))) & FormatNumber(GranTotalSueldoEmpleado, 2) & Space(12 - Len(FormatNumber(GranTotalSueldoEmpleado2, -1))) & FormatNumber(GranTotalSueldoEmpleado2, 2) & vbCrLf & Chr(9)
+					InformacionImpresion &= "Gran Total General " & Space(Math.Max(0, 52 - Len(FormatNumber(GranTotalSueldoEmpleado, -1)))) & FormatNumber(GranTotalSueldoEmpleado, 2) & Space(Math.Max(0, 12 - Len(FormatNumber(GranTotalSueldoEmpleado2, -1)))) & FormatNumber(GranTotalSueldoEmpleado2, 2) & vbCrLf & Chr(9)
 				ElseIf OpcionCentro.Checked = True Then
 					If CheckTotal.Checked = True Then
 						Dim CantidadSueldo As Integer = TTablaSueldo.Rows.Count - 1
@@ -196,7 +195,7 @@ Partial Friend Class LSueldos
 								InformacionImpresion &= "Liquidación de sueldo : " & Registro.Item("NombreSueldo").ToString & vbCrLf & Chr(9)
 								InformacionImpresion &= vbCrLf & Chr(9)
 							End If
-							InformacionImpresion = InformacionImpresion & Space(5 - Len(Registro.Item("Legajo").ToString)) & Registro.Item("Legajo").ToString & "  " & Registro.Item("Apellido").ToString & Space(22 - Len(Registro.Item("Apellido").ToString)) & Space(12 - Len(FormatNumber(Registro.Item("Bruto").ToString, 2))) & FormatNumber(Registro.Item("Bruto").ToString, 2) & Space(14 - Len(FormatNumber(Registro.Item("Adicional").ToString, 2))) & FormatNumber(Registro.Item("Adicional").ToString, 2) & Space(14 - Len(FormatNumber(Registro.Item("Deduccion").ToString, 2))) & FormatNumber(Registro.Item("Deduccion").ToString, 2) & Space(14 - Len(FormatNumber(Registro.Item("Neto").ToString, 2))) & FormatNumber(Registro.Item("Neto").ToString, 2) & Space(14 - Len(FormatNumber(Registro.Item("Invisible").ToString, 2))) & FormatNumber(Registro.Item("Invisible").ToString, 2) & Space(2) & Registro.Item("Historico").ToString & vbCrLf & Chr(9)
+							InformacionImpresion = InformacionImpresion & Space(Math.Max(0, 5 - Len(Registro.Item("Legajo").ToString))) & Registro.Item("Legajo").ToString & "  " & Registro.Item("Apellido").ToString & Space(Math.Max(0, 22 - Len(Registro.Item("Apellido").ToString))) & Space(Math.Max(0, 12 - Len(FormatNumber(Registro.Item("Bruto").ToString, 2)))) & FormatNumber(Registro.Item("Bruto").ToString, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(Registro.Item("Adicional").ToString, 2)))) & FormatNumber(Registro.Item("Adicional").ToString, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(Registro.Item("Deduccion").ToString, 2)))) & FormatNumber(Registro.Item("Deduccion").ToString, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(Registro.Item("Neto").ToString, 2)))) & FormatNumber(Registro.Item("Neto").ToString, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(Registro.Item("Invisible").ToString, 2)))) & FormatNumber(Registro.Item("Invisible").ToString, 2) & Space(2) & Registro.Item("Historico").ToString & vbCrLf & Chr(9)
 							SueldoEmpleadoBruto += Registro.Item("Bruto").ToString
 							SueldoEmpleadoAdicional += Registro.Item("Adicional").ToString
 							SueldoEmpleadoDeduccion += Registro.Item("Deduccion").ToString
@@ -225,7 +224,7 @@ Partial Friend Class LSueldos
 							' same run name.
 							If Not SueldoEmpleadoCopia = Registro2.Item("NombreSueldo").ToString Or Not CentroCostoCopia = Registro2.Item("CentroCosto").ToString Then
 								InformacionImpresion &= vbCrLf & Chr(9)
-								InformacionImpresion &= "Totales del Sueldo :      " & Space(15 - Len(FormatNumber(SueldoEmpleadoBruto, 2))) & FormatNumber(SueldoEmpleadoBruto, 2) & Space(14 - Len(FormatNumber(SueldoEmpleadoAdicional, 2))) & FormatNumber(SueldoEmpleadoAdicional, 2) & Space(14 - Len(FormatNumber(SueldoEmpleadoDeduccion, 2))) & FormatNumber(SueldoEmpleadoDeduccion, 2) & Space(14 - Len(FormatNumber(SueldoEmpleadoNeto, 2))) & FormatNumber(SueldoEmpleadoNeto, 2) & Space(14 - Len(FormatNumber(SueldoEmpleadoInvisible, 2))) & FormatNumber(SueldoEmpleadoInvisible, 2) & vbCrLf & Chr(9)
+								InformacionImpresion &= "Totales del Sueldo :      " & Space(Math.Max(0, 15 - Len(FormatNumber(SueldoEmpleadoBruto, 2)))) & FormatNumber(SueldoEmpleadoBruto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(SueldoEmpleadoAdicional, 2)))) & FormatNumber(SueldoEmpleadoAdicional, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(SueldoEmpleadoDeduccion, 2)))) & FormatNumber(SueldoEmpleadoDeduccion, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(SueldoEmpleadoNeto, 2)))) & FormatNumber(SueldoEmpleadoNeto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(SueldoEmpleadoInvisible, 2)))) & FormatNumber(SueldoEmpleadoInvisible, 2) & vbCrLf & Chr(9)
 								SueldoEmpleadoBruto = 0
 								SueldoEmpleadoAdicional = 0
 								SueldoEmpleadoDeduccion = 0
@@ -237,7 +236,7 @@ Partial Friend Class LSueldos
 								' This label is 32 characters, six more than "Totales del Sueldo :
 								' ". The first width drops from 15 to 9 so the amount still ends
 								' at column 41.
-								InformacionImpresion &= "Totales del C. de costos :      " & Space(9 - Len(FormatNumber(TotalCentroBruto, 2))) & FormatNumber(TotalCentroBruto, 2) & Space(14 - Len(FormatNumber(TotalCentroAdicional, 2))) & FormatNumber(TotalCentroAdicional, 2) & Space(14 - Len(FormatNumber(TotalCentroDeduccion, 2))) & FormatNumber(TotalCentroDeduccion, 2) & Space(14 - Len(FormatNumber(TotalCentroNeto, 2))) & FormatNumber(TotalCentroNeto, 2) & Space(14 - Len(FormatNumber(TotalCentroInvisible, 2))) & FormatNumber(TotalCentroInvisible, 2) & vbCrLf & Chr(9)
+								InformacionImpresion &= "Totales del C. de costos :      " & Space(Math.Max(0, 9 - Len(FormatNumber(TotalCentroBruto, 2)))) & FormatNumber(TotalCentroBruto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(TotalCentroAdicional, 2)))) & FormatNumber(TotalCentroAdicional, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(TotalCentroDeduccion, 2)))) & FormatNumber(TotalCentroDeduccion, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(TotalCentroNeto, 2)))) & FormatNumber(TotalCentroNeto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(TotalCentroInvisible, 2)))) & FormatNumber(TotalCentroInvisible, 2) & vbCrLf & Chr(9)
 
 								TotalCentroBruto = 0
 								TotalCentroAdicional = 0
@@ -247,14 +246,14 @@ Partial Friend Class LSueldos
 							End If
 						Next
 						InformacionImpresion &= vbCrLf & Chr(9)
-						InformacionImpresion &= "Totales del Sueldo :      " & Space(15 - Len(FormatNumber(SueldoEmpleadoBruto, -1))) & FormatNumber(SueldoEmpleadoBruto, 2) & Space(14 - Len(FormatNumber(FormatNumber(SueldoEmpleadoAdicional, -1), -1))) & FormatNumber(SueldoEmpleadoAdicional, 2) & Space(14 - Len(FormatNumber(FormatNumber(SueldoEmpleadoDeduccion, -1), -1))) & FormatNumber(SueldoEmpleadoDeduccion, 2) & Space(14 - Len(FormatNumber(FormatNumber(SueldoEmpleadoNeto, -1), -1))) & FormatNumber(SueldoEmpleadoNeto, 2) & Space(14 - Len(FormatNumber(SueldoEmpleadoInvisible, -1))) & FormatNumber(SueldoEmpleadoInvisible, 2) & vbCrLf & Chr(9)
+						InformacionImpresion &= "Totales del Sueldo :      " & Space(Math.Max(0, 15 - Len(FormatNumber(SueldoEmpleadoBruto, -1)))) & FormatNumber(SueldoEmpleadoBruto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(FormatNumber(SueldoEmpleadoAdicional, -1), -1)))) & FormatNumber(SueldoEmpleadoAdicional, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(FormatNumber(SueldoEmpleadoDeduccion, -1), -1)))) & FormatNumber(SueldoEmpleadoDeduccion, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(FormatNumber(SueldoEmpleadoNeto, -1), -1)))) & FormatNumber(SueldoEmpleadoNeto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(SueldoEmpleadoInvisible, -1)))) & FormatNumber(SueldoEmpleadoInvisible, 2) & vbCrLf & Chr(9)
 
 						InformacionImpresion &= vbCrLf & Chr(9)
-						InformacionImpresion &= "Totales del C. de costos :      " & Space(9 - Len(FormatNumber(TotalCentroBruto, 2))) & FormatNumber(TotalCentroBruto, 2) & Space(14 - Len(FormatNumber(TotalCentroAdicional, 2))) & FormatNumber(TotalCentroAdicional, 2) & Space(14 - Len(FormatNumber(TotalCentroDeduccion, 2))) & FormatNumber(TotalCentroDeduccion, 2) & Space(14 - Len(FormatNumber(TotalCentroNeto, 2))) & FormatNumber(TotalCentroNeto, 2) & Space(14 - Len(FormatNumber(TotalCentroInvisible, 2))) & FormatNumber(TotalCentroInvisible, 2) & vbCrLf & Chr(9)
+						InformacionImpresion &= "Totales del C. de costos :      " & Space(Math.Max(0, 9 - Len(FormatNumber(TotalCentroBruto, 2)))) & FormatNumber(TotalCentroBruto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(TotalCentroAdicional, 2)))) & FormatNumber(TotalCentroAdicional, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(TotalCentroDeduccion, 2)))) & FormatNumber(TotalCentroDeduccion, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(TotalCentroNeto, 2)))) & FormatNumber(TotalCentroNeto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(TotalCentroInvisible, 2)))) & FormatNumber(TotalCentroInvisible, 2) & vbCrLf & Chr(9)
 
 						InformacionImpresion &= vbCrLf & Chr(9)
 						InformacionImpresion &= "_______________________________________________________________________________________________________________" & vbCrLf & Chr(9)
-						InformacionImpresion &= "Totales generales :       " & Space(15 - Len(FormatNumber(GranTotalSueldoBruto, -1))) & FormatNumber(GranTotalSueldoBruto, 2) & Space(14 - Len(FormatNumber(GranTotalSueldoAdicional, -1))) & FormatNumber(GranTotalSueldoAdicional, 2) & Space(14 - Len(FormatNumber(GranTotalSueldoDeduccion, -1))) & FormatNumber(GranTotalSueldoDeduccion, 2) & Space(14 - Len(FormatNumber(GranTotalSueldoNeto, -1))) & FormatNumber(GranTotalSueldoNeto, 2) & Space(14 - Len(FormatNumber(GranTotalSueldoInvisible, -1))) & FormatNumber(GranTotalSueldoInvisible, 2) & vbCrLf & Chr(9)
+						InformacionImpresion &= "Totales generales :       " & Space(Math.Max(0, 15 - Len(FormatNumber(GranTotalSueldoBruto, -1)))) & FormatNumber(GranTotalSueldoBruto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(GranTotalSueldoAdicional, -1)))) & FormatNumber(GranTotalSueldoAdicional, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(GranTotalSueldoDeduccion, -1)))) & FormatNumber(GranTotalSueldoDeduccion, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(GranTotalSueldoNeto, -1)))) & FormatNumber(GranTotalSueldoNeto, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(GranTotalSueldoInvisible, -1)))) & FormatNumber(GranTotalSueldoInvisible, 2) & vbCrLf & Chr(9)
 					Else
 						Dim CantidadSueldo As Integer = TTablaSueldo.Rows.Count - 1
 						For Ciclo = 0 To CantidadSueldo
@@ -272,16 +271,16 @@ Partial Friend Class LSueldos
 							SubUltimaLineaCentro(SueldoEmpleadoCentroTotal, TotalCentroResultado, CentroCostoCopia)
 						Next
 						InformacionImpresion &= vbCrLf & Chr(9)
-						InformacionImpresion &= "  Total General sueldo " & SueldoEmpleadoCopia & Space(48 - Len(SueldoEmpleadoCopia) - Len(FormatNumber(GranTotalSueldo, 2))) & FormatNumber(GranTotalSueldo, 2) & Space(12 - Len(FormatNumber(GranTotalSueldoCopia, 2))) & FormatNumber(GranTotalSueldoCopia, 2) & vbCrLf & Chr(9)
+						InformacionImpresion &= "  Total General sueldo " & SueldoEmpleadoCopia & Space(Math.Max(0, 48 - Len(SueldoEmpleadoCopia) - Len(FormatNumber(GranTotalSueldo, 2)))) & FormatNumber(GranTotalSueldo, 2) & Space(Math.Max(0, 12 - Len(FormatNumber(GranTotalSueldoCopia, 2)))) & FormatNumber(GranTotalSueldoCopia, 2) & vbCrLf & Chr(9)
 						InformacionImpresion &= "_________________________________________________________________________________________________" & vbCrLf & Chr(9)
-						InformacionImpresion &= "Total del Empleado " & LegajoEmpleadoCopia & Space(52 - Len(LegajoEmpleadoCopia) - Len(FormatNumber(SueldoEmpleadoTotalParcial, 2))) & FormatNumber(SueldoEmpleadoTotalParcial, 2) & Space(12 - Len(FormatNumber(TotalSueldoEmpleado, 2))) & FormatNumber(TotalSueldoEmpleado, 2) & vbCrLf & Chr(9)
+						InformacionImpresion &= "Total del Empleado " & LegajoEmpleadoCopia & Space(Math.Max(0, 52 - Len(LegajoEmpleadoCopia) - Len(FormatNumber(SueldoEmpleadoTotalParcial, 2)))) & FormatNumber(SueldoEmpleadoTotalParcial, 2) & Space(Math.Max(0, 12 - Len(FormatNumber(TotalSueldoEmpleado, 2)))) & FormatNumber(TotalSueldoEmpleado, 2) & vbCrLf & Chr(9)
 						InformacionImpresion &= vbCrLf & Chr(9)
 						' A 30-character label plus 41 columns ends the center total at column 71,
 						' like the employee and run lines.
-						InformacionImpresion &= "Total General Centro de costo " & CentroCostoCopia & Space(41 - Len(CentroCostoCopia) - Len(FormatNumber(SueldoEmpleadoCentroTotal, 2))) & FormatNumber(SueldoEmpleadoCentroTotal, 2) & Space(12 - Len(FormatNumber(TotalCentroResultado, 2))) & FormatNumber(TotalCentroResultado, 2) & vbCrLf & Chr(9)
+						InformacionImpresion &= "Total General Centro de costo " & CentroCostoCopia & Space(Math.Max(0, 41 - Len(CentroCostoCopia) - Len(FormatNumber(SueldoEmpleadoCentroTotal, 2)))) & FormatNumber(SueldoEmpleadoCentroTotal, 2) & Space(Math.Max(0, 12 - Len(FormatNumber(TotalCentroResultado, 2)))) & FormatNumber(TotalCentroResultado, 2) & vbCrLf & Chr(9)
 						InformacionImpresion &= vbCrLf & Chr(9)
 						InformacionImpresion &= "_______________________________________________________________________________________________________________" & vbCrLf & Chr(9)
-						InformacionImpresion &= "Gran Total General " & Space(52 - Len(FormatNumber(GranTotalSueldoEmpleado, -1))) & FormatNumber(GranTotalSueldoEmpleado, 2) & Space(12 - Len(FormatNumber(GranTotalSueldoEmpleado2, 2))) & FormatNumber(GranTotalSueldoEmpleado2, 2) & vbCrLf & Chr(9)
+						InformacionImpresion &= "Gran Total General " & Space(Math.Max(0, 52 - Len(FormatNumber(GranTotalSueldoEmpleado, -1)))) & FormatNumber(GranTotalSueldoEmpleado, 2) & Space(Math.Max(0, 12 - Len(FormatNumber(GranTotalSueldoEmpleado2, 2)))) & FormatNumber(GranTotalSueldoEmpleado2, 2) & vbCrLf & Chr(9)
 					End If
 				Else
 					Dim CantidadSueldo As Integer = TTablaSueldo.Rows.Count - 1
@@ -297,9 +296,9 @@ Partial Friend Class LSueldos
 						SubUltimaLineaEmpleado(SueldoEmpleadoTotalParcial, TotalSueldoEmpleado, SueldoEmpleadoCopia, LegajoEmpleadoCopia, GranTotalSueldo, GranTotalSueldoCopia)
 					Next
 					InformacionImpresion &= vbCrLf & Chr(9)
-					InformacionImpresion &= "  Total General sueldo " & SueldoEmpleadoCopia & Space(48 - Len(SueldoEmpleadoCopia) - Len(FormatNumber(GranTotalSueldo, 2))) & FormatNumber(GranTotalSueldo, 2) & Space(12 - Len(FormatNumber(GranTotalSueldoCopia, 2))) & FormatNumber(GranTotalSueldoCopia, 2) & vbCrLf & Chr(9)
+					InformacionImpresion &= "  Total General sueldo " & SueldoEmpleadoCopia & Space(Math.Max(0, 48 - Len(SueldoEmpleadoCopia) - Len(FormatNumber(GranTotalSueldo, 2)))) & FormatNumber(GranTotalSueldo, 2) & Space(Math.Max(0, 12 - Len(FormatNumber(GranTotalSueldoCopia, 2)))) & FormatNumber(GranTotalSueldoCopia, 2) & vbCrLf & Chr(9)
 					InformacionImpresion &= "_________________________________________________________________________________________________" & vbCrLf & Chr(9)
-					InformacionImpresion &= "Total del Empleado " & LegajoEmpleadoCopia & Space(52 - Len(LegajoEmpleadoCopia) - Len(FormatNumber(SueldoEmpleadoTotalParcial, 2))) & FormatNumber(SueldoEmpleadoTotalParcial, 2) & Space(12 - Len(FormatNumber(TotalSueldoEmpleado, 2))) & FormatNumber(TotalSueldoEmpleado, 2) & vbCrLf & Chr(9)
+					InformacionImpresion &= "Total del Empleado " & LegajoEmpleadoCopia & Space(Math.Max(0, 52 - Len(LegajoEmpleadoCopia) - Len(FormatNumber(SueldoEmpleadoTotalParcial, 2)))) & FormatNumber(SueldoEmpleadoTotalParcial, 2) & Space(Math.Max(0, 12 - Len(FormatNumber(TotalSueldoEmpleado, 2)))) & FormatNumber(TotalSueldoEmpleado, 2) & vbCrLf & Chr(9)
 					If CheckTotal.Checked = True Then
 						SubAbrirTablaBDSueldo2("SELECT NombreSueldo, Legajo, Nombre, Apellido, Bruto, Adicional, Deduccion, Neto, Invisible, Historico FROM Resultado WHERE Legajo = " & Strings.Left(LegajoEmpleadoCopia, InStr(LegajoEmpleadoCopia, "   ")) & " AND NombreSueldo = '" & Replace(SueldoEmpleadoCopia, "'", "''") & "'")
 						Dim Registro2 As DataRow = TTablaSueldo2.Rows(0)
@@ -310,7 +309,7 @@ Partial Friend Class LSueldos
 					End If
 					InformacionImpresion &= vbCrLf & Chr(9)
 					InformacionImpresion &= "_________________________________________________________________________________________________" & vbCrLf & Chr(9)
-					InformacionImpresion &= "Gran Total General " & Space(52 - Len(FormatNumber(GranTotalSueldoEmpleado, -1))) & FormatNumber(GranTotalSueldoEmpleado, 2) & Space(12 - Len(FormatNumber(GranTotalSueldoEmpleado2, 2))) & FormatNumber(GranTotalSueldoEmpleado2, 2) & vbCrLf & Chr(9)
+					InformacionImpresion &= "Gran Total General " & Space(Math.Max(0, 52 - Len(FormatNumber(GranTotalSueldoEmpleado, -1)))) & FormatNumber(GranTotalSueldoEmpleado, 2) & Space(Math.Max(0, 12 - Len(FormatNumber(GranTotalSueldoEmpleado2, 2)))) & FormatNumber(GranTotalSueldoEmpleado2, 2) & vbCrLf & Chr(9)
 				End If
 			Else
 				Bandera = False
@@ -468,12 +467,12 @@ Siguiente6:
 					' first amount fill 32 columns, matching the 20-character "Total de conceptos
 					' :" label plus 12. MarcarLista is a Byte (0 to 255) and is the shared index
 					' into every column list.
-					InformacionImpresion = InformacionImpresion & Strings.Left(CType(ListaEmpleadoCopia(MarcarLista), String), InStr(InStr(CType(ListaEmpleadoCopia(MarcarLista), String), "   ") + 2, CType(ListaEmpleadoCopia(MarcarLista), String), "  ")) & Space(32 - Len(Strings.Left(CType(ListaEmpleadoCopia(MarcarLista), String), InStr(InStr(CType(ListaEmpleadoCopia(MarcarLista), String), "   ") + 2, CType(ListaEmpleadoCopia(MarcarLista), String), "  "))) - Len(FormatNumber(ListaSueldo1(MarcarLista), 2))) & FormatNumber(ListaSueldo1(MarcarLista), 2) & Space(14 - Len(FormatNumber(ListaSueldo2(MarcarLista), -1))) & FormatNumber(ListaSueldo2(MarcarLista), 2) & Space(14 - Len(FormatNumber(ListaSueldo3(MarcarLista), -1))) & FormatNumber(ListaSueldo3(MarcarLista), 2) & Space(14 - Len(FormatNumber(ListaSueldo4(MarcarLista), -1))) & FormatNumber(ListaSueldo4(MarcarLista), 2) & Space(14 - Len(FormatNumber(ListaSueldo5(MarcarLista), -1))) & FormatNumber(ListaSueldo5(MarcarLista), 2) & Space(14 - Len(FormatNumber(ListaSueldo6(MarcarLista), -1))) & FormatNumber(ListaSueldo6(MarcarLista), 2) & vbCrLf & Chr(9)
+					InformacionImpresion = InformacionImpresion & Strings.Left(CType(ListaEmpleadoCopia(MarcarLista), String), InStr(InStr(CType(ListaEmpleadoCopia(MarcarLista), String), "   ") + 2, CType(ListaEmpleadoCopia(MarcarLista), String), "  ")) & Space(Math.Max(0, 32 - Len(Strings.Left(CType(ListaEmpleadoCopia(MarcarLista), String), InStr(InStr(CType(ListaEmpleadoCopia(MarcarLista), String), "   ") + 2, CType(ListaEmpleadoCopia(MarcarLista), String), "  "))) - Len(FormatNumber(ListaSueldo1(MarcarLista), 2)))) & FormatNumber(ListaSueldo1(MarcarLista), 2) & Space(Math.Max(0, 14 - Len(FormatNumber(ListaSueldo2(MarcarLista), -1)))) & FormatNumber(ListaSueldo2(MarcarLista), 2) & Space(Math.Max(0, 14 - Len(FormatNumber(ListaSueldo3(MarcarLista), -1)))) & FormatNumber(ListaSueldo3(MarcarLista), 2) & Space(Math.Max(0, 14 - Len(FormatNumber(ListaSueldo4(MarcarLista), -1)))) & FormatNumber(ListaSueldo4(MarcarLista), 2) & Space(Math.Max(0, 14 - Len(FormatNumber(ListaSueldo5(MarcarLista), -1)))) & FormatNumber(ListaSueldo5(MarcarLista), 2) & Space(Math.Max(0, 14 - Len(FormatNumber(ListaSueldo6(MarcarLista), -1)))) & FormatNumber(ListaSueldo6(MarcarLista), 2) & vbCrLf & Chr(9)
 					MarcarLista += 1
 				End If
 			Next
 			InformacionImpresion &= "_______________________________________________________________________________________________________________" & vbCrLf & Chr(9)
-			InformacionImpresion &= "Total de conceptos :" & Space(12 - Len(FormatNumber(TotalConceptoLista1, -1))) & FormatNumber(TotalConceptoLista1, 2) & Space(14 - Len(FormatNumber(TotalConceptoLista2, -1))) & FormatNumber(TotalConceptoLista2, 2) & Space(14 - Len(FormatNumber(TotalConceptoLista3, -1))) & FormatNumber(TotalConceptoLista3, 2) & Space(14 - Len(FormatNumber(TotalConceptoLista4, -1))) & FormatNumber(TotalConceptoLista4, 2) & Space(14 - Len(FormatNumber(TotalConceptoLista5, -1))) & FormatNumber(TotalConceptoLista5, 2) & Space(14 - Len(FormatNumber(TotalConceptoLista6, -1))) & FormatNumber(TotalConceptoLista6, 2) & vbCrLf & Chr(9)
+			InformacionImpresion &= "Total de conceptos :" & Space(Math.Max(0, 12 - Len(FormatNumber(TotalConceptoLista1, -1)))) & FormatNumber(TotalConceptoLista1, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(TotalConceptoLista2, -1)))) & FormatNumber(TotalConceptoLista2, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(TotalConceptoLista3, -1)))) & FormatNumber(TotalConceptoLista3, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(TotalConceptoLista4, -1)))) & FormatNumber(TotalConceptoLista4, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(TotalConceptoLista5, -1)))) & FormatNumber(TotalConceptoLista5, 2) & Space(Math.Max(0, 14 - Len(FormatNumber(TotalConceptoLista6, -1)))) & FormatNumber(TotalConceptoLista6, 2) & vbCrLf & Chr(9)
 		End If
 
 		If Bandera = True Then

@@ -252,6 +252,7 @@ Friend Class MACampoSIJP
         TextoNombreCampo.Text = CombinadaCampo.Text
 
         With TablaCampo
+            .ListViewItemSorter = Nothing
             For Ciclo = 0 To (TTabla.Rows.Count - 1)
                 Dim rowBDTabla2 As DataRow
                 rowBDTabla2 = TTabla.Rows(Ciclo)
@@ -263,6 +264,7 @@ Friend Class MACampoSIJP
                 .Items(X + 1).SubItems.Add(rowBDTabla2.Item("Valor").ToString())
 
             Next
+            .ListViewItemSorter = lvwColumnSorter
         End With
         ' The list was just cleared, so nothing is selected and this only empties the value boxes.
         ' Emptying TextoValorNumerico fires TextChanged, which marks data as unsaved, so the flag

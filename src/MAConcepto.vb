@@ -587,6 +587,7 @@ Friend Class MAConcepto
             Dim OtraTabla As System.Data.DataRow
             Dim Tabla3 As System.Data.DataRow
             With TablaConcepto
+                .ListViewItemSorter = Nothing
                 For Ciclo = 0 To TTabla.Rows.Count - 1
                     UnaTabla = TTabla.Rows(Ciclo) 'compara la tala Empleados con la Concepto
                     If Err.Number Then
@@ -656,6 +657,7 @@ Friend Class MAConcepto
                         End If
                     End If
                 Next
+                .ListViewItemSorter = lvwColumnSorter
                 ' The list was just cleared, so no row is selected. This call only disables the
                 ' multiplier controls.
                 TablaConcepto_SelectedIndexChanged(TablaConcepto, New System.EventArgs())

@@ -121,6 +121,8 @@ Public Class MCentroCosto
                     DatosNoGuardados = False
 
                 End If
+            Else
+                MsgBox("Los datos no pueden ser registrados." & "   Error : " & Err.Description, MsgBoxStyle.Critical)
             End If
         End If
 

@@ -394,6 +394,8 @@ Partial Friend Class MEmpleado
                         End If
                     Next Numero
                 End If
+                ' A type that no option names any more is shown as stored, so the columns stay in place.
+                If .Items.Item(Var + 1).SubItems.Count = 1 Then .Items.Item(Var + 1).SubItems.Add("" & FilaHijo.Item("DocumentoHijo").ToString)
                 .Items.Item(Var + 1).SubItems.Add("" & FilaHijo.Item("NumeroHijo").ToString)
                 .Items.Item(Var + 1).SubItems.Add("" & If(IsDBNull(FilaHijo.Item("NacimientoHijo")), "", FormatDateTime(CDate(FilaHijo.Item("NacimientoHijo").ToString), DateFormat.ShortDate)))
                 .Items.Item(Var + 1).SubItems.Add("" & FilaHijo.Item("ObservacionHijo").ToString)
@@ -403,6 +405,7 @@ Partial Friend Class MEmpleado
         End With
         TablaCampo.Items.Clear()
         With TablaCampo
+            .ListViewItemSorter = Nothing
             For Ciclo = 0 To TTabla3.Rows.Count - 1
                 FilaCampo = TTabla3.Rows(Ciclo)
                 Var = .Items.Count - 1
@@ -416,6 +419,7 @@ Partial Friend Class MEmpleado
                 End If
                 .Items.Item(Var + 1).SubItems.Add(FilaCampo.Item("Valor").ToString)
             Next Ciclo
+            .ListViewItemSorter = lvwColumnSorter
         End With
         ' This refreshes the detail boxes for whatever is now selected in the field list.
         TablaCampo_SelectedIndexChanged(TablaCampo, New System.EventArgs())

@@ -12,6 +12,7 @@ Partial Friend Class MEmpleado
         Dim X As String
         With TablaConceptoActual
             .Items.Clear()
+            .ListViewItemSorter = Nothing
             ' After the loop this holds the number of rows plus one.
             GrillaConceptoActualFila = 1
             Fila1 = TTabla.Rows.Item(0)
@@ -59,6 +60,7 @@ Partial Friend Class MEmpleado
                 End If
                 GrillaConceptoActualFila = GrillaConceptoActualFila + 1
             Next Ciclo
+            .ListViewItemSorter = lvwColumnSorter
             ' Items were just cleared, so nothing is selected and this only empties and disables
             ' the edit boxes. Their TextChanged events set the flag that the next line resets.
             TablaConceptoActual_SelectedIndexChanged(TablaConceptoActual, New System.EventArgs())

@@ -230,6 +230,7 @@ Partial Friend Class MEmpleado
 		Next 
 		
 		TablaConceptoDisponible.Items.Clear()
+		TablaConceptoDisponible.ListViewItemSorter = Nothing
 		ListaConcepto = TablaConceptoDisponible
 		
 		For Ciclo = 0 To TTabla2.Rows.Count - 1
@@ -267,6 +268,7 @@ Partial Friend Class MEmpleado
 				Primero = Primero + 1
 			End With 
 		Next 
+		TablaConceptoDisponible.ListViewItemSorter = lvwColumnSorter
 		
 		TextoMulti.Text = ""
 		

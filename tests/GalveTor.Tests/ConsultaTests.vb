@@ -234,6 +234,12 @@ Public Class ConsultaTests
         Assert.False(CBool(Fila("SELECT Historico FROM Resultado WHERE Legajo = 1")(0)))
         Ejecutar(Sub() Elevar(F.TextoHistorico, "DoubleClick", EventArgs.Empty))
         Assert.True(CBool(Fila("SELECT Historico FROM Resultado WHERE Legajo = 1")(0)))
+        ' Sin la fila (borrada desde otra ventana) avisa, y sigue mostrando lo que mostraba.
+        Cambiar("sueldos.mdb", "SELECT * FROM Resultado WHERE Legajo = 1", Sub(t) t.Rows(0).Delete())
+        Mensajes.Clear()
+        Ejecutar(Sub() Elevar(F.TextoHistorico, "DoubleClick", EventArgs.Empty))
+        Assert.Equal("Sí", F.TextoHistorico.Text)
+        Assert.StartsWith(LeyendaNoBaseDatos, Mensajes.Single())
     End Sub
     ' Hijos sueldo: MHijoS lista, modifica y elimina los hijos del empleado en la liquidación, y NHijoS
     ' agrega uno; la fecha de nacimiento agrega sus barras al teclear y rechaza letras.
@@ -314,6 +320,37 @@ Public Class ConsultaTests
         Assert.Equal(6, Paginas)
         Assert.Equal("Page Setup", Mensajes.Last())
     End Sub
+    ' Con más de diez conceptos, el recibo doble de ese empleado ocupa dos hojas. Cada vista previa
+    ' empieza por el primer recibo y su copia del empleado, y el rango de páginas elegido vale en
+    ' los dos diseños.
+    <Fact>
+    Public Sub RecibosDeMuchosConceptos()
+        Programa.Iniciar()
+        For Each Legajo In {1, 3}
+            For Orden = 1 To 6
+                Agregar("Parcial", Modelo, Legajo, "", "", 50 + Orden, "Extra " & Orden, "FF", 10, 0, 0, 0, 0, Nothing, Nothing)
+            Next
+        Next
+        Dim F = Abrir()
+        Dim Paginas = Function(Dos As Boolean, Hasta As Integer) As Integer
+                          Dim Documento = If(Dos, F.PrintDocumento2R, F.PrintDocumentoR)
+                          Documento.PrinterSettings.PrintRange = If(Hasta = 0, Drawing.Printing.PrintRange.AllPages, Drawing.Printing.PrintRange.SomePages)
+                          Documento.PrinterSettings.FromPage = 1
+                          Documento.PrinterSettings.ToPage = Hasta
+                          Dim Cuenta = 0
+                          Dim Contar As Drawing.Printing.PrintPageEventHandler = Sub(s, e) Cuenta += 1
+                          AddHandler Documento.PrintPage, Contar
+                          Responder(Nothing, CerrarLuego)
+                          Ejecutar(Sub()
+                                       F.Check2Recibos.Checked = Dos
+                                       F.CheckPrevisualizar.Checked = True
+                                       F.BotonRecibos.PerformClick()
+                                   End Sub)
+                          RemoveHandler Documento.PrintPage, Contar
+                          Return Cuenta
+                      End Function
+        Assert.Equal({5, 5, 1, 6, 1, 6}, {Paginas(True, 0), Paginas(True, 0), Paginas(True, 1), Paginas(False, 0), Paginas(False, 1), Paginas(False, 0)})
+    End Sub
     ' Libro de sueldos (ILibro) en vista previa con encabezado y numeración, y las hojas de
     ' encabezado en blanco, de la liquidación modelo en Demo.
     <Fact>
@@ -339,7 +376,8 @@ Public Class ConsultaTests
         Ejecutar(Sub() F.BotonLibro.PerformClick())
         Assert.Equal({"Impresión Libro de sueldos", "Disculpe, en estado Demo no se actualizará el reporte. Se visualizará el Libro de Sueldos de la liquidación Demo.", "TelteRix LanbeRen 2010", "TelteRix LanbeRen 2010"}, Mensajes.Skip(1))
         Assert.Equal({1, 3}, {Paginas, Hojas})
-        Assert.Equal(8L, Libro.GetType().GetField("NumeroHojaLibro", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Libro))
+        ' Tras la vista previa, la numeración vuelve a su primer valor para imprimir desde ella.
+        Assert.Equal(7L, Libro.GetType().GetField("NumeroHojaLibro", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Libro))
         Dim Texto = Impreso(Libro)
         For Each Linea In {"Legajo : 2 Fernández Jorge Alberto  Estado Civil : Casado/a  Cargo : Operario de depósito",
                            "Sueldo básico                1.500,00                   Pérez Lucas                        10/05/2003 DNI43567890",

@@ -69,6 +69,28 @@ Public Class EmpleadosTests
         Assert.Empty(Mensajes)
     End Sub
 
+    ' Los listados de familiares y de empleados se arman con la hoja que eligió su propio Config.
+    ' Imp.: un sobre apaisado da más de una página.
+    <Fact>
+    Public Sub ListadosConSuHoja()
+        Programa.Iniciar()
+        Ejecutar(Sub() Datos().MenuItems(0).MenuItems(0).PerformClick())
+        Dim F = CEmpleado.DefInstance
+        For Each Listado In {(F.BotonConfigF, F.PrintDocumentoF, F.BotonListadoF, F.CheckPrevisualizarF), (F.BotonConfigE, F.PrintDocumentoE, F.BotonListadoE, F.CheckPrevisualizarE)}
+            Responder(New Action(Of Form)(Sub(d)
+                                              Dim Tamano = CType(d.Controls.Find("combobox_size", True)(0), ComboBox)
+                                              Tamano.SelectedItem = Tamano.Items.Cast(Of Object).First(Function(i) i.ToString().Contains("Monarch"))
+                                              CType(d.Controls.Find("radio_landscape", True)(0), RadioButton).Checked = True
+                                              CType(d.Controls.Find("button_ok", True)(0), Button).PerformClick()
+                                          End Sub))
+            Ejecutar(Sub() Listado.Item1.PerformClick())
+            Assert.True(VerPaginas(Listado.Item2, Sub()
+                                                      Listado.Item4.Checked = True
+                                                      Listado.Item3.PerformClick()
+                                                  End Sub) > 1)
+        Next
+    End Sub
+
     <Fact>
     Public Sub NuevoEmpleado()
         Programa.Iniciar()
@@ -276,7 +298,8 @@ Public Class EmpleadosTests
     End Sub
 
     ' Un hijo registrado sin fecha de nacimiento queda con NULL; las ventanas que listan los hijos
-    ' de ese empleado lo muestran con la fecha vacía y se puede seleccionar.
+    ' de ese empleado lo muestran con la fecha vacía y se puede seleccionar. Un tipo de documento que
+    ' ninguna opción nombra ya se muestra como quedó guardado, en su columna.
     <Fact>
     Public Sub HijoSinFechaDeNacimiento()
         Programa.Iniciar()
@@ -287,6 +310,7 @@ Public Class EmpleadosTests
                      NHijo.DefInstance.BotonRegistrarHijo.PerformClick()
                  End Sub)
         Assert.IsType(Of DBNull)(Consultar("director.mdb", "SELECT NacimientoHijo FROM SHijos WHERE Legajo = 3").Rows(0)(0))
+        Cambiar("director.mdb", "SELECT * FROM SHijos WHERE Legajo = 3", Sub(t) t.Rows(0)("DocumentoHijo") = "Pasaporte")
         Ejecutar(Sub()
                      Datos().MenuItems(1).MenuItems(0).PerformClick()
                      CHijos.DefInstance.CombinadaEmpleado.SelectedIndex = 2
@@ -301,7 +325,7 @@ Public Class EmpleadosTests
                      Assert.Equal("", CEmpleado.DefInstance.TablaHijos.Items(0).SubItems(3).Text)
                      Datos().MenuItems(0).MenuItems(2).PerformClick()
                      MEmpleado.DefInstance.CombinadaEmpleado.SelectedIndex = 2
-                     Assert.Equal("", MEmpleado.DefInstance.TablaHijo.Items(0).SubItems(3).Text)
+                     Assert.Equal({"Rodríguez Pablo", "Pasaporte", "", "", ""}, MEmpleado.DefInstance.TablaHijo.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))
                  End Sub)
         Assert.Empty(Mensajes)
     End Sub

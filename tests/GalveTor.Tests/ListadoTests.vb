@@ -99,6 +99,37 @@ Public Class ListadoTests
         Assert.Contains("Total Bruto : 9999", Texto)
     End Sub
 
+    ' Un apellido de veinte letras y un bruto de ocho cifras no caben en sus columnas: la fila y los
+    ' totales del empleado se listan igual, corridos, en cada diseño que los muestra.
+    <Fact>
+    Public Sub FilasMasAnchasQueSusColumnas()
+        Programa.Iniciar()
+        For Each Tabla In {"Parcial", "Resultado"}
+            Cambiar("sueldos.mdb", "SELECT * FROM " & Tabla & " WHERE Legajo = 2", Sub(t)
+                                                                                    For Each Fila In t.Select()
+                                                                                        Fila("Apellido") = "Fernández Echeverría"
+                                                                                        If Tabla = "Resultado" Then Fila("Bruto") = 12345678
+                                                                                    Next
+                                                                                End Sub)
+        Next
+        Abrir(2)
+        Dim L = LSueldos.DefInstance
+        Dim Disenos = {(L.OpcionTotal, False, "    2  Fernández Echeverría  12.345.678,00         60,00"),
+                       (L.OpcionSueldo, True, "  Total del Empleado 2   Fernández Echeverría del sueldo 1º ENERO 2006"),
+                       (L.OpcionCentro, True, "    2  Fernández Echeverría  12.345.678,00         60,00"),
+                       (L.OpcionTabla, False, "2   Fernández Echeverría ")}
+        For Each Diseno In Disenos
+            VerPaginas(L.PrintDocumento, Sub()
+                                                Diseno.Item1.Checked = True
+                                                If L.CheckTotal.Enabled Then L.CheckTotal.Checked = Diseno.Item2
+                                                Elegir(L)
+                                                L.CheckPrevisualizar.Checked = True
+                                                L.BotonImprimirLista.PerformClick()
+                                            End Sub)
+            Assert.Contains(vbTab & Diseno.Item3, Impreso(L))
+        Next
+    End Sub
+
     ' Las filas del listado de Totales pasan por TablaExportacion a Excel, cuyo sustituto escribe la
     ' hoja como CSV y dice dónde.
     <Fact>
@@ -195,22 +226,21 @@ Public Class ListadoTests
         Assert.Contains(LanbeRen.DefInstance.MdiChildren, Function(f) TypeOf f Is ISueldos)
     End Sub
 
-    ' Un empleado sin resultado en la liquidación elegida no tiene certificado.
+    ' Un empleado sin resultado en la liquidación elegida no tiene certificado: un solo mensaje, y
+    ' nada que previsualizar.
     <Fact>
     Public Sub CertificadoSinLiquidacionDelEmpleado()
         Programa.Iniciar()
         Cambiar("sueldos.mdb", "SELECT * FROM Resultado WHERE Legajo = 3", Sub(t) t.Rows(0).Delete())
         Abrir(3)
         Dim C = LanbeRen.DefInstance.MdiChildren.OfType(Of ECertificado).Single()
-        ' Tras el mensaje, que se acepta, se abre la vista previa del texto vacío.
-        Responder(Nothing, CerrarLuego)
         Ejecutar(Sub()
                      C.ListaEmpleado.SelectedIndex = 2
                      C.ListaSueldo.SelectedIndex = 0
                      C.CheckPrevisualizar.Checked = True
                      C.BotonListado.PerformClick()
                  End Sub)
-        Assert.StartsWith("El empleado no existe, y/o la liquidación de sueldos seleccionada no existe o no posee liquidación del empleado seleccionado.", Mensajes(1))
+        Assert.StartsWith("El empleado no existe, y/o la liquidación de sueldos seleccionada no existe o no posee liquidación del empleado seleccionado.", Mensajes.Skip(1).Single())
         Assert.Equal("", Impreso(C))
     End Sub
 End Class

@@ -117,6 +117,37 @@ Public Class SicossTests
                       "El campo se modificó con éxito.", "El campo se modificó con éxito."}, Mensajes)
     End Sub
 
+    ' Al volver a la ventana Estructura, la grilla ordenada por una columna se rehace con cada
+    ' campo en su fila, y lo tecleado sin registrar sigue en los cuadros y se registra al salir.
+    <Fact>
+    Public Sub EstructuraAlVolverALaVentana()
+        Programa.Iniciar()
+        Dim E As EDatosSIJP = Nothing
+        Ejecutar(Sub()
+                     Menu(3).PerformClick()
+                     E = EDatosSIJP.DefInstance
+                     Elevar(E.TablaDato, "ColumnClick", New ColumnClickEventArgs(2))
+                     Elevar(E, "Activated", EventArgs.Empty)
+                 End Sub)
+        Dim Grilla = E.TablaDato.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToList()
+        Assert.Equal("Fijo|Alfa numérico|Apellido y Nombre|12|30|No aplicable", Grilla(0))
+        Assert.Contains("Fijo|Alfa numérico|CUIL|1|11|No aplicable", Grilla)
+        Assert.Equal(Consultar("director.mdb", "SELECT * FROM SCampoSIJP").Rows.Count, Grilla.Count)
+        Ejecutar(Sub()
+                     E.TablaDato.Items(0).Selected = True
+                     E.TextoLargo.Text = ""
+                     Elevar(E.TextoLargo, "KeyPress", New KeyPressEventArgs("3"c))
+                     E.TextoLargo.Text = "31"
+                     Elevar(E, "Activated", EventArgs.Empty)
+                 End Sub)
+        Assert.Equal("31", E.TextoLargo.Text)
+        Mensajes.Clear()
+        Responder(DialogResult.Yes)
+        Ejecutar(Sub() E.BotonSalir.PerformClick())
+        Assert.Equal("El campo se modificó con éxito.", Mensajes(1))
+        Assert.Equal({31L}, Filas("SELECT Largo FROM SCampoSIJP WHERE NombreCampo = 'Apellido y Nombre'"))
+    End Sub
+
     ' Campo numérico: su valor solo entra por el editor de fórmulas, que lista los conceptos por
     ' tipo, inserta #SI y un concepto con doble clic, filtra lo tecleado, valida al Aceptar y
     ' devuelve la fórmula; una fórmula inválida lo deja abierto y Cancelar no cambia nada.
