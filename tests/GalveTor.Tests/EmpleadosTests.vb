@@ -91,6 +91,31 @@ Public Class EmpleadosTests
         Next
     End Sub
 
+    ' Con una lista ordenada por su segunda columna, al elegir otro empleado cada fila llega entera y
+    ' en ese orden: conceptos en Consultar y Modificar empleado, hijos en Consultar hijos.
+    <Fact>
+    Public Sub ListasOrdenadasAlCambiarDeEmpleado()
+        Programa.Iniciar()
+        Dim Ver = Sub(Lista As ListView, Combinada As ComboBox)
+                      Combinada.SelectedIndex = 1
+                      Elevar(Lista, "ColumnClick", New ColumnClickEventArgs(1))
+                      Combinada.SelectedIndex = 0
+                      Assert.All(Lista.Items.Cast(Of ListViewItem), Sub(i) Assert.Equal(Lista.Columns.Count, i.SubItems.Count))
+                      Assert.Equal(Celdas(Lista, 1).OrderBy(Function(c) c, StringComparer.CurrentCultureIgnoreCase), Celdas(Lista, 1))
+                  End Sub
+        Ejecutar(Sub()
+                     Datos().MenuItems(0).MenuItems(0).PerformClick()
+                     CEmpleado.DefInstance.OrejaEmpleado.SelectedIndex = 3
+                     Ver(CEmpleado.DefInstance.TablaConceptoActual, CEmpleado.DefInstance.CombinadaEmpleado)
+                     Datos().MenuItems(1).MenuItems(0).PerformClick()
+                     Ver(CHijos.DefInstance.TablaHijo, CHijos.DefInstance.CombinadaEmpleado)
+                     Datos().MenuItems(0).MenuItems(2).PerformClick()
+                     MEmpleado.DefInstance.OrejaEmpleado.SelectedIndex = 3
+                     Ver(MEmpleado.DefInstance.TablaConceptoActual, MEmpleado.DefInstance.CombinadaEmpleado)
+                 End Sub)
+        Assert.Empty(Mensajes)
+    End Sub
+
     <Fact>
     Public Sub NuevoEmpleado()
         Programa.Iniciar()
@@ -239,6 +264,13 @@ Public Class EmpleadosTests
         Assert.Empty(Consultar("director.mdb", "SELECT Legajo FROM SEmpleadosConceptos WHERE Concepto = 'Obra social'").Rows)
         Ejecutar(Sub() Assert.Equal(14, F.TablaConcepto.Items.Count))
         Previsualizar(F.PrintDocumento, F.BotonListado)
+        ' Ordenada por concepto, la lista se rehace al volver a la ventana con cada fila entera.
+        Ejecutar(Sub()
+                     Elevar(F.TablaConcepto, "ColumnClick", New ColumnClickEventArgs(3))
+                     Elevar(F, "Activated", EventArgs.Empty)
+                     Assert.All(F.TablaConcepto.Items.Cast(Of ListViewItem), Sub(i) Assert.Equal(F.TablaConcepto.Columns.Count, i.SubItems.Count))
+                     Assert.Equal(Celdas(F.TablaConcepto, 3).OrderBy(Function(c) c, StringComparer.CurrentCultureIgnoreCase), Celdas(F.TablaConcepto, 3))
+                 End Sub)
     End Sub
 
     <Fact>

@@ -50,6 +50,11 @@ Public Class SicossTests
                      M.BotonModificar.PerformClick()
                      M.CombinadaCampo.SelectedItem = "Convenio colectivo"
                      Assert.Equal({"130/75", "244/75", "130/75"}, M.TablaCampo.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
+                     ' Ordenada por valor, la lista se rehace al volver a la ventana con cada valor en su fila.
+                     Elevar(M.TablaCampo, "ColumnClick", New ColumnClickEventArgs(1))
+                     Elevar(M, "Activated", EventArgs.Empty)
+                     Assert.Equal({"130/75", "130/75", "244/75"}, M.TablaCampo.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
+                     Assert.Equal(" 2  Fernández Jorge Alberto", M.TablaCampo.Items(2).Text)
                      M.CheckPrevisualizar.Checked = True
                  End Sub)
         Assert.Equal({"Los datos se modificaron con éxito."}, Mensajes)
