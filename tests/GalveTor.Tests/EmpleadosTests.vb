@@ -22,6 +22,12 @@ Public Class EmpleadosTests
         Return Lista.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(Columna).Text).ToArray()
     End Function
 
+    ' Cada fila de la lista tiene una celda por columna, y la columna dada está en orden ascendente.
+    Private Shared Sub Ordenada(ByVal Lista As ListView, ByVal Columna As Integer)
+        Assert.All(Lista.Items.Cast(Of ListViewItem), Sub(i) Assert.Equal(Lista.Columns.Count, i.SubItems.Count))
+        Assert.Equal(Celdas(Lista, Columna).OrderBy(Function(c) c, StringComparer.CurrentCultureIgnoreCase), Celdas(Lista, Columna))
+    End Sub
+
     ' Pulsa el botón que abre la vista previa y la cierra cuando se generó. Sin impresora instalada,
     ' Mono no genera la vista previa y lo avisa.
     Private Shared Sub Previsualizar(ByVal Documento As PrintDocument, ByVal Boton As Button)
@@ -100,8 +106,7 @@ Public Class EmpleadosTests
                       Combinada.SelectedIndex = 1
                       Elevar(Lista, "ColumnClick", New ColumnClickEventArgs(1))
                       Combinada.SelectedIndex = 0
-                      Assert.All(Lista.Items.Cast(Of ListViewItem), Sub(i) Assert.Equal(Lista.Columns.Count, i.SubItems.Count))
-                      Assert.Equal(Celdas(Lista, 1).OrderBy(Function(c) c, StringComparer.CurrentCultureIgnoreCase), Celdas(Lista, 1))
+                      Ordenada(Lista, 1)
                   End Sub
         Ejecutar(Sub()
                      Datos().MenuItems(0).MenuItems(0).PerformClick()
@@ -268,8 +273,7 @@ Public Class EmpleadosTests
         Ejecutar(Sub()
                      Elevar(F.TablaConcepto, "ColumnClick", New ColumnClickEventArgs(3))
                      Elevar(F, "Activated", EventArgs.Empty)
-                     Assert.All(F.TablaConcepto.Items.Cast(Of ListViewItem), Sub(i) Assert.Equal(F.TablaConcepto.Columns.Count, i.SubItems.Count))
-                     Assert.Equal(Celdas(F.TablaConcepto, 3).OrderBy(Function(c) c, StringComparer.CurrentCultureIgnoreCase), Celdas(F.TablaConcepto, 3))
+                     Ordenada(F.TablaConcepto, 3)
                  End Sub)
     End Sub
 

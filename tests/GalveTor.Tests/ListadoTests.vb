@@ -32,6 +32,19 @@ Public Class ListadoTests
         Next
     End Sub
 
+    ' Previsualiza el diseño, con o sin totales donde se pueden pedir, para todos los empleados y
+    ' conceptos, y devuelve el texto listado.
+    Private Shared Function Listar(ByVal L As LSueldos, ByVal Diseno As RadioButton, ByVal Total As Boolean) As String
+        VerPaginas(L.PrintDocumento, Sub()
+                                         Diseno.Checked = True
+                                         If L.CheckTotal.Enabled Then L.CheckTotal.Checked = Total
+                                         Elegir(L)
+                                         L.CheckPrevisualizar.Checked = True
+                                         L.BotonImprimirLista.PerformClick()
+                                     End Sub)
+        Return Impreso(L)
+    End Function
+
     ' Las listas se llenan con la liquidación elegida según el tipo de concepto, y cada diseño del
     ' listado se previsualiza con sus líneas; Config. Imp. abre la configuración de página.
     <Fact>
@@ -54,14 +67,7 @@ Public Class ListadoTests
                        (L.OpcionEmpleado, True, "Total Bruto : 1.598,00        Total Adicional : 60,00         Total Deducción : 271,66"),
                        (L.OpcionTabla, False, "2   Fernández               0,00        102,00      1.496,00          0,00          0,00          0,00")}
         For Each Diseno In Disenos
-            VerPaginas(L.PrintDocumento, Sub()
-                                                Diseno.Item1.Checked = True
-                                                If L.CheckTotal.Enabled Then L.CheckTotal.Checked = Diseno.Item2
-                                                Elegir(L)
-                                                L.CheckPrevisualizar.Checked = True
-                                                L.BotonImprimirLista.PerformClick()
-                                            End Sub)
-            Assert.Contains(Diseno.Item3, Impreso(L))
+            Assert.Contains(Diseno.Item3, Listar(L, Diseno.Item1, Diseno.Item2))
         Next
         Mensajes.Clear()
         Ejecutar(Sub() L.BotonCImpresion.PerformClick())
@@ -119,14 +125,7 @@ Public Class ListadoTests
                        (L.OpcionCentro, True, "    2  Fernández Echeverría  12.345.678,00         60,00"),
                        (L.OpcionTabla, False, "2   Fernández Echeverría ")}
         For Each Diseno In Disenos
-            VerPaginas(L.PrintDocumento, Sub()
-                                                Diseno.Item1.Checked = True
-                                                If L.CheckTotal.Enabled Then L.CheckTotal.Checked = Diseno.Item2
-                                                Elegir(L)
-                                                L.CheckPrevisualizar.Checked = True
-                                                L.BotonImprimirLista.PerformClick()
-                                            End Sub)
-            Assert.Contains(vbTab & Diseno.Item3, Impreso(L))
+            Assert.Contains(vbTab & Diseno.Item3, Listar(L, Diseno.Item1, Diseno.Item2))
         Next
     End Sub
 
